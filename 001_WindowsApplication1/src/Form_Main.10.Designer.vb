@@ -1,0 +1,4 @@
+Partial Class Form_Main
+    Inherits System.Windows.Forms.Form
+
+End Class

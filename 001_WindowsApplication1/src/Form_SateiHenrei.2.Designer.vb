@@ -1,0 +1,4 @@
+Partial Class Form_SateiHenrei
+    Inherits System.Windows.Forms.Form
+
+End Class

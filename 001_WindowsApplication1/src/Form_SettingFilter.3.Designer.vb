@@ -1,0 +1,62 @@
+Partial Class Form_SettingFilter
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKouhi2 As System.Windows.Forms.TextBox
+    Friend WithEvents pnlColorBar As System.Windows.Forms.Panel
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents lblCheckClark As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents lblColorStr As System.Windows.Forms.Label
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents lblJiyuu As System.Windows.Forms.Label
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents lblTokki As System.Windows.Forms.Label
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents chkSyoki As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSyoki As System.Windows.Forms.Label
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents lblKanjyaStatus As System.Windows.Forms.Label
+    Friend WithEvents lsvKaSelectKa As System.Windows.Forms.ListView
+    Friend WithEvents lsvJiyuu As System.Windows.Forms.ListView
+    Friend WithEvents lsvKanjyaStatus As System.Windows.Forms.ListView
+    Friend WithEvents lsvTokki As System.Windows.Forms.ListView
+    Friend WithEvents btnRun As System.Windows.Forms.Button
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents rdiTargetNenGetuAll As System.Windows.Forms.RadioButton
+    Friend WithEvents rdiTargetNenGetuSeikyuNow As System.Windows.Forms.RadioButton
+    Friend WithEvents lblTargetNenGetu As System.Windows.Forms.Label
+    Friend WithEvents pnlColorBar2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents chkNyuinKubun3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNyuinKubun2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNyuinKubun1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblNyuinKubun As System.Windows.Forms.Label
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents txtRezeptKubun4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRezeptKubun3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRezeptKubun2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRezeptKubun1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRezeptKubun As System.Windows.Forms.Label
+    Friend WithEvents Panel26 As System.Windows.Forms.Panel
+    Friend WithEvents chkCommentDr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCommentClerk As System.Windows.Forms.CheckBox
+    Friend WithEvents lblComment As System.Windows.Forms.Label
+    Friend WithEvents Panel29 As System.Windows.Forms.Panel
+    Friend WithEvents chkCheckSystem As System.Windows.Forms.CheckBox
+    Friend WithEvents lblCheckSystem As System.Windows.Forms.Label
+    Friend WithEvents Panel25 As System.Windows.Forms.Panel
+    Friend WithEvents lblCheckDr As System.Windows.Forms.Label
+    Friend WithEvents chkCheckDr2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckDr1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckDr0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckClark3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckClark2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckClark1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheckClark0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents chkKyuWari0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKyuWari9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKyuWari8 As System.Windows.Forms.CheckBox
+End Class
