@@ -141,78 +141,87 @@ Partial Public Class Form_Main
                 End If
             End If
 
-            Dim listCO As ListViewItem
-            listCO = New ListViewItem("CO")
-            With lsvTekiyo
-                .Items.Add(listCO)
-                listCO.SubItems.Add(rcode(2))
-                ' With ItemAddOf 1, the group columns are left to the daily rows, or the group is
-                ' unchanged, so the CO row leaves them blank.
-                If Module_Setting.TekiyoSanteiDays = 0 Or ItemAddOf = 2 Then
+            Call TekiyoCOAdd(rcode(2), Module_Setting.RezeptExtra(1), tekiyoDisp, Module_Setting.RezeptExtra(2), RecNo, oldSyukeiCode, oldSyukeiCodeNo, ItemAddOf)
+        End If  '処理フラグチェック
 
-                    If Module_Setting.SyukeiCode <> oldSyukeiCode Then
-                        listCO.SubItems.Add(Module_Setting.SyukeiCode)
+    End Sub
+
+    ''' <summary>
+    ''' Adds a comment row (and its 30-character continuation rows) to lsvTekiyo. The group code and
+    ''' number columns follow the same rules as the other rows, compared with the values saved before
+    ''' SikibetuCheck ran.
+    ''' </summary>
+    Private Sub TekiyoCOAdd(ByVal HutanKubun As String, ByVal COCode As String, ByVal tekiyoDisp As String, ByVal COValid As String, ByVal RecNo As Integer, ByVal oldSyukeiCode As String, ByVal oldSyukeiCodeNo As Integer, ByVal ItemAddOf As Integer)
+        Dim listCO As ListViewItem
+        listCO = New ListViewItem("CO")
+        With lsvTekiyo
+            .Items.Add(listCO)
+            listCO.SubItems.Add(HutanKubun)
+            ' With ItemAddOf 1, the group columns are left to the daily rows, or the group is
+            ' unchanged, so the CO row leaves them blank.
+            If Module_Setting.TekiyoSanteiDays = 0 Or ItemAddOf = 2 Then
+
+                If Module_Setting.SyukeiCode <> oldSyukeiCode Then
+                    listCO.SubItems.Add(Module_Setting.SyukeiCode)
+                    If Module_Setting.TekiyoKukuri = 1 Then
+                        listCO.SubItems.Add("＊")
+                    Else
+                        listCO.SubItems.Add(ZeroStr(CStr(Module_Setting.SyukeiCodeNo), 2, 0))
+                    End If
+                Else
+                    If Module_Setting.SyukeiCodeNo <> oldSyukeiCodeNo Then
+                        listCO.SubItems.Add("")
                         If Module_Setting.TekiyoKukuri = 1 Then
                             listCO.SubItems.Add("＊")
                         Else
                             listCO.SubItems.Add(ZeroStr(CStr(Module_Setting.SyukeiCodeNo), 2, 0))
                         End If
                     Else
-                        If Module_Setting.SyukeiCodeNo <> oldSyukeiCodeNo Then
-                            listCO.SubItems.Add("")
-                            If Module_Setting.TekiyoKukuri = 1 Then
-                                listCO.SubItems.Add("＊")
-                            Else
-                                listCO.SubItems.Add(ZeroStr(CStr(Module_Setting.SyukeiCodeNo), 2, 0))
-                            End If
-                        Else
-                            listCO.SubItems.Add("")
-                            listCO.SubItems.Add("")
-                        End If
+                        listCO.SubItems.Add("")
+                        listCO.SubItems.Add("")
                     End If
-                Else
-                    listCO.SubItems.Add("")
-                    listCO.SubItems.Add("")
                 End If
-
-                listCO.SubItems.Add(Module_Setting.RezeptExtra(1)) 'Tekiyo Bunrui
-                listCO.SubItems.Add(Mid(tekiyoDisp, 1, 30))
+            Else
                 listCO.SubItems.Add("")
-
-
-                listCO.ForeColor = Color.SlateGray
-            End With
-
-            Call TekiyoSima()
-            If Module_Setting.RezeptExtra(2) = "0" Then Call TekiyoKigenOut()
-
-            Call TekiyoHitColor(RecNo)
-
-            ' Text longer than 30 characters continues on extra rows of 30 each, so 75 characters
-            ' give rows of 30, 30 and 15. Each continuation row gets the same TekiyoSima,
-            ' TekiyoKigenOut and TekiyoHitColor calls as the CO row.
-            If Len(tekiyoDisp) > 30 Then
-                Do
-                    tekiyoDisp = Mid(tekiyoDisp, 31, Len(tekiyoDisp) - 30)
-                    Dim sb As ListViewItem
-                    sb = New ListViewItem("")
-                    With lsvTekiyo
-                        .Items.Add(sb)
-                        sb.SubItems.Add("")
-                        sb.SubItems.Add("")
-                        sb.SubItems.Add("")
-                        sb.SubItems.Add("")
-                        sb.SubItems.Add(Mid(tekiyoDisp, 1, 30))
-                        sb.SubItems.Add("")
-                        sb.ForeColor = Color.SlateGray
-                    End With
-                    Call TekiyoSima()
-                    If Module_Setting.RezeptExtra(2) = "0" Then Call TekiyoKigenOut()
-                    Call TekiyoHitColor(RecNo)
-                Loop While Len(tekiyoDisp) > 30
+                listCO.SubItems.Add("")
             End If
-        End If  '処理フラグチェック
 
+            listCO.SubItems.Add(COCode) 'Tekiyo Bunrui
+            listCO.SubItems.Add(Mid(tekiyoDisp, 1, 30))
+            listCO.SubItems.Add("")
+
+
+            listCO.ForeColor = Color.SlateGray
+        End With
+
+        Call TekiyoSima()
+        If COValid = "0" Then Call TekiyoKigenOut()
+
+        Call TekiyoHitColor(RecNo)
+
+        ' Text longer than 30 characters continues on extra rows of 30 each, so 75 characters
+        ' give rows of 30, 30 and 15. Each continuation row gets the same TekiyoSima,
+        ' TekiyoKigenOut and TekiyoHitColor calls as the CO row.
+        If Len(tekiyoDisp) > 30 Then
+            Do
+                tekiyoDisp = Mid(tekiyoDisp, 31, Len(tekiyoDisp) - 30)
+                Dim sb As ListViewItem
+                sb = New ListViewItem("")
+                With lsvTekiyo
+                    .Items.Add(sb)
+                    sb.SubItems.Add("")
+                    sb.SubItems.Add("")
+                    sb.SubItems.Add("")
+                    sb.SubItems.Add("")
+                    sb.SubItems.Add(Mid(tekiyoDisp, 1, 30))
+                    sb.SubItems.Add("")
+                    sb.ForeColor = Color.SlateGray
+                End With
+                Call TekiyoSima()
+                If COValid = "0" Then Call TekiyoKigenOut()
+                Call TekiyoHitColor(RecNo)
+            Loop While Len(tekiyoDisp) > 30
+        End If
     End Sub
 
 

@@ -22,6 +22,7 @@ Partial Public Class Form_SettingRezept
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Dim RezeptSyubetu As Integer = 1    '取込種別　1：点検用　2：請求用
 
     '----------------------------------------------------------------------------------------------
     '　レセプトファイル取り込み、テスト用レセプト作成

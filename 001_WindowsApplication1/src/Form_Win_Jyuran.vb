@@ -17,6 +17,12 @@ Public Class Form_Win_Jyuran
     Dim SetupFlag As Boolean = True
     Dim ReMakeFlag As Boolean
 
+    '縦覧表示モード（cmbJyuranTanniの並び順）
+    Private Enum REZEPT_SINKU_CNT_TYPE
+        KAISU = 0   '回数
+        TEN = 1     '総量
+    End Enum
+
     Private Sub Form_Win_Jyuran_Load(ByVal sender As System.Object, _
                                      ByVal e As System.EventArgs) _
                                      Handles MyBase.Load

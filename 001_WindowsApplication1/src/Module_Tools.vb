@@ -48,7 +48,7 @@ Module Module_Tools
     ''' Never truncates: text at or over Keta comes back unchanged. ZEROSpc blanks only the exact
     ''' text "0". Callers pass CInt results, so "09" arrives as "9" and becomes " 9".
     ''' </summary>
-    Public Function SpaceStr(i As String, Keta As Integer, LR As Integer, ZEROSpc As Boolean) As String
+    Public Function SpaceStr(i As String, Keta As Integer, LR As Integer, Optional ZEROSpc As Boolean = False) As String
         'scsc           文字のスペース処理()
         '               左寄せなら後ろにスペースを詰める、右寄せなら前にスペースを詰める
         '               ZEROSpc ＝ Trueなら0Value時はスペースのみで返す

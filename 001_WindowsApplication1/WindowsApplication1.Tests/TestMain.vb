@@ -1,0 +1,57 @@
+Imports NUnit.Framework.Api
+Imports NUnit.Framework.Interfaces
+Imports NUnit.Framework.Internal
+
+''' <summary>
+''' テスト実行（NUnitLite の代わりに NUnit のエンジンを直接呼ぶ）。
+''' 引数があれば、テストの完全名に対する正規表現として絞り込む。
+''' </summary>
+Public Module TestMain
+
+    Private Out As TextWriter
+
+    <STAThread>
+    Public Function Main(ByVal args() As String) As Integer
+        Out = Console.Out
+        Dialogs.Start()
+
+        Dim runner As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
+        Dim settings As New Dictionary(Of String, Object)
+        '全テストをこのSTAスレッドで順に実行する（既定インスタンスのフォームはスレッド単位）
+        settings("NumberOfTestWorkers") = 0
+        runner.Load(GetType(TestMain).Assembly, settings)
+
+        Dim filter As ITestFilter = TestFilter.Empty
+        If args.Length > 0 Then
+            filter = TestFilter.FromXml("<filter><test re=""1"">" & Security.SecurityElement.Escape(args(0)) & "</test></filter>")
+        End If
+        Dim result As ITestResult = runner.Run(New Listener, filter)
+
+        Out.WriteLine(result.PassCount & " passed, " & result.FailCount & " failed, " & result.SkipCount & " skipped")
+        If result.FailCount > 0 Or result.PassCount = 0 Then Return 1
+        Return 0
+    End Function
+
+    Private Class Listener
+        Implements ITestListener
+
+        Public Sub TestStarted(test As ITest) Implements ITestListener.TestStarted
+        End Sub
+
+        Public Sub TestFinished(result As ITestResult) Implements ITestListener.TestFinished
+            If result.Test.IsSuite Then Exit Sub
+            Out.WriteLine(result.ResultState.Status.ToString().ToUpper() & "  " & result.FullName)
+            If result.ResultState.Status = TestStatus.Failed Then
+                Out.WriteLine("    " & result.Message)
+                Out.WriteLine("    " & result.StackTrace)
+            End If
+        End Sub
+
+        Public Sub TestOutput(output As TestOutput) Implements ITestListener.TestOutput
+        End Sub
+
+        Public Sub SendMessage(message As TestMessage) Implements ITestListener.SendMessage
+        End Sub
+    End Class
+
+End Module

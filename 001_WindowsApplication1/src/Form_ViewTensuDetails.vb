@@ -1,0 +1,3 @@
+Public Class Form_ViewTensuDetails
+    Inherits System.Windows.Forms.Form
+End Class
