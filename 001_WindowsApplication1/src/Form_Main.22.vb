@@ -15,7 +15,7 @@ Partial Public Class Form_Main
     ''' <summary>
     ''' メインフォームクロージング
     ''' </summary>
-    Private Sub Form_Main_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Form_Main_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Runs only when a user is logged in (UserID not empty); otherwise the form closes with no
         ' prompt and nothing is saved.
         Dim i, j As Integer
@@ -64,7 +64,7 @@ Partial Public Class Form_Main
     ''' <summary>
     '''　メインフォーム位置・サイズ記録処理
     ''' </summary>
-    Private Sub Form_Main_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form_Main_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         'メインフォームの位置、サイズを記録
         Win_MainSize = Me.Left & "," & Me.Top & "," & Me.Width & "," & Me.Height
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class Form_Main
     ''' <summary>
     '''  メインフォームが最小化された時に、他の最小化されていないフォームも最小化する。
     ''' </summary>
-    Private Sub Form_Main_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form_Main_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Other windows are matched by form Name, not by reference. Any form whose Name is
         ' "Form_Main" is left alone.
         If Me.WindowState = FormWindowState.Minimized Then

@@ -652,7 +652,7 @@ Partial Public Class Form_Main
             lsvKarteNoList.Items(i).Checked = False
         Next i
     End Sub
-    Private Sub Form_Main_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_Main_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.Refresh()
     End Sub
 End Class

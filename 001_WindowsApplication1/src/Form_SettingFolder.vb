@@ -62,8 +62,8 @@ Public Class Form_SettingFolder
         If System.IO.Directory.Exists(ProcFolder & "Rezept_Satei\") = False Then
             System.IO.Directory.CreateDirectory(ProcFolder & "Rezept_Satei\")
         End If
-        If System.IO.Directory.Exists(ProcFolder & "User\") = False Then
-            System.IO.Directory.CreateDirectory(ProcFolder & "User\")
+        If System.IO.Directory.Exists(ProcFolder & "user\") = False Then
+            System.IO.Directory.CreateDirectory(ProcFolder & "user\")
         End If
 
 
@@ -85,8 +85,8 @@ Public Class Form_SettingFolder
             If System.IO.Directory.Exists(lblMultiUserFolder.Text & "Rezept_Satei\") = False Then
                 System.IO.Directory.CreateDirectory(lblMultiUserFolder.Text & "Rezept_Satei\")
             End If
-            If System.IO.Directory.Exists(lblMultiUserFolder.Text & "User\") = False Then
-                System.IO.Directory.CreateDirectory(lblMultiUserFolder.Text & "User\")
+            If System.IO.Directory.Exists(lblMultiUserFolder.Text & "user\") = False Then
+                System.IO.Directory.CreateDirectory(lblMultiUserFolder.Text & "user\")
             End If
         End If
 

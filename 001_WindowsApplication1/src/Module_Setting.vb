@@ -152,7 +152,7 @@ Module Module_Setting
     Public CSSinryoNengetuItem As String = ""    '点検システム　診療年月項目
     Public CSName As String = "他の点検システム"      '表示名
 
-    'ユーザデータ (0:ID, 1 :Name, 2:状態, 3: 権限, 4:サーバ名, 5:共有フォルダ)
+    'ユーザデータ (0:ID, 1:管理者〇, 2:Name, 3: 権限, 4:サーバ名, 5:共有フォルダ, 6:パスワード)
     Public UserData(6, 0) As String     'スタッフリスト
     Public AdminName As String = "管理者名"  'マスタ更新PC使用　管理者名
 
