@@ -18,7 +18,6 @@ Public Class Form_ReadRezeptAndMaster
         ElseIf ReadMasterRezeptFlag = 1 Then
             Me.Text = "ＤＰＣマスター読込中..."
             ReadDPCMaster()
-            MsgBox("きた")
         ElseIf ReadMasterRezeptFlag = 2 Then
             Me.Text = "レセプト読込中..."
             ReadRezept()
@@ -105,6 +104,7 @@ Public Class Form_ReadRezeptAndMaster
                 Me.lblInfo2.Refresh()
 
                 TmpMstData = System.IO.File.ReadAllLines(MstPath, enc)
+                FileLastUpdateGet(Mid(MstPath, Len(MainFolder) + 1))
 
                 Select Case I
                     Case 1
@@ -329,6 +329,7 @@ Public Class Form_ReadRezeptAndMaster
 
             MstPath = MainFolder & "DPC" & UseDPCMaster & "B.CSV"
             Dim TmpMstData2() As String = System.IO.File.ReadAllLines(MstPath, enc)
+            FileLastUpdateGet("DPC" & UseDPCMaster & "A.csv") : FileLastUpdateGet("DPC" & UseDPCMaster & "B.csv")
             ' The B table holds exactly two fields per line. A third field raises.
             ReDim MstDPCDataB(1, UBound(TmpMstData2))
             For CNT = 0 To UBound(TmpMstData2)

@@ -51,39 +51,8 @@ Module Module_Setting
                                         "DPC2024A.csv",
                                         "DPC2024B.csv"
                                        }
-    ''' <summary>
-    ''' This array holds the same 26 names, in the same order, as ER3_NetFiles, but it is a separate
-    ''' array. A name added to or removed from one array does not appear in the other. Any code that
-    ''' pairs the two by index would then find different files at the same position.
-    ''' </summary>
-    Public ER3_NetFilesLastUpate() As String = {
-                                        "E-Rezept3.exe",
-                                        "ER3_Update.exe",
-                                        "User.ini",
-                                        "Setup.ini",
-                                        "Schedule.dat",
-                                        "ER3MST_B.mst",
-                                        "ER3MST_Z.mst",
-                                        "ER3MST_S.mst",
-                                        "ER3MST_Y.mst",
-                                        "ER3MST_T.mst",
-                                        "ER3MST_C.mst",
-                                        "ER3MST_K.mst",
-                                        "DPC2012A.csv",
-                                        "DPC2012B.csv",
-                                        "DPC2014A.csv",
-                                        "DPC2014B.csv",
-                                        "DPC2016A.csv",
-                                        "DPC2016B.csv",
-                                        "DPC2018A.csv",
-                                        "DPC2018B.csv",
-                                        "DPC2020A.csv",
-                                        "DPC2020B.csv",
-                                        "DPC2022A.csv",
-                                        "DPC2022B.csv",
-                                        "DPC2024A.csv",
-                                        "DPC2024B.csv"
-                                       }
+    '共有ファイルの最終更新日時（ER3_NetFilesと同じ並び）
+    Public ER3_NetFilesLastUpate(UBound(ER3_NetFiles)) As String
 
     Public Win_Update_Stop As Boolean = False
     Public inf_Update_Stop As Boolean = False

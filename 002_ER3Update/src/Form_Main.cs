@@ -3,7 +3,7 @@ namespace ER3_Update {
     public class Form_Main : System.Windows.Forms.Form {
         public Form_Main() {
             this.Load += new System.EventHandler(this.Form_Main_Load);
-            ProcFolder =  System.Windows.Forms.Application.StartupPath + "\\";
+            ProcFolder =  System.Windows.Forms.Application.StartupPath + System.IO.Path.DirectorySeparatorChar;
             NetworkFolder = "";
             this.InitializeComponent();
         }
