@@ -95,6 +95,10 @@ Partial Public Class Form_Main
 
             RecType = Mid(RezeptData(RecNo), 1, 2)
             Select Case RecType
+                Case "RE"
+                    DispRE(n, RecNo)
+                Case "HO"
+                    DispHO(n, RecNo)
                 Case "KO"
                     DispKO(n, RecNo)
                 Case "SN"
@@ -103,6 +107,8 @@ Partial Public Class Form_Main
                     DispGR(RecNo)
                 Case "SY"
                     DispSY(n, RecNo)
+                Case "SI", "IY"
+                    DispSIIY(n, RecNo)
                 Case "TO"
                     DispTO(n, RecNo)
                 Case "CO"
@@ -115,6 +121,8 @@ Partial Public Class Form_Main
                     DispKK(n, RecNo)
                 Case "SK"
                     DispSK(n, RecNo)
+                Case "CD"
+                    DispCD(n, RecNo)
                 Case "GA", "HH", "GT"
                     '包括評価部分の先頭で調整区分を確認する
                     If RecTypeBefore <> "GA" And RecTypeBefore <> "HH" And RecTypeBefore <> "GT" Then
@@ -134,6 +142,8 @@ Partial Public Class Form_Main
 
         If RezeptDispType = 1 Then
             TGairaiDisp()
+        Else
+            TNyuinDisp()
         End If
 
         GetSinryoDays(n)
@@ -182,7 +192,7 @@ Partial Public Class Form_Main
     Private Sub DispSinryoCO(ByVal CommentCode As String, ByVal CommentStr As String, ByVal RecNo As Integer)
 
         ' Returns "text,,valid"; the text is the not-found marker when the code is unknown.
-        Dim C() As String = Split(GetCommentName(CommentCode, CommentStr, CStr(RezeptDispSinryoNengetu)), ",")
+        Dim C() As String = Split(GetCommentName(CommentCode, CommentStr, Replace(WarekiToSeireki(CStr(RezeptDispSinryoNengetu)), "/", "")), ",")
         Dim CommentName As String = C(0)
         If CommentName = "999999999" Then
             CommentName = "【コード不明のため表示できません】"

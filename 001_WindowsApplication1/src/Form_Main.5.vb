@@ -30,83 +30,7 @@ Partial Public Class Form_Main
         If Not HoubetuDispCheck((SyukeiCode)) Then DispFlg = False
 
         If DispFlg Then
-            Dim TekiyoSantei() As String
-            Dim KisiLine As Boolean
-            Dim TekiyoSanteiCount As Integer
-            Dim TekiyoSanteiTxt As String
-            KisiLine = False
-            If TekiyoSanteiDays = 1 Then ''摘要欄算定日数表記ありならば
-                If SyukeiCode <> SyukeiCodeRezeptCheck Then
-                    KisiLine = True
-                ElseIf SyukeiCodeNo <> SyukeiCodeNoRezeptCheck Then
-                    KisiLine = True
-                Else
-                    If lsvTekiyo.Items.Count >= 1 Then
-                        ' A days row also starts when the last list row has a value in its
-                        ' quantity column, so days never share a block with the previous line's
-                        ' count.
-                        If lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).SubItems(6).Text <> "" Then
-                            KisiLine = True
-                        End If
-                    End If
-                End If
-                If KisiLine Then
-                    TekiyoSantei = New String() {"", "", "", "", "", "", ""}
-                    TekiyoSanteiCount = 0
-                    TekiyoSanteiTxt = ""
-                    ' Fields 17 to 47 hold the count for each day 1 to 31, and empty days are
-                    ' skipped. Entries are joined five per row with "･", so 12 days give rows of
-                    ' 5, 5 and 2. Seven slots cover 31 days, but the record must have at least 48
-                    ' fields.
-                    For i = 0 To 30
-                        If ClaimData(i + 17) <> "" Then
-                            If TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = "" Then
-                                TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = SpaceStr(CStr(i + 1), 2, 0, False) & "日(" & SpaceStr(CInt(ClaimData(i + 17)), 3, 0, False) & "回)"
-                                TekiyoSanteiCount = TekiyoSanteiCount + 1
-                            Else
-                                TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) & "･" & SpaceStr(CStr(i + 1), 2, 0, False) & "日(" & SpaceStr(CInt(ClaimData(i + 17)), 3, 0, False) & "回)"
-                                TekiyoSanteiCount = TekiyoSanteiCount + 1
-                            End If
-                        End If
-                    Next i
-                    For Each TekiyoSanteiTxt In TekiyoSantei
-                        If TekiyoSanteiTxt <> "" Then
-                            Dim lvi As New ListViewItem("")
-                            With lsvTekiyo
-                                .Items.Add(lvi)
-                            End With
-                            lvi.SubItems.Add("") ' :取扱い区分用
-                            If SyukeiCode <> SyukeiCodeRezeptCheck Then
-                                lvi.SubItems.Add(SyukeiCode)
-                                ' TekiyoKukuri = 1 shows "＊" in place of the number.
-                                If TekiyoKukuri = 1 Then
-                                    lvi.SubItems.Add("＊")
-                                Else
-                                    lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                                End If
-                            Else
-                                If SyukeiCodeNo <> SyukeiCodeNoRezeptCheck Then
-                                    lvi.SubItems.Add("")
-                                    If TekiyoKukuri = 1 Then
-                                        lvi.SubItems.Add("＊")
-                                    Else
-                                        lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                                    End If
-                                Else
-                                    lvi.SubItems.Add("")
-                                    lvi.SubItems.Add("")
-                                End If
-                            End If
-                            lvi.SubItems.Add("")
-                            lvi.SubItems.Add(TekiyoSanteiTxt) ''施術日数の摘要
-                            lvi.SubItems.Add("") ''空き部分
-                            ' Day rows are always this colour, and TekiyoHitColor is never called
-                            ' for them.
-                            lvi.BackColor = Color.PaleGoldenrod ''一旦黄色に固定で表示
-                        End If
-                    Next
-                End If
-            End If
+            Call TekiyoSanteiDaysAdd(ClaimData, 17, SyukeiCodeRezeptCheck, SyukeiCodeNoRezeptCheck)
             For i = 0 To 9
                 IyakuHin(i) = ""
             Next i
@@ -179,31 +103,7 @@ Partial Public Class Form_Main
                             .Items.Add(lvi)
                             ' With day counts on, the code and number appear only on the days row,
                             ' so this row gets a blank and ">".
-                            If TekiyoSanteiDays = 0 Then ''施術日数の表示がONでないとき
-                                If SyukeiCodeRezeptCheck <> SyukeiCode Then
-                                    lvi.SubItems.Add(SyukeiCode)
-                                    If TekiyoKukuri = 1 Then
-                                        lvi.SubItems.Add("＊")
-                                    Else
-                                        lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                                    End If
-                                Else
-                                    If SyukeiCodeNoRezeptCheck <> SyukeiCodeNo Then
-                                        lvi.SubItems.Add("")
-                                        If TekiyoKukuri = 1 Then
-                                            lvi.SubItems.Add("＊")
-                                        Else
-                                            lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                                        End If
-                                    Else
-                                        lvi.SubItems.Add("")
-                                        lvi.SubItems.Add(">")
-                                    End If
-                                End If
-                            Else '施術日数の表示がONならば20100301追加ここから
-                                lvi.SubItems.Add("")
-                                lvi.SubItems.Add(">")
-                            End If
+                            Call TekiyoSikibetuAdd(lvi, SyukeiCodeRezeptCheck, SyukeiCodeNoRezeptCheck)
 
                             lvi.SubItems.Add(ClaimData(3))
                             lvi.SubItems.Add(Mid(ClaimData(10), 1, 30))
@@ -258,43 +158,13 @@ Partial Public Class Form_Main
                 With lsvTekiyo
                     .Items.Add(lvi)
                     lvi.SubItems.Add(ClaimData(2))
-                    If TekiyoSanteiDays = 0 Then ''施術日数の表示がONでないとき
-                        If SyukeiCodeRezeptCheck <> SyukeiCode Then
-                            lvi.SubItems.Add(SyukeiCode)
-                            If TekiyoKukuri = 1 Then
-                                lvi.SubItems.Add("＊")
-                            Else
-                                lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                            End If
-                        Else
-                            If SyukeiCodeNoRezeptCheck <> SyukeiCodeNo Then
-                                lvi.SubItems.Add("")
-                                If TekiyoKukuri = 1 Then
-                                    lvi.SubItems.Add("＊")
-                                Else
-                                    lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
-                                End If
-                            Else
-                                lvi.SubItems.Add("")
-                                lvi.SubItems.Add(">")
-                            End If
-                        End If
-                    Else '施術日数の表示がONならば20100301追加ここから
-                        lvi.SubItems.Add("")
-                        lvi.SubItems.Add(">")
-                    End If
+                    Call TekiyoSikibetuAdd(lvi, SyukeiCodeRezeptCheck, SyukeiCodeNoRezeptCheck)
 
                     lvi.SubItems.Add(ClaimData(3))
                     lvi.SubItems.Add(Mid(KisaiTxt, 1, 30))
                     ' Points × count when both exist. With no points but a field 1 value, only
                     ' "×count" is shown.
-                    If ClaimData(5) <> "" And ClaimData(6) <> "" Then
-                        lvi.SubItems.Add(SpaceStr(CInt(ClaimData(5)), 7, 0, False) & "×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False))
-                    ElseIf ClaimData(1) <> "" And ClaimData(6) <> "" Then
-                        lvi.SubItems.Add("×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False))
-                    Else
-                        lvi.SubItems.Add("")
-                    End If
+                    lvi.SubItems.Add(TekiyoTenKai(ClaimData))
                 End With
             Else
                 Dim lvi As New ListViewItem("")
@@ -305,13 +175,7 @@ Partial Public Class Form_Main
                     lvi.SubItems.Add("")
                     lvi.SubItems.Add("")
                     lvi.SubItems.Add(Mid(KisaiTxt, 1, 30))
-                    If ClaimData(5) <> "" And ClaimData(6) <> "" Then
-                        lvi.SubItems.Add(SpaceStr(CInt(ClaimData(5)), 7, 0, False) & "×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False))
-                    ElseIf ClaimData(1) <> "" And ClaimData(6) <> "" Then
-                        lvi.SubItems.Add("×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False))
-                    Else
-                        lvi.SubItems.Add("")
-                    End If
+                    lvi.SubItems.Add(TekiyoTenKai(ClaimData))
                 End With
             End If
             Call TekiyoSima() ''改ページ処理追加
@@ -320,32 +184,7 @@ Partial Public Class Form_Main
             End If
             Call TekiyoHitColor(RecNo)
 
-            If Len(KisaiTxt) > 30 Then
-                While Len(KisaiTxt) > 30
-                    KisaiTxt = Mid(KisaiTxt, 31, Len(KisaiTxt) - 30)
-                    Dim lvi As New ListViewItem("")
-                    With lsvTekiyo
-                        .Items.Add(lvi)
-                        lvi.SubItems.Add("")
-                        lvi.SubItems.Add("")
-                        lvi.SubItems.Add("")
-                        lvi.SubItems.Add("")
-                        lvi.SubItems.Add(Mid(KisaiTxt, 1, 30))
-                        lvi.SubItems.Add("")
-                    End With
-                    Call TekiyoSima() ''改ページ処理追加
-                    If RezeptExtra(2) = "0" Then ''20110928 ADD
-                        Call TekiyoKigenOut()
-                    End If
-                    Call TekiyoHitColor(RecNo)
-                    ' Hands the quantity column down to the newest row and clears it above, so the
-                    ' points×count ends on the last wrapped row. For 65 characters the rows hold
-                    ' 1–30, 31–60 and 61–65, and the quantity ends on the third.
-                    lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).SubItems(6).Text = lsvTekiyo.Items(lsvTekiyo.Items.Count - 2).SubItems(6).Text '20130608 TO
-                    lsvTekiyo.Items(lsvTekiyo.Items.Count - 2).SubItems(6).Text = "" '20130608 TO
-                End While
-
-            End If
+            Call TekiyoKisaiWrap(KisaiTxt, RecNo)
             ''コード不明が入っていればスルー:20110331
             If InStr(lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).SubItems(5).Text, "コード不明") = 0 Then
                 ' Points are totalled only when the last row does not contain "コード不明", points are
@@ -356,6 +195,169 @@ Partial Public Class Form_Main
                     End If
                 End If
             End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds the rows of day counts (算定日と回数) for a line when TekiyoSanteiDays is 1. DayStart is
+    ''' the field of day 1: 17 for TO, 13 for SI and IY.
+    ''' </summary>
+    Private Sub TekiyoSanteiDaysAdd(ByVal ClaimData() As String, ByVal DayStart As Integer, ByVal SyukeiCodeRezeptCheck As String, ByVal SyukeiCodeNoRezeptCheck As Integer)
+        Dim i As Integer
+        Dim TekiyoSantei() As String
+        Dim KisiLine As Boolean
+        Dim TekiyoSanteiCount As Integer
+        Dim TekiyoSanteiTxt As String
+        KisiLine = False
+        If TekiyoSanteiDays = 1 Then ''摘要欄算定日数表記ありならば
+            If SyukeiCode <> SyukeiCodeRezeptCheck Then
+                KisiLine = True
+            ElseIf SyukeiCodeNo <> SyukeiCodeNoRezeptCheck Then
+                KisiLine = True
+            Else
+                If lsvTekiyo.Items.Count >= 1 Then
+                    ' A days row also starts when the last list row has a value in its
+                    ' quantity column, so days never share a block with the previous line's
+                    ' count.
+                    If lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).SubItems(6).Text <> "" Then
+                        KisiLine = True
+                    End If
+                End If
+            End If
+            If KisiLine Then
+                TekiyoSantei = New String() {"", "", "", "", "", "", ""}
+                TekiyoSanteiCount = 0
+                TekiyoSanteiTxt = ""
+                ' Fields 17 to 47 hold the count for each day 1 to 31, and empty days are
+                ' skipped. Entries are joined five per row with "･", so 12 days give rows of
+                ' 5, 5 and 2. Seven slots cover 31 days, but the record must have at least 48
+                ' fields.
+                For i = 0 To 30
+                    If ClaimData(i + DayStart) <> "" Then
+                        If TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = "" Then
+                            TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = SpaceStr(CStr(i + 1), 2, 0, False) & "日(" & SpaceStr(CInt(ClaimData(i + DayStart)), 3, 0, False) & "回)"
+                            TekiyoSanteiCount = TekiyoSanteiCount + 1
+                        Else
+                            TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) = TekiyoSantei(CInt(Math.Floor(TekiyoSanteiCount / 5))) & "･" & SpaceStr(CStr(i + 1), 2, 0, False) & "日(" & SpaceStr(CInt(ClaimData(i + DayStart)), 3, 0, False) & "回)"
+                            TekiyoSanteiCount = TekiyoSanteiCount + 1
+                        End If
+                    End If
+                Next i
+                For Each TekiyoSanteiTxt In TekiyoSantei
+                    If TekiyoSanteiTxt <> "" Then
+                        Dim lvi As New ListViewItem("")
+                        With lsvTekiyo
+                            .Items.Add(lvi)
+                        End With
+                        lvi.SubItems.Add("") ' :取扱い区分用
+                        If SyukeiCode <> SyukeiCodeRezeptCheck Then
+                            lvi.SubItems.Add(SyukeiCode)
+                            ' TekiyoKukuri = 1 shows "＊" in place of the number.
+                            If TekiyoKukuri = 1 Then
+                                lvi.SubItems.Add("＊")
+                            Else
+                                lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
+                            End If
+                        Else
+                            If SyukeiCodeNo <> SyukeiCodeNoRezeptCheck Then
+                                lvi.SubItems.Add("")
+                                If TekiyoKukuri = 1 Then
+                                    lvi.SubItems.Add("＊")
+                                Else
+                                    lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
+                                End If
+                            Else
+                                lvi.SubItems.Add("")
+                                lvi.SubItems.Add("")
+                            End If
+                        End If
+                        lvi.SubItems.Add("")
+                        lvi.SubItems.Add(TekiyoSanteiTxt) ''施術日数の摘要
+                        lvi.SubItems.Add("") ''空き部分
+                        ' Day rows are always this colour, and TekiyoHitColor is never called
+                        ' for them.
+                        lvi.BackColor = Color.PaleGoldenrod ''一旦黄色に固定で表示
+                    End If
+                Next
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds the 診療識別 and serial number columns of a line's first row. They are shown only when
+    ''' SikibetuCheck changed them from the values saved before it ran.
+    ''' </summary>
+    Private Sub TekiyoSikibetuAdd(ByVal lvi As ListViewItem, ByVal SyukeiCodeRezeptCheck As String, ByVal SyukeiCodeNoRezeptCheck As Integer)
+        If TekiyoSanteiDays = 0 Then ''施術日数の表示がONでないとき
+            If SyukeiCodeRezeptCheck <> SyukeiCode Then
+                lvi.SubItems.Add(SyukeiCode)
+                If TekiyoKukuri = 1 Then
+                    lvi.SubItems.Add("＊")
+                Else
+                    lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
+                End If
+            Else
+                If SyukeiCodeNoRezeptCheck <> SyukeiCodeNo Then
+                    lvi.SubItems.Add("")
+                    If TekiyoKukuri = 1 Then
+                        lvi.SubItems.Add("＊")
+                    Else
+                        lvi.SubItems.Add(ZeroStr(SyukeiCodeNo, 2, 0))
+                    End If
+                Else
+                    lvi.SubItems.Add("")
+                    lvi.SubItems.Add(">")
+                End If
+            End If
+        Else '施術日数の表示がONならば20100301追加ここから
+            lvi.SubItems.Add("")
+            lvi.SubItems.Add(">")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The points × count column of a line.
+    ''' </summary>
+    Private Function TekiyoTenKai(ByVal ClaimData() As String) As String
+        If ClaimData(5) <> "" And ClaimData(6) <> "" Then
+            Return SpaceStr(CInt(ClaimData(5)), 7, 0, False) & "×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False)
+        ElseIf ClaimData(1) <> "" And ClaimData(6) <> "" Then
+            Return "×" & SpaceStr(CInt(ClaimData(6)), 3, 0, False)
+        Else
+            Return ""
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Continues a text longer than 30 characters on further rows, moving the points × count column
+    ''' down to the last of them.
+    ''' </summary>
+    Private Sub TekiyoKisaiWrap(ByVal KisaiTxt As String, ByVal RecNo As Integer)
+        If Len(KisaiTxt) > 30 Then
+            While Len(KisaiTxt) > 30
+                KisaiTxt = Mid(KisaiTxt, 31, Len(KisaiTxt) - 30)
+                Dim lvi As New ListViewItem("")
+                With lsvTekiyo
+                    .Items.Add(lvi)
+                    lvi.SubItems.Add("")
+                    lvi.SubItems.Add("")
+                    lvi.SubItems.Add("")
+                    lvi.SubItems.Add("")
+                    lvi.SubItems.Add(Mid(KisaiTxt, 1, 30))
+                    lvi.SubItems.Add("")
+                End With
+                Call TekiyoSima() ''改ページ処理追加
+                If RezeptExtra(2) = "0" Then ''20110928 ADD
+                    Call TekiyoKigenOut()
+                End If
+                Call TekiyoHitColor(RecNo)
+                ' Hands the quantity column down to the newest row and clears it above, so the
+                ' points×count ends on the last wrapped row. For 65 characters the rows hold
+                ' 1–30, 31–60 and 61–65, and the quantity ends on the third.
+                lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).SubItems(6).Text = lsvTekiyo.Items(lsvTekiyo.Items.Count - 2).SubItems(6).Text '20130608 TO
+                lsvTekiyo.Items(lsvTekiyo.Items.Count - 2).SubItems(6).Text = "" '20130608 TO
+            End While
+
         End If
     End Sub
 

@@ -362,7 +362,7 @@ Partial Module Module_Code
             Case "1"
                 ' Category 1 splits into employee or national insurance by the billing body of the
                 ' receipt currently on display.
-                If RInfo(RezeptDispNo).RISeikyuKikan = 1 Then
+                If RInfo(RezeptDispNo - 1).RISeikyuKikan = 1 Then
                     SinryoKubun = SinryoKubun & "１社 "
                 Else
                     SinryoKubun = SinryoKubun & "１国 "
