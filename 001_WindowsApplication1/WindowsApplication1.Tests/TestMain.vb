@@ -14,6 +14,9 @@ Public Module TestMain
     Public Function Main(ByVal args() As String) As Integer
         Out = Console.Out
         Dialogs.Start()
+        'エントリーがこのテストの exe なので、My.Application.Info.Version から取る ProcVer が 0.0.0.0 になる。本体の版にする
+        '（そのままでは更新チェックが、どの E-Rezept3.exe も新しい版と見る）
+        ProcVer = GetType(Form_Main).Assembly.GetName().Version
 
         Dim runner As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
         Dim settings As New Dictionary(Of String, Object)
