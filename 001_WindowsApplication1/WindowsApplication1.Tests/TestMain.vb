@@ -20,8 +20,9 @@ Public Module TestMain
 
         Dim runner As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
         Dim settings As New Dictionary(Of String, Object)
-        '全テストをこのSTAスレッドで順に実行する（既定インスタンスのフォームはスレッド単位）
+        '全テストをこのSTAスレッド（Main）で順に実行する（既定インスタンスのフォームとタイマーはスレッド単位）
         settings("NumberOfTestWorkers") = 0
+        settings("RunOnMainThread") = True
         runner.Load(GetType(TestMain).Assembly, settings)
 
         Dim filter As ITestFilter = TestFilter.Empty

@@ -17,7 +17,7 @@ namespace ER3_Update.Tests
         {
             Out = Console.Out;
             var runner = new NUnitTestAssemblyRunner(new DefaultTestAssemblyBuilder());
-            var settings = new Dictionary<string, object> { { "NumberOfTestWorkers", 0 } };
+            var settings = new Dictionary<string, object> { { "NumberOfTestWorkers", 0 }, { "RunOnMainThread", true } };
             runner.Load(typeof(TestMain).Assembly, settings);
             ITestFilter filter = TestFilter.Empty;
             if (args.Length > 0)
