@@ -6,6 +6,7 @@
 Public Class DataPathTests
 
     Private Shared ReadOnly MasterCsvs() As String = {"b_20240401.txt", "z_20240401.txt", "s_20240401.csv", "y_20240401.csv", "t_20240401.csv", "k_20240401.csv"}
+    Private Shared ReadOnly Masters() As String = {"ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst"}
 
     <SetUp>
     Public Sub ResetDialogs()
@@ -51,6 +52,97 @@ Public Class DataPathTests
         Finally
             f.Dispose()
         End Try
+    End Sub
+
+    <Test>
+    Public Sub AFileOfAnotherKindIsNotTakenAsAMaster()
+        Dim Dir As String = TestEnv.NewDataFolder()
+        Dim f As New Form_SettingMaster
+        f.Show()
+        Try
+            Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/RIzogn0131234567050607.csv")), "OK", "OK")
+            f.btnMasterFileSelect.PerformClick()
+            Assert.That(Dialogs.Seen(1), Does.Contain("選択された以下のファイルは基本マスターファイルではありません。"))
+            Assert.That(Directory.GetFiles(Path.Combine(Dir, "Master")), [Is].Empty)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    '================================================================================
+    '   Step 2：レセプトファイルの取り込みと付加情報作成（マスターを読み込んでから）
+    '================================================================================
+    ''' <summary>マスターを読み込む（ReadMasterRezeptFlag = 0 の Form_ReadRezeptAndMaster）。</summary>
+    Private Shared Sub ReadMasters()
+        ReadMasterRezeptFlag = 0
+        Using f As New Form_ReadRezeptAndMaster
+            f.ShowDialog()
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub ClaimFilesAreImportedAndTheirAddedInformationIsWritten()
+        Dim Dir As String = TestEnv.NewDataFolder(Masters)
+        MstStatus = 0
+        ReadMasters()
+        Assert.That(MstStatus, [Is].EqualTo(1))
+
+        Dim f As New Form_SettingRezept
+        f.Show()
+        Try
+            Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), TestEnv.Data("Rezept/RECEIPTC_202406.UKE")), "Yes", "OK")
+            f.btnRezeptFileSelect.PerformClick()
+            Dim Ukes() As String = Directory.GetFiles(Path.Combine(Dir, "Rezept_Tenken"), "*.uke").Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n).ToArray()
+            Assert.That(Ukes, Has.Length.EqualTo(2))
+            Assert.That(Ukes(0), Does.Match("^202406_\d{8}_\d{4}_01_S_IKA\.uke$"))
+            Assert.That(Ukes(1), Does.Match("^202407_\d{8}_\d{4}_01_S_IKA\.uke$"))
+
+            '月ごとに付加情報作成
+            For Each Item As ListViewItem In f.lsvNengetuList.Items
+                Item.Selected = True
+                Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("×"))
+                Dialogs.Answer("OK")
+                f.btnOtherFileCreate.PerformClick()
+                Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("〇"))
+            Next
+            Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+            Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプト付加情報ファイルを作成しました。"))
+
+            Dim Uke As String = Path.Combine(Dir, "Rezept_Tenken", Ukes(1))
+            Dim Inf() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".inf"))
+            Assert.That(Inf, Has.Length.EqualTo(3))
+            Assert.That(Inf.Select(Function(l) Split(l, ",").Length), Has.All.EqualTo(50))
+            '表示No, 氏名, 入外, 請求年月, 診療年月, 公費, 実日数, 点数
+            Dim Cols = Inf.Select(Function(l) Split(l, ",")).Select(Function(c) String.Join("|", c(0), c(8), c(12), c(14), c(15), c(24), c(25), c(26))).ToArray()
+            Assert.That(Cols, [Is].EqualTo({"1|山田　太郎|1|50607|50606|21136012|2|397",
+                                             "2|佐藤　次郎|1|50607|50606|54136015･80136016|2|155",
+                                             "3|鈴木　花子|2|50607|50606||3|4525"}))
+
+            'コードはすべてマスターにあり、診療年月に有効（.con の 2 列目が 1）
+            Dim Con() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".con"))
+            Assert.That(Con, Has.Length.EqualTo(File.ReadAllLines(Uke).Length))
+            Dim Coded = Con.Where(Function(l) {"SY", "SI", "IY", "TO", "CO"}.Contains(Mid(l, 1, 2))).ToArray()
+            Assert.That(Coded, Has.Length.EqualTo(15))
+            Assert.That(Coded.Select(Function(l) Split(l, ",")(2)), Has.All.EqualTo("1"))
+            Assert.That(Con, Has.Some.StartsWith("SY,1000002,1,急性上気道炎の疑い,"))
+            Assert.That(Con, Has.Some.StartsWith("SI,190600001,1,サンプル病棟１,"))
+            Assert.That(Con, Has.Some.StartsWith("CO,820000001,1,サンプル定型コメント,"))
+            Assert.That(File.ReadAllLines(Path.ChangeExtension(Uke, ".sta")), [Is].EqualTo({"1,,,,,,", "2,,,,,,", "3,,,,,,"}))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ReadingMastersStopsWhenOneIsMissing()
+        TestEnv.NewDataFolder(Masters.Where(Function(m) m <> "ER3MST_K.mst").ToArray())
+        MstStatus = 1
+        Dim Progress As Action(Of Form) = Sub(p As Form)
+                                          End Sub
+        Dialogs.Answer(Progress, "OK")
+        ReadMasters()
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"マスター読込中...|", "マスターファイル読み込み|作成されていないマスターファイルがあります。" & vbCrLf & "読み込みを中止します。"}))
+        Assert.That(MstStatus, [Is].EqualTo(1))
     End Sub
 
 End Class

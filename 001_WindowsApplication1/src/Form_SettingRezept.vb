@@ -78,7 +78,7 @@ Partial Public Class Form_SettingRezept
             If File.Exists(FName) Then
                 ' The stored name starts with the six-digit billing month, so "yyyyMM" becomes
                 ' "yyyy/MM" here; the file list turns it back by removing the slash.
-                NG = Mid(FName, InStrRev(FName, "\") + 1, 6)
+                NG = Mid(Path.GetFileName(FName), 1, 6)
                 NG = Mid(NG, 1, 4) & "/" & Mid(NG, 5, 2)
 
                 ' Each month is listed once, in the order it is first met.
