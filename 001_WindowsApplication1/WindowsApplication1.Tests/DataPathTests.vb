@@ -49,6 +49,13 @@ Public Class DataPathTests
             Next
             Assert.That(File.ReadAllLines(Path.Combine(Dir, "ER3MST_C.mst")), Has.Some.StartsWith("202404,999999,820000001,,サンプル定型コメント,"))
             Assert.That(File.ReadAllLines(Path.Combine(Dir, "ER3MST_K.mst")), Has.Some.StartsWith("202404,999999,190600001,,サンプル病棟１,"))
+
+            '押し直すと結合ファイルを消してから作り直す
+            Dim Before As String = File.ReadAllText(Path.Combine(Dir, "ER3MST_S.mst"))
+            Dialogs.Answer("OK")
+            f.btnMasterCombine.PerformClick()
+            Assert.That(Dialogs.Seen.Last(), Does.Contain("結合マスターファイルの作成を完了しました。"))
+            Assert.That(File.ReadAllText(Path.Combine(Dir, "ER3MST_S.mst")), [Is].EqualTo(Before))
         Finally
             f.Dispose()
         End Try
@@ -143,6 +150,138 @@ Public Class DataPathTests
         ReadMasters()
         Assert.That(Dialogs.Seen, [Is].EqualTo({"マスター読込中...|", "マスターファイル読み込み|作成されていないマスターファイルがあります。" & vbCrLf & "読み込みを中止します。"}))
         Assert.That(MstStatus, [Is].EqualTo(1))
+    End Sub
+
+    '================================================================================
+    '   Step 3：ファイル＞レセプトファイルを開く、次・前のレセプト
+    '================================================================================
+    ''' <summary>Form_OpenRezept で請求年月と縦覧の月数を選んで［OK］を押す返事。</summary>
+    Private Shared Function OpenMonth(ByVal Nengetu As String, ByVal BackMonth As Integer, ByVal Satei As Boolean) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim o As Form_OpenRezept = DirectCast(f, Form_OpenRezept)
+                   o.cmbNengetu.SelectedItem = Nengetu
+                   o.cmbBackMonth.SelectedIndex = BackMonth
+                   o.chkSateiRead.Checked = Satei
+                   o.btnOK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>摘要欄の全セルの文字（行は改行、列は | で区切る）。</summary>
+    Private Shared Function ListText(ByVal l As ListView) As String
+        Return String.Join(vbLf, l.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
+    End Function
+
+    Private Shared Sub ScratchInitDays(ByVal Main As Form_Main)
+        Dim G As New List(Of Label), N As New List(Of Label)
+        For i = 1 To 31
+            G.Add(CType(Main.Controls.Find("lblGDay" & i, True)(0), Label))
+            N.Add(CType(Main.Controls.Find("lblNDay" & i, True)(0), Label))
+        Next
+        GetType(Form_Main).GetField("GDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, G)
+        GetType(Form_Main).GetField("NDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, N)
+    End Sub
+
+    <Test>
+    Public Sub TheOpenedMonthShowsItsFirstClaimAndNextAndBackMove()
+        TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
+        ReadMasters()
+        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
+        Main.Show()
+        ScratchInitDays(Main)
+        Dialogs.Answer(OpenMonth("2024/07", 1, False))
+        Main.mnuFileRezeptOpen.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+
+        '2024/07 請求の 3 件に 1ヶ月前（2024/06 請求）の 2 件が縦覧として続く
+        Assert.That(RezeptMax, [Is].EqualTo(3))
+        Assert.That(RezeptMax_All, [Is].EqualTo(5))
+        Assert.That(RInfo.Take(5).Select(Function(r) r.RSName & r.RISinryoDate), [Is].EqualTo({"山田　太郎50606", "佐藤　次郎50606", "鈴木　花子50606", "山田　太郎50605", "佐藤　次郎50605"}))
+        Assert.That(Main.txtDispRezeptNow.Text, [Is].EqualTo("1"))
+        Assert.That(Main.txtDispRezeptMax.Text, [Is].EqualTo("3"))
+        '１件目：公費、傷病名、コメント、特定器材
+        Assert.That(Main.lblKouhi1No.Text, [Is].EqualTo("２１１３６０１２"))
+        Assert.That(ListText(Main.lsvSyobyo), Does.Contain("高血圧症（主）").And.Contain("急性上気道炎の疑い"))
+        Assert.That(ListText(Main.lsvTekiyo), Does.Contain("サンプル定型コメント").And.Contain("朝夕食後").And.Contain("サンプル材料"))
+
+        Main.btnDispRezeptNext.PerformClick()
+        Assert.That(RezeptDispNo, [Is].EqualTo(2))
+        Assert.That(Main.txtDispRezeptNow.Text, [Is].EqualTo("2"))
+        Assert.That(Main.lblKouhi2No.Text, [Is].EqualTo("８０１３６０１６"))
+        Main.btnDispRezeptNext.PerformClick()
+        Main.btnDispRezeptNext.PerformClick()
+        Assert.That(RezeptDispNo, [Is].EqualTo(3), "請求分の最後で止まる")
+        Assert.That(ListText(Main.lsvTekiyo), Does.Contain("テスト材料"))
+        Main.btnDispRezeptBack.PerformClick()
+        Assert.That(RezeptDispNo, [Is].EqualTo(2))
+        Assert.That(Main.txtDispRezeptNow.Text, [Is].EqualTo("2"))
+    End Sub
+
+    <Test>
+    Public Sub OpeningWithNoClaimFileTellsToAskTheAdministrator()
+        TestEnv.NewDataFolder()
+        AdminName = "管理者"
+        '最初の返事は Load 中（メッセージの下）の Form_OpenRezept へ：表示されたら［キャンセル］
+        Dim CancelWhenShown As Action(Of Form) = Sub(f As Form)
+                                                     AddHandler f.Shown, Sub() DirectCast(f, Form_OpenRezept).btnCancel.PerformClick()
+                                                 End Sub
+        Dialogs.Answer(CancelWhenShown, "OK")
+        RezeptMax = 0
+        My.MyProject.Forms.Form_Main.mnuFileRezeptOpen.PerformClick()
+        Assert.That(Dialogs.Seen(1), [Is].EqualTo("ファイルを開く|レセプトファイルが正しく設定されていない可能性があります。" & vbCrLf & "管理者（管理者さん）へお問い合わせください。"))
+        Assert.That(Dialogs.Seen, Has.Count.EqualTo(2))
+        Assert.That(RezeptMax, [Is].EqualTo(0))
+    End Sub
+
+    '================================================================================
+    '   Step 4：設定＞審査機関の査定ファイルを取り込む、査定を読んで開く
+    '================================================================================
+    Private Const SateiFile As String = "RIzogn0131234567050607.csv"
+
+    <Test>
+    Public Sub AnImportedAssessmentIsAttachedToItsClaimWhenTheMonthIsOpened()
+        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
+        ReadMasters()
+        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
+        Main.Show()
+        ScratchInitDays(Main)
+        Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/" & SateiFile)), "OK")
+        Main.mnuSettingImportSatei.PerformClick()
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("査定ファイル取り込み|査定ファイルを 1件取り込みました。"))
+        Assert.That(File.ReadAllText(Path.Combine(Dir, "Rezept_Satei", SateiFile)), [Is].EqualTo(File.ReadAllText(TestEnv.Data("Satei/" & SateiFile))))
+
+        Dialogs.Answer(OpenMonth("2024/07", 0, True))
+        Main.mnuFileRezeptOpen.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        '１件目（山田　太郎、外来、再診料 -75）に付く
+        Assert.That(SatInfo.Length, [Is].EqualTo(1))
+        Assert.That(SatInfo(0).SatDispNo, [Is].EqualTo(1))
+        Assert.That(RInfo.Take(3).Select(Function(r) r.RSSateiInfoNo), [Is].EqualTo({"0", "", ""}))
+        Assert.That(SatInfo(0).SatZogenTen, [Is].EqualTo("-75･0･0･0･0"))
+        Assert.That(SatInfo(0).SatSikibetuZogenTen, Does.StartWith("-75･"))
+        Assert.That(SatInfo(0).SatKamei, [Is].EqualTo("内科"))
+
+        '査定情報の画面
+        Main.btnSateiInfo.PerformClick()
+        Dim w As Form_Win_Satei = Application.OpenForms.OfType(Of Form_Win_Satei)().Single()
+        Try
+            Assert.That(w.Text, Does.Contain("患者氏名：山田　太郎").And.Contain("査定点数：-75点"))
+            Assert.That(w.cmbSikibetu.Items.Cast(Of String)(), [Is].EqualTo({"指定しない", "初・再診"}))
+            Assert.That(ListText(w.lsvSatei), [Is].EqualTo("001|12|A|-75|再診料　７５×１|０"))
+        Finally
+            w.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub AnAssessmentFileWhoseNameWasChangedIsRefused()
+        Dim Dir As String = TestEnv.NewDataFolder()
+        Dim Renamed As String = Path.Combine(Dir, "RIzogn0131234567050607 (1).csv")
+        File.Copy(TestEnv.Data("Satei/" & SateiFile), Renamed)
+        Dialogs.Answer(TestEnv.PickFiles(Renamed), "OK", "OK")
+        My.MyProject.Forms.Form_Main.mnuSettingImportSatei.PerformClick()
+        Assert.That(Dialogs.Seen(1), Does.StartWith("査定ファイル取り込み|以下の査定ファイルが正しくないか、ファイル名が変更された可能性があります。"))
+        Assert.That(Dialogs.Seen(2), [Is].EqualTo("査定ファイル取り込み|査定ファイルを取り込みできませんでした。"))
+        Assert.That(Directory.GetFiles(Path.Combine(Dir, "Rezept_Satei")), [Is].Empty)
     End Sub
 
 End Class

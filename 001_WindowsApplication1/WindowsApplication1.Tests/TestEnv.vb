@@ -4,6 +4,8 @@
 ''' </summary>
 Public Module TestEnv
 
+    Private LastDir As String = ""
+
     ''' <summary>出力フォルダの TestData（テストデータの元）。</summary>
     Public ReadOnly Property TestData As String
         Get
@@ -17,6 +19,8 @@ Public Module TestEnv
     ''' 例：NewDataFolder("PC.ini", "User.ini", "ER3MST_B.mst")。戻り値はフォルダ（末尾 \ なし）。
     ''' </summary>
     Public Function NewDataFolder(ByVal ParamArray Pieces() As String) As String
+        '前に作ったフォルダは消す
+        If LastDir <> "" AndAlso Directory.Exists(LastDir) Then Directory.Delete(LastDir, True)
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "er3test_" & Guid.NewGuid().ToString("N").Substring(0, 12))
         For Each SubDir In {"Master", "Rezept_Tenken", "Rezept_Seikyu", "Rezept_Satei", "User"}
             Directory.CreateDirectory(Path.Combine(Dir, SubDir))
@@ -28,6 +32,7 @@ Public Module TestEnv
         Module_Setting.MainFolder = Module_Setting.ProcFolder
         Module_Setting.NetworkFolder = Module_Setting.ProcFolder
         Module_Setting.MultiUser = "0"
+        LastDir = Dir
         Return Dir
     End Function
 

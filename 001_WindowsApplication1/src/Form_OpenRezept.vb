@@ -388,7 +388,7 @@ Public Class Form_OpenRezept
                         For i = 0 To UBound(ZeroSt)
                             ' The file name must start with tmpStr followed by an underscore and
                             ' contain the branch as _NN_. Slot k-1 holds branch k.
-                            If InStr(ZeroSt(i), "\" & tmpStr & "_") >= 1 And _
+                            If InStr(IO.Path.GetFileName(ZeroSt(i)), tmpStr & "_") = 1 And _
                                            InStr(ZeroSt(i), "_" & ZeroStr(k, 2, 0) & "_") >= 1 Then
                                 strArray2(k - 1) = ZeroSt(i)
                             End If

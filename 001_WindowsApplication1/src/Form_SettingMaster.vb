@@ -1076,8 +1076,7 @@ Public Class Form_SettingMaster
         If My.Computer.FileSystem.FileExists(RecvCopyFile) Then
             ' The combined file is always removed first. This sends the oldest month through the
             ' plain-copy branch at 1794, and the merge never builds on an earlier run's result.
-            ' The file goes to the recycle bin rather than being deleted outright.
-            My.Computer.FileSystem.DeleteFile(RecvCopyFile, UIOption.OnlyErrorDialogs, RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(RecvCopyFile)
         End If
 
         Dim encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(0)
