@@ -31,15 +31,11 @@ Public Module Dialogs
         Next
     End Sub
 
-    ''' <summary>返事と記録を消す（各テストの初めに）。タイマーはテストのスレッドで動かし直す
-    ''' （NUnit は Main と別のスレッドでテストを走らせ、Mono のタイマーは Start したスレッドでしか動かない）。</summary>
+    ''' <summary>返事と記録を消す（各テストの初めに）。</summary>
     Public Sub Reset()
         Replies.Clear()
         Seen.Clear()
         Handled.Clear()
-        If Watch IsNot Nothing Then Watch.Stop()
-        Watch = Nothing
-        Start()
     End Sub
 
     Public Function Pending() As Integer
