@@ -104,16 +104,23 @@ Public Class DataPathTests
             Assert.That(Ukes(0), Does.Match("^202406_\d{8}_\d{4}_01_S_IKA\.uke$"))
             Assert.That(Ukes(1), Does.Match("^202407_\d{8}_\d{4}_01_S_IKA\.uke$"))
 
-            '月ごとに付加情報作成
+            Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+
+            '月ごとに付加情報作成。作成後に出る読込ウィンドウは自分で閉じるが、その前にタイマーが見れば返事を一つ取る
+            Dim ProgressOrOK As Action(Of Form) = Sub(d As Form)
+                                                      If TypeOf d Is Form_ReadRezeptAndMaster Then Exit Sub
+                                                      d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                  End Sub
             For Each Item As ListViewItem In f.lsvNengetuList.Items
                 Item.Selected = True
                 Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("×"))
-                Dialogs.Answer("OK")
+                Dialogs.Reset()
+                Dialogs.Answer(ProgressOrOK, "OK")
                 f.btnOtherFileCreate.PerformClick()
                 Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("〇"))
+                Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+                Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプト付加情報ファイルを作成しました。"))
             Next
-            Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
-            Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプト付加情報ファイルを作成しました。"))
 
             Dim Uke As String = Path.Combine(Dir, "Rezept_Tenken", Ukes(1))
             Dim Inf() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".inf"))
