@@ -13,6 +13,11 @@ Public Class DataPathTests
         Dialogs.Reset()
     End Sub
 
+    <TearDown>
+    Public Sub CloseMain()
+        AppStart.Finish()
+    End Sub
+
     '================================================================================
     '   Step 1・2：基本マスターの取り込みと結合マスターファイルの作成
     '================================================================================
@@ -178,23 +183,10 @@ Public Class DataPathTests
         Return String.Join(vbLf, l.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
     End Function
 
-    Private Shared Sub ScratchInitDays(ByVal Main As Form_Main)
-        Dim G As New List(Of Label), N As New List(Of Label)
-        For i = 1 To 31
-            G.Add(CType(Main.Controls.Find("lblGDay" & i, True)(0), Label))
-            N.Add(CType(Main.Controls.Find("lblNDay" & i, True)(0), Label))
-        Next
-        GetType(Form_Main).GetField("GDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, G)
-        GetType(Form_Main).GetField("NDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, N)
-    End Sub
-
     <Test>
     Public Sub TheOpenedMonthShowsItsFirstClaimAndNextAndBackMove()
-        TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
-        ReadMasters()
-        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
-        Main.Show()
-        ScratchInitDays(Main)
+        TestEnv.NewDataFolder(Masters.Concat({"PC.ini", "User.ini", "Rezept_Tenken"}).ToArray())
+        Dim Main As Form_Main = AppStart.Start("0001", "admin")
         Dialogs.Answer(OpenMonth("2024/07", 1, False))
         Main.mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
@@ -246,11 +238,8 @@ Public Class DataPathTests
 
     <Test>
     Public Sub AnImportedAssessmentIsAttachedToItsClaimWhenTheMonthIsOpened()
-        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
-        ReadMasters()
-        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
-        Main.Show()
-        ScratchInitDays(Main)
+        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"PC.ini", "User.ini", "Rezept_Tenken"}).ToArray())
+        Dim Main As Form_Main = AppStart.Start("0001", "admin")
         Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/" & SateiFile)), "OK")
         Main.mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("査定ファイル取り込み|査定ファイルを 1件取り込みました。"))

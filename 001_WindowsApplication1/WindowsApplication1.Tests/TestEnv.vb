@@ -15,14 +15,14 @@ Public Module TestEnv
 
     ''' <summary>
     ''' 新しいデータフォルダを作り、設定＞フォルダー設定が作るサブフォルダ（Master, Rezept_Tenken, Rezept_Seikyu,
-    ''' Rezept_Satei, User）を用意して、Pieces（TestData 内の相対パス。ファイルまたはフォルダ）を同じ相対パスへコピーする。
+    ''' Rezept_Satei, user）を用意して、Pieces（TestData 内の相対パス。ファイルまたはフォルダ）を同じ相対パスへコピーする。
     ''' 例：NewDataFolder("PC.ini", "User.ini", "ER3MST_B.mst")。戻り値はフォルダ（末尾 \ なし）。
     ''' </summary>
     Public Function NewDataFolder(ByVal ParamArray Pieces() As String) As String
         '前に作ったフォルダは消す
         If LastDir <> "" AndAlso Directory.Exists(LastDir) Then Directory.Delete(LastDir, True)
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "er3test_" & Guid.NewGuid().ToString("N").Substring(0, 12))
-        For Each SubDir In {"Master", "Rezept_Tenken", "Rezept_Seikyu", "Rezept_Satei", "User"}
+        For Each SubDir In {"Master", "Rezept_Tenken", "Rezept_Seikyu", "Rezept_Satei", "user"}
             Directory.CreateDirectory(Path.Combine(Dir, SubDir))
         Next
         For Each Piece In Pieces

@@ -67,6 +67,9 @@ Partial Public Class Form_Main
         Dim ReadMasterRezept As New Form_ReadRezeptAndMaster
         ReadMasterRezept.ShowDialog()
 
+        '１０．共有ファイルの更新チェック開始
+        Call UpdateCheck_Start()
+
     End Sub
 
     '================================================================================================================================
