@@ -202,33 +202,6 @@ Partial Public Class Form_Main
         Call TekiyoCOAdd("", CommentCode, CommentName, C(2), RecNo, SyukeiCode, SyukeiCodeNo, 0)
 
     End Sub
-
-    '================================================================================================================================
-    '   左側ボタンの色
-    '================================================================================================================================
-    Private Sub ToolLeftButtonColorChange(ByVal Target As String)
-
-        If Target = "All" Or Target = "RezeptReference" Then ToolLeftButtonColorSet(btnRezeptReference, pnlRezeptReference, lsvRezeptReference.Items.Count)
-        If Target = "All" Or Target = "FilterList" Then ToolLeftButtonColorSet(btnFilterList, pnlFilterList, 0)
-        If Target = "All" Or Target = "CommentInput" Then ToolLeftButtonColorSet(btnCommentInput, pnlCommentInput, Len(txtComment.Text))
-        If Target = "All" Or Target = "SearchHistory" Then ToolLeftButtonColorSet(btnSearchHistory, pnlSearchHistory, lsvSearchHistory.Items.Count)
-        If Target = "All" Or Target = "SateiHenreiInfo" Then ToolLeftButtonColorSet(btnSateiHenreiInfo, pnlSateiHenreiInfo, lsvSateiHenreiList.Items.Count)
-        If Target = "All" Or Target = "KarteNoList" Then ToolLeftButtonColorSet(btnKarteNoList, pnlKarteNoList, lsvKarteNoList.Items.Count)
-        If Target = "All" Or Target = "SearchList" Then ToolLeftButtonColorSet(btnSearchList, pnlSearchList, lsvSearchList.Items.Count)
-        If Target = "All" Or Target = "Schedule" Then ToolLeftButtonColorSet(btnSchedule, pnlSchedule, lsvScheduleList.Items.Count)
-        If Target = "All" Or Target = "Message" Then ToolLeftButtonColorSet(btnMessage, pnlMessage, lsvMessage.Items.Count)
-
-    End Sub
-
-    Private Sub ToolLeftButtonColorSet(ByVal Btn As Button, ByVal Pnl As Panel, ByVal ListCount As Integer)
-        If Pnl.Visible = True Then
-            Btn.BackColor = ToolBarButtonSelectColor
-        ElseIf ListCount > 0 Then
-            Btn.BackColor = ToolBarButtonNotifyColor
-        Else
-            Btn.BackColor = ToolBarButtonDefaultColor
-        End If
-    End Sub
 #End Region
 
 End Class
