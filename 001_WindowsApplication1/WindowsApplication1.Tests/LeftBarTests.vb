@@ -45,6 +45,17 @@ Public Class LeftBarTests
 
         f.btnKarteNoList.PerformClick()
         Assert.That(f.btnKarteNoList.BackColor, [Is].EqualTo(ToolBarButtonNotifyColor), "hidden list with entries")
+
+        '参照リストの１行は表示中のレセプト自身：ほかのレセプトがあるときだけ知らせる
+        f.lsvRezeptReference.Items.Clear()
+        f.lsvRezeptReference.Items.Add("06/06")
+        f.btnRezeptReference.PerformClick()
+        Assert.That(f.btnRezeptReference.BackColor, [Is].EqualTo(ToolBarButtonDefaultColor), "only the claim shown")
+        f.lsvRezeptReference.Items.Add("06/05")
+        f.btnRezeptReference.PerformClick()
+        f.btnRezeptReference.PerformClick()
+        Assert.That(f.btnRezeptReference.BackColor, [Is].EqualTo(ToolBarButtonNotifyColor), "another claim of the patient")
+        f.lsvRezeptReference.Items.Clear()
         f.btnSearchList.PerformClick()
         Assert.That(f.btnSearchList.BackColor, [Is].EqualTo(ToolBarButtonDefaultColor), "hidden empty list")
 
@@ -91,6 +102,51 @@ Public Class LeftBarTests
         f.mnuViewInfoAreaMax.PerformClick()
         Assert.That(f.pnlMain.Visible, [Is].True)
         Assert.That(f.mnuViewInfoAreaMax.Checked, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub RezeptNoTypeSwitchesTheCountBetweenThisBillingAndAllLoadedClaims()
+        Dialogs.Reset()
+        TestEnv.NewDataFolder("ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst", "Rezept_Tenken")
+        ReadMasterRezeptFlag = 0
+        Using r As New Form_ReadRezeptAndMaster
+            r.ShowDialog()
+        End Using
+        Dim f As Form_Main = Main()
+        'レセ計の日付ラベル（起動時の Load が作るもの）
+        For Each Name In {"GDay", "NDay"}
+            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Field.GetValue(f) Is Nothing Then
+                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
+            End If
+        Next
+        '2024/07 請求（3 件）を、縦覧点検用に 1ヶ月前（2024/06 請求、2 件）も読んで開く
+        Dialogs.Answer(CType(Sub(o As Form)
+                                 Dim Open As Form_OpenRezept = DirectCast(o, Form_OpenRezept)
+                                 Open.cmbNengetu.SelectedItem = "2024/07"
+                                 Open.cmbBackMonth.SelectedIndex = 1
+                                 Open.chkSateiRead.Checked = False
+                                 Open.btnOK.PerformClick()
+                             End Sub, Action(Of Form)))
+        f.mnuFileRezeptOpen.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(f.btnRezeptNoType.Text, [Is].EqualTo("点検ﾚｾﾌﾟﾄ"))
+        Assert.That(f.txtDispRezeptMax.Text, [Is].EqualTo("3"))
+
+        f.btnRezeptNoType.PerformClick()
+        Assert.That(f.btnRezeptNoType.Text, [Is].EqualTo("全ﾚｾﾌﾟﾄ"))
+        Assert.That(f.txtDispRezeptMax.Text, [Is].EqualTo("5"))
+        '次のレセプトへは縦覧の分まで進む
+        For i = 1 To 5
+            f.btnDispRezeptNext.PerformClick()
+        Next
+        Assert.That(RezeptDispNo, [Is].EqualTo(5))
+
+        f.btnRezeptNoType.PerformClick()
+        Assert.That(f.btnRezeptNoType.Text, [Is].EqualTo("点検ﾚｾﾌﾟﾄ"))
+        Assert.That(f.txtDispRezeptMax.Text, [Is].EqualTo("3"))
+        f.btnDispRezeptBack.PerformClick()
+        Assert.That(RezeptDispNo, [Is].EqualTo(3), "back from a back-month claim lands on the last claim of this billing")
     End Sub
 
     <Test>
