@@ -31,6 +31,10 @@ Public Module TestMain
         End If
         Dim result As ITestResult = runner.Run(New Listener, filter)
 
+        '開いたままのフォームを閉じる（残すと終了時に Mono のファイナライザーが落ちる）
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
         Out.WriteLine(result.PassCount & " passed, " & result.FailCount & " failed, " & result.SkipCount & " skipped")
         If result.FailCount > 0 Or result.PassCount = 0 Then Return 1
         Return 0
