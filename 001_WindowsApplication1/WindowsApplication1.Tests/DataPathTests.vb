@@ -178,23 +178,26 @@ Public Class DataPathTests
         Return String.Join(vbLf, l.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
     End Function
 
-    Private Shared Sub ScratchInitDays(ByVal Main As Form_Main)
-        Dim G As New List(Of Label), N As New List(Of Label)
-        For i = 1 To 31
-            G.Add(CType(Main.Controls.Find("lblGDay" & i, True)(0), Label))
-            N.Add(CType(Main.Controls.Find("lblNDay" & i, True)(0), Label))
+    ''' <summary>
+    ''' メイン画面（既定インスタンス）。表示はしない（開始処理の Load は通さない）。レセ計の日付ラベルの一覧は
+    ''' Load が作るものなので、まだなければ同じように作る。
+    ''' </summary>
+    Private Shared Function MainForm() As Form_Main
+        Dim f As Form_Main = My.MyProject.Forms.Form_Main
+        For Each Name In {"GDay", "NDay"}
+            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Field.GetValue(f) Is Nothing Then
+                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
+            End If
         Next
-        GetType(Form_Main).GetField("GDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, G)
-        GetType(Form_Main).GetField("NDay", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main, N)
-    End Sub
+        Return f
+    End Function
 
     <Test>
     Public Sub TheOpenedMonthShowsItsFirstClaimAndNextAndBackMove()
         TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
         ReadMasters()
-        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
-        Main.Show()
-        ScratchInitDays(Main)
+        Dim Main As Form_Main = MainForm()
         Dialogs.Answer(OpenMonth("2024/07", 1, False))
         Main.mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
@@ -233,7 +236,7 @@ Public Class DataPathTests
                                                  End Sub
         Dialogs.Answer(CancelWhenShown, "OK")
         RezeptMax = 0
-        My.MyProject.Forms.Form_Main.mnuFileRezeptOpen.PerformClick()
+        MainForm().mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen(1), [Is].EqualTo("ファイルを開く|レセプトファイルが正しく設定されていない可能性があります。" & vbCrLf & "管理者（管理者さん）へお問い合わせください。"))
         Assert.That(Dialogs.Seen, Has.Count.EqualTo(2))
         Assert.That(RezeptMax, [Is].EqualTo(0))
@@ -248,9 +251,7 @@ Public Class DataPathTests
     Public Sub AnImportedAssessmentIsAttachedToItsClaimWhenTheMonthIsOpened()
         Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
         ReadMasters()
-        Dim Main As Form_Main = My.MyProject.Forms.Form_Main
-        Main.Show()
-        ScratchInitDays(Main)
+        Dim Main As Form_Main = MainForm()
         Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/" & SateiFile)), "OK")
         Main.mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("査定ファイル取り込み|査定ファイルを 1件取り込みました。"))
@@ -285,7 +286,7 @@ Public Class DataPathTests
         Dim Renamed As String = Path.Combine(Dir, "RIzogn0131234567050607 (1).csv")
         File.Copy(TestEnv.Data("Satei/" & SateiFile), Renamed)
         Dialogs.Answer(TestEnv.PickFiles(Renamed), "OK", "OK")
-        My.MyProject.Forms.Form_Main.mnuSettingImportSatei.PerformClick()
+        MainForm().mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen(1), Does.StartWith("査定ファイル取り込み|以下の査定ファイルが正しくないか、ファイル名が変更された可能性があります。"))
         Assert.That(Dialogs.Seen(2), [Is].EqualTo("査定ファイル取り込み|査定ファイルを取り込みできませんでした。"))
         Assert.That(Directory.GetFiles(Path.Combine(Dir, "Rezept_Satei")), [Is].Empty)
