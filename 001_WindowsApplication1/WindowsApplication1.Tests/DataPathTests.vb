@@ -148,6 +148,27 @@ Public Class DataPathTests
     End Sub
 
     <Test>
+    Public Sub TwoFilesOfOneMonthImportedTogetherGetTheirOwnNumbers()
+        Dim Dir As String = TestEnv.NewDataFolder()
+        Dim Second As String = Path.Combine(Dir, "RECEIPTC2.UKE")
+        File.Copy(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), Second)
+        Dim f As New Form_SettingRezept
+        f.Show()
+        Try
+            For Each Mode In {f.rdiTenken, f.rdiSeikyu}
+                Mode.Checked = True
+                Dialogs.Reset()
+                Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), Second), "Yes", "OK")
+                f.btnRezeptFileSelect.PerformClick()
+                Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプトファイルの取り込み処理が完了しました。"), Mode.Text)
+                Assert.That(f.lsvRezeptList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text).OrderBy(Function(n) n), [Is].EqualTo({"01", "02"}), Mode.Text)
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub ReadingMastersStopsWhenOneIsMissing()
         TestEnv.NewDataFolder(Masters.Where(Function(m) m <> "ER3MST_K.mst").ToArray())
         MstStatus = 1

@@ -468,7 +468,7 @@ Partial Public Class Form_SettingRezept
                         If rdiTenken.Checked Then
                             For Each SFile1 In SFiles
                                 If File.Exists(SFile1) Then
-                                    If S1 & "_" & ImportTime = Mid(SFile1, InStrRev(SFile1, "\") + 1, 20) Then
+                                    If S1 & "_" & ImportTime = Mid(Path.GetFileName(SFile1), 1, 20) Then
                                         ' Len - 11 points at the two-digit sequence, since the
                                         ' name ends with "NN_S_IKA.uke".
                                         ChekNum = CInt(Mid(SFile1, Len(SFile1) - 11, 2))
@@ -481,7 +481,7 @@ Partial Public Class Form_SettingRezept
                         Else
                             For Each SFile1 In SFiles
                                 If File.Exists(SFile1) Then
-                                    If S1 = Mid(SFile1, InStrRev(SFile1, "\") + 1, 6) Then
+                                    If S1 = Mid(Path.GetFileName(SFile1), 1, 6) Then
                                         ChekNum = CInt(Mid(SFile1, Len(SFile1) - 11, 2))
                                         If FNum <= ChekNum Then
                                             FNum = ChekNum + 1
