@@ -13,11 +13,6 @@ Public Class DataPathTests
         Dialogs.Reset()
     End Sub
 
-    <TearDown>
-    Public Sub CloseMain()
-        AppStart.Finish()
-    End Sub
-
     '================================================================================
     '   Step 1・2：基本マスターの取り込みと結合マスターファイルの作成
     '================================================================================
@@ -153,6 +148,27 @@ Public Class DataPathTests
     End Sub
 
     <Test>
+    Public Sub TwoFilesOfOneMonthImportedTogetherGetTheirOwnNumbers()
+        Dim Dir As String = TestEnv.NewDataFolder()
+        Dim Second As String = Path.Combine(Dir, "RECEIPTC2.UKE")
+        File.Copy(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), Second)
+        Dim f As New Form_SettingRezept
+        f.Show()
+        Try
+            For Each Mode In {f.rdiTenken, f.rdiSeikyu}
+                Mode.Checked = True
+                Dialogs.Reset()
+                Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), Second), "Yes", "OK")
+                f.btnRezeptFileSelect.PerformClick()
+                Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプトファイルの取り込み処理が完了しました。"), Mode.Text)
+                Assert.That(f.lsvRezeptList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text).OrderBy(Function(n) n), [Is].EqualTo({"01", "02"}), Mode.Text)
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub ReadingMastersStopsWhenOneIsMissing()
         TestEnv.NewDataFolder(Masters.Where(Function(m) m <> "ER3MST_K.mst").ToArray())
         MstStatus = 1
@@ -183,10 +199,26 @@ Public Class DataPathTests
         Return String.Join(vbLf, l.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
     End Function
 
+    ''' <summary>
+    ''' メイン画面（既定インスタンス）。表示はしない（開始処理の Load は通さない）。レセ計の日付ラベルの一覧は
+    ''' Load が作るものなので、まだなければ同じように作る。
+    ''' </summary>
+    Private Shared Function MainForm() As Form_Main
+        Dim f As Form_Main = My.MyProject.Forms.Form_Main
+        For Each Name In {"GDay", "NDay"}
+            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Field.GetValue(f) Is Nothing Then
+                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
+            End If
+        Next
+        Return f
+    End Function
+
     <Test>
     Public Sub TheOpenedMonthShowsItsFirstClaimAndNextAndBackMove()
-        TestEnv.NewDataFolder(Masters.Concat({"PC.ini", "User.ini", "Rezept_Tenken"}).ToArray())
-        Dim Main As Form_Main = AppStart.Start("0001", "admin")
+        TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
+        ReadMasters()
+        Dim Main As Form_Main = MainForm()
         Dialogs.Answer(OpenMonth("2024/07", 1, False))
         Main.mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
@@ -225,7 +257,7 @@ Public Class DataPathTests
                                                  End Sub
         Dialogs.Answer(CancelWhenShown, "OK")
         RezeptMax = 0
-        My.MyProject.Forms.Form_Main.mnuFileRezeptOpen.PerformClick()
+        MainForm().mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen(1), [Is].EqualTo("ファイルを開く|レセプトファイルが正しく設定されていない可能性があります。" & vbCrLf & "管理者（管理者さん）へお問い合わせください。"))
         Assert.That(Dialogs.Seen, Has.Count.EqualTo(2))
         Assert.That(RezeptMax, [Is].EqualTo(0))
@@ -238,8 +270,9 @@ Public Class DataPathTests
 
     <Test>
     Public Sub AnImportedAssessmentIsAttachedToItsClaimWhenTheMonthIsOpened()
-        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"PC.ini", "User.ini", "Rezept_Tenken"}).ToArray())
-        Dim Main As Form_Main = AppStart.Start("0001", "admin")
+        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
+        ReadMasters()
+        Dim Main As Form_Main = MainForm()
         Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/" & SateiFile)), "OK")
         Main.mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("査定ファイル取り込み|査定ファイルを 1件取り込みました。"))
@@ -274,7 +307,7 @@ Public Class DataPathTests
         Dim Renamed As String = Path.Combine(Dir, "RIzogn0131234567050607 (1).csv")
         File.Copy(TestEnv.Data("Satei/" & SateiFile), Renamed)
         Dialogs.Answer(TestEnv.PickFiles(Renamed), "OK", "OK")
-        My.MyProject.Forms.Form_Main.mnuSettingImportSatei.PerformClick()
+        MainForm().mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen(1), Does.StartWith("査定ファイル取り込み|以下の査定ファイルが正しくないか、ファイル名が変更された可能性があります。"))
         Assert.That(Dialogs.Seen(2), [Is].EqualTo("査定ファイル取り込み|査定ファイルを取り込みできませんでした。"))
         Assert.That(Directory.GetFiles(Path.Combine(Dir, "Rezept_Satei")), [Is].Empty)

@@ -57,7 +57,6 @@ Partial Public Class Form_Main
 
         '８．スケジュールリスト、本日のスケジュール＆タスク通知
         Call ScheduleListMake()
-        Call ToolLeftButtonColorChange("All")
         ScheduleDispFlag = 0
         Dim NotifySchedule As New Form_NotifySchedule
         NotifySchedule.ShowDialog()
