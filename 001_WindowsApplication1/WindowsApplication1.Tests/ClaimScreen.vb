@@ -1,5 +1,5 @@
 ''' <summary>
-''' レセプトを開いてメイン画面に出すまでのテスト用の手順（マスター読込、ファイル＞レセプトファイルを開く）。
+''' プログラムを開始してレセプトをメイン画面に出すまでのテスト用の手順（開始・ログイン、ファイル＞レセプトファイルを開く）。
 ''' </summary>
 Public Module ClaimScreen
 
@@ -31,33 +31,30 @@ Public Module ClaimScreen
     End Function
 
     ''' <summary>
-    ''' メイン画面（既定インスタンス）。表示はしない（開始処理の Load は通さない）。レセ計の日付ラベルの一覧は
-    ''' Load が作るものなので、まだなければ同じように作る。
+    ''' 新しいデータフォルダ（PC.ini、User.ini、マスターと Pieces）でプログラムを開始し、0001 でログインしたメイン画面を返す。
+    ''' Dialogs の記録はそのあと消す。画面は広く（既定の 1024 幅で情報エリアを広げると Mono の ScrollableControl が例外を出す）。
     ''' </summary>
-    Public Function MainForm() As Form_Main
-        Dim f As Form_Main = My.MyProject.Forms.Form_Main
-        For Each Name In {"GDay", "NDay"}
-            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Field.GetValue(f) Is Nothing Then
-                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
-            End If
-        Next
-        Return f
+    Public Function StartProgram(ByVal ParamArray Pieces() As String) As Form_Main
+        TestEnv.NewDataFolder({"PC.ini", "User.ini"}.Concat(Masters).Concat(Pieces).ToArray())
+        Win_MainSize = "0,0,1770,750"
+        Dim Main As Form_Main = AppStart.Start("0001", "admin")
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Dialogs.Reset()
+        Return Main
     End Function
 
     ''' <summary>
-    ''' 新しいデータフォルダの Rezept_Tenken に TestData の Folder のレセプトファイル（付加情報付き）を置き、マスターを読んで
+    ''' プログラムを開始し、TestData の Folder のレセプトファイル（付加情報付き）を Rezept_Tenken に置いて、
     ''' 請求年月 Nengetu を開く。開いたメイン画面を返す。
     ''' </summary>
-    Public Function OpenClaims(ByVal Folder As String, ByVal Nengetu As String, Optional ByVal BackMonth As Integer = 0) As Form_Main
-        Dim Dir As String = TestEnv.NewDataFolder(Masters)
+    Public Function OpenClaims(ByVal Folder As String, ByVal Nengetu As String, Optional ByVal BackMonth As Integer = 0, Optional ByVal Satei As Boolean = False) As Form_Main
+        Dim Main As Form_Main = StartProgram()
         For Each Src In Directory.GetFiles(TestEnv.Data(Folder))
-            File.Copy(Src, Path.Combine(Dir, "Rezept_Tenken", Path.GetFileName(Src)))
+            File.Copy(Src, ProcFolder & "Rezept_Tenken\" & Path.GetFileName(Src))
         Next
-        ReadMasters()
-        Dim Main As Form_Main = MainForm()
-        Dialogs.Answer(OpenMonth(Nengetu, BackMonth, False))
+        Dialogs.Answer(OpenMonth(Nengetu, BackMonth, Satei))
         Main.mnuFileRezeptOpen.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
         Return Main
     End Function
 

@@ -6,7 +6,6 @@
 Public Class DataPathTests
 
     Private Shared ReadOnly MasterCsvs() As String = {"b_20240401.txt", "z_20240401.txt", "s_20240401.csv", "y_20240401.csv", "t_20240401.csv", "k_20240401.csv"}
-    Private Shared ReadOnly Masters() As String = {"ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst"}
 
     <SetUp>
     Public Sub ResetDialogs()
@@ -74,17 +73,6 @@ Public Class DataPathTests
         Finally
             f.Dispose()
         End Try
-    End Sub
-
-    '================================================================================
-    '   Step 2：レセプトファイルの取り込みと付加情報作成（マスターを読み込んでから）
-    '================================================================================
-    ''' <summary>マスターを読み込む（ReadMasterRezeptFlag = 0 の Form_ReadRezeptAndMaster）。</summary>
-    Private Shared Sub ReadMasters()
-        ReadMasterRezeptFlag = 0
-        Using f As New Form_ReadRezeptAndMaster
-            f.ShowDialog()
-        End Using
     End Sub
 
     <Test>
@@ -180,48 +168,9 @@ Public Class DataPathTests
         Assert.That(MstStatus, [Is].EqualTo(1))
     End Sub
 
-    '================================================================================
-    '   Step 3：ファイル＞レセプトファイルを開く、次・前のレセプト
-    '================================================================================
-    ''' <summary>Form_OpenRezept で請求年月と縦覧の月数を選んで［OK］を押す返事。</summary>
-    Private Shared Function OpenMonth(ByVal Nengetu As String, ByVal BackMonth As Integer, ByVal Satei As Boolean) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim o As Form_OpenRezept = DirectCast(f, Form_OpenRezept)
-                   o.cmbNengetu.SelectedItem = Nengetu
-                   o.cmbBackMonth.SelectedIndex = BackMonth
-                   o.chkSateiRead.Checked = Satei
-                   o.btnOK.PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>摘要欄の全セルの文字（行は改行、列は | で区切る）。</summary>
-    Private Shared Function ListText(ByVal l As ListView) As String
-        Return String.Join(vbLf, l.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
-    End Function
-
-    ''' <summary>
-    ''' メイン画面（既定インスタンス）。表示はしない（開始処理の Load は通さない）。レセ計の日付ラベルの一覧は
-    ''' Load が作るものなので、まだなければ同じように作る。
-    ''' </summary>
-    Private Shared Function MainForm() As Form_Main
-        Dim f As Form_Main = My.MyProject.Forms.Form_Main
-        For Each Name In {"GDay", "NDay"}
-            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Field.GetValue(f) Is Nothing Then
-                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
-            End If
-        Next
-        Return f
-    End Function
-
     <Test>
     Public Sub TheOpenedMonthShowsItsFirstClaimAndNextAndBackMove()
-        TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
-        ReadMasters()
-        Dim Main As Form_Main = MainForm()
-        Dialogs.Answer(OpenMonth("2024/07", 1, False))
-        Main.mnuFileRezeptOpen.PerformClick()
-        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Dim Main As Form_Main = OpenClaims("Rezept_Tenken", "2024/07", 1)
 
         '2024/07 請求の 3 件に 1ヶ月前（2024/06 請求）の 2 件が縦覧として続く
         Assert.That(RezeptMax, [Is].EqualTo(3))
@@ -249,15 +198,14 @@ Public Class DataPathTests
 
     <Test>
     Public Sub OpeningWithNoClaimFileTellsToAskTheAdministrator()
-        TestEnv.NewDataFolder()
-        AdminName = "管理者"
+        Dim Main As Form_Main = StartProgram()
         '最初の返事は Load 中（メッセージの下）の Form_OpenRezept へ：表示されたら［キャンセル］
         Dim CancelWhenShown As Action(Of Form) = Sub(f As Form)
                                                      AddHandler f.Shown, Sub() DirectCast(f, Form_OpenRezept).btnCancel.PerformClick()
                                                  End Sub
         Dialogs.Answer(CancelWhenShown, "OK")
         RezeptMax = 0
-        MainForm().mnuFileRezeptOpen.PerformClick()
+        Main.mnuFileRezeptOpen.PerformClick()
         Assert.That(Dialogs.Seen(1), [Is].EqualTo("ファイルを開く|レセプトファイルが正しく設定されていない可能性があります。" & vbCrLf & "管理者（管理者さん）へお問い合わせください。"))
         Assert.That(Dialogs.Seen, Has.Count.EqualTo(2))
         Assert.That(RezeptMax, [Is].EqualTo(0))
@@ -270,9 +218,8 @@ Public Class DataPathTests
 
     <Test>
     Public Sub AnImportedAssessmentIsAttachedToItsClaimWhenTheMonthIsOpened()
-        Dim Dir As String = TestEnv.NewDataFolder(Masters.Concat({"Rezept_Tenken"}).ToArray())
-        ReadMasters()
-        Dim Main As Form_Main = MainForm()
+        Dim Main As Form_Main = StartProgram("Rezept_Tenken")
+        Dim Dir As String = ProcFolder.TrimEnd("\"c)
         Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Satei/" & SateiFile)), "OK")
         Main.mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("査定ファイル取り込み|査定ファイルを 1件取り込みました。"))
@@ -303,11 +250,12 @@ Public Class DataPathTests
 
     <Test>
     Public Sub AnAssessmentFileWhoseNameWasChangedIsRefused()
-        Dim Dir As String = TestEnv.NewDataFolder()
+        Dim Main As Form_Main = StartProgram()
+        Dim Dir As String = ProcFolder.TrimEnd("\"c)
         Dim Renamed As String = Path.Combine(Dir, "RIzogn0131234567050607 (1).csv")
         File.Copy(TestEnv.Data("Satei/" & SateiFile), Renamed)
         Dialogs.Answer(TestEnv.PickFiles(Renamed), "OK", "OK")
-        MainForm().mnuSettingImportSatei.PerformClick()
+        Main.mnuSettingImportSatei.PerformClick()
         Assert.That(Dialogs.Seen(1), Does.StartWith("査定ファイル取り込み|以下の査定ファイルが正しくないか、ファイル名が変更された可能性があります。"))
         Assert.That(Dialogs.Seen(2), [Is].EqualTo("査定ファイル取り込み|査定ファイルを取り込みできませんでした。"))
         Assert.That(Directory.GetFiles(Path.Combine(Dir, "Rezept_Satei")), [Is].Empty)

@@ -7,11 +7,7 @@ Public Class LeftBarTests
     Private Function Main() As Form_Main
         Dim f As Form_Main = WindowsApplication1.My.MyProject.Forms.Form_Main
         If Not f.Visible Then
-            '利用者と同じに開始（ログイン）。画面はデザイナーの幅：既定の 1024 幅で情報エリアを広げると、Mono の
-            'ScrollableControl がスクロールバーの値で例外を出し、Application.Exit（終了の確認）になる
-            Win_MainSize = "0,0,1770,750"
-            TestEnv.NewDataFolder("PC.ini", "User.ini", "ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst", "Rezept_Tenken")
-            f = AppStart.Start("0001", "admin")
+            f = ClaimScreen.StartProgram("Rezept_Tenken")
         End If
         Application.DoEvents()
         Return f

@@ -9,8 +9,6 @@ Public Class StartupTests
         Return Split(File.ReadAllLines(TestEnv.Data("User.ini"))(0), ",")
     End Function
 
-    Private Shared ReadOnly Masters() As String = {"ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst"}
-
     <SetUp>
     Public Sub ResetDialogs()
         Dialogs.Reset()

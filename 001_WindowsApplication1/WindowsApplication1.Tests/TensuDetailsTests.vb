@@ -5,20 +5,6 @@
 <TestFixture>
 Public Class TensuDetailsTests
 
-    Private Shared ReadOnly Masters() As String = {"ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst"}
-
-    ''' <summary>メイン画面（既定インスタンス）。Load が作るレセ計の日付ラベルの一覧がなければ同じように作る。</summary>
-    Private Shared Function MainForm() As Form_Main
-        Dim f As Form_Main = My.MyProject.Forms.Form_Main
-        For Each Name In {"GDay", "NDay"}
-            Dim Field = GetType(Form_Main).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Field.GetValue(f) Is Nothing Then
-                Field.SetValue(f, Enumerable.Range(1, 31).Select(Function(d) CType(f.Controls.Find("lbl" & Name & d, True)(0), Label)).ToList())
-            End If
-        Next
-        Return f
-    End Function
-
     ''' <summary>行（キー＝集計名）の列：0 識別, 1 項目, 2 点数, 3 回数, 4 保険, 5-8 公費①-④。</summary>
     Private Shared Function Cell(ByVal w As Form_ViewTensuDetails, ByVal Key As String, ByVal Col As Integer) As String
         Return w.lsvTensuDetails.Items(Key).SubItems(Col).Text
@@ -51,25 +37,7 @@ Public Class TensuDetailsTests
     <Test>
     Public Sub TheWindowShowsTheShownClaimsTotalsPerPayerAndFollowsTheClaim()
         Dialogs.Reset()
-        Dim Dir As String = TestEnv.NewDataFolder(Masters)
-        For Each Src In Directory.GetFiles(TestEnv.Data("TensuDetails"))
-            File.Copy(Src, Path.Combine(Dir, "Rezept_Tenken", Path.GetFileName(Src)))
-        Next
-        ReadMasterRezeptFlag = 0
-        Using r As New Form_ReadRezeptAndMaster
-            r.ShowDialog()
-        End Using
-        Dim Main As Form_Main = MainForm()
-        Dim OpenMonth As Action(Of Form) = Sub(f As Form)
-                                               Dim o As Form_OpenRezept = DirectCast(f, Form_OpenRezept)
-                                               o.cmbNengetu.SelectedItem = "2024/08"
-                                               o.cmbBackMonth.SelectedIndex = 0
-                                               o.chkSateiRead.Checked = False
-                                               o.btnOK.PerformClick()
-                                           End Sub
-        Dialogs.Answer(OpenMonth)
-        Main.mnuFileRezeptOpen.PerformClick()
-        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Dim Main As Form_Main = OpenClaims("TensuDetails", "2024/08")
         Assert.That(RezeptDispNo, [Is].EqualTo(1))
 
         Main.mnuViewTensuDetails.PerformClick()
