@@ -7,7 +7,7 @@ Partial Public Class Form_SettingFilter
     ''' Field initializers run before InitializeComponent, so these values are read once, when the
     ''' form is created.
     ''' </summary>
-    Private Filter_Backup() As String = Filter_Data
+    Private Filter_Backup() As String = Filter_Data.Clone()     '登録で Filter_Data の要素が書き換わっても残る写し
     Private KihonDefaultColor As Color = Color.Silver
     Private KihonSelectColor As Color = Color.BurlyWood
 

@@ -152,7 +152,7 @@ Partial Public Class Form_SettingFilter
         Me.Cursor = Cursors.WaitCursor
         ' UBound fails if Filter_Backup is Nothing, so a backup must exist before this point.
         ReDim Filter_Data(UBound(Filter_Backup))
-        Filter_Data = Filter_Backup
+        Filter_Data = Filter_Backup.Clone()
         ' Runs only after Filter_Data is replaced, so both rebuilds work from the restored data.
         Call FormInit()
         Call FilterListCreate()

@@ -146,7 +146,7 @@ Partial Public Class Form_SettingFilter
 						nudTensuSt.Value = CInt(Tmp_ArrL(1))
 					Case "Filter_TensuEd"
 						nudTensuEd.Value = CInt(Tmp_ArrL(1))
-					Case "Filter_Hokenjya"
+					Case "Filter_Hoken"
 						Select Case Tmp_ArrL(1)
 							' A value other than "", "1" or "2" leaves both boxes as they were.
 							Case ""

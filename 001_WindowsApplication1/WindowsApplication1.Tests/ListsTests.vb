@@ -1,0 +1,152 @@
+Imports System.Reflection
+
+''' <summary>
+''' レセプトフィルタ（設定・解除、登録・更新・削除・取り消し、保存したフィルタ）、カルテ番号リスト、
+''' 摘要・傷病・DPC のコピー、摘要・傷病の行のコメント欄へのドラッグ、パネルの高さ、レセプトリストの保存。
+''' TestData/Rezept_Tenken の 2024/07 請求分：１ 山田（外来、カルテ 1、397 点）、２ 佐藤（外来、2、155 点）、３ 鈴木（入院、3、4525 点）。
+''' </summary>
+<TestFixture>
+Public Class ListsTests
+
+    <SetUp>
+    Public Sub ResetDialogs()
+        Dialogs.Reset()
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub CloseMain()
+        AppStart.Finish()
+    End Sub
+
+    ''' <summary>Dialogs.Answer に渡す返事：フィルタ設定の画面を f に渡す。</summary>
+    Private Shared Function FilterForm(ByVal Act As Action(Of Form_SettingFilter)) As Action(Of Form)
+        Return Sub(f As Form) Act(DirectCast(f, Form_SettingFilter))
+    End Function
+
+    ''' <summary>コントロールの Protected な OnXxx を呼んでイベントを起こす（利用者の操作の代わり）。</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal Method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    '================================================================================
+    '   レセプトフィルタ
+    '================================================================================
+    <Test>
+    Public Sub AFilterShowsOnlyTheMatchingClaimsAndReleasingItGoesBackToAll()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+
+        '点数 300 以上：１件目と３件目
+        Dialogs.Answer(FilterForm(Sub(s)
+                                      s.nudTensuSt.Value = 300
+                                      s.btnRun.PerformClick()
+                                  End Sub))
+        Main.mnuSearchFilterSet.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That({FilterRunFlag, RezeptMax_Filter}, [Is].EqualTo({True, 2}))
+        Assert.That(FilterRezeptNo, [Is].EqualTo({1, 3}))
+        Assert.That(Main.lblName.Text, [Is].EqualTo("山田　太郎"))
+        Main.btnDispRezeptNext.PerformClick()
+        Assert.That({Main.txtDispRezeptNow.Text, Main.lblName.Text}, [Is].EqualTo({"3", "鈴木　花子"}))
+        Main.btnDispRezeptNext.PerformClick()
+        Assert.That(Main.txtDispRezeptNow.Text, [Is].EqualTo("3"), "the last one of the filter")
+
+        '解除すると全レセプトを順に
+        Dialogs.Answer("Yes")
+        Main.btnFilterListRelease.PerformClick()
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("フィルタ解除|フィルタを解除しますか？"))
+        Assert.That(FilterRunFlag, [Is].False)
+        Main.btnDispRezeptBack.PerformClick()
+        Assert.That({Main.txtDispRezeptNow.Text, Main.lblName.Text}, [Is].EqualTo({"2", "佐藤　次郎"}))
+    End Sub
+
+    <Test>
+    Public Sub FiltersAreRegisteredUpdatedDeletedAndRestoredAndTheSavedOneRunsAfterTheNextLogin()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Filter_Data = {""}          'この利用者のフィルタはまだない
+        Dim Lists As New List(Of String)
+        Dim Names = Function(s As Form_SettingFilter) String.Join("/", s.lsvFilterList.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        '利用者がリストの１行をクリックしたときと同じく、ほかの行の選択は外れる
+        Dim Pick = Sub(s As Form_SettingFilter, n As Integer)
+                       For Each i As ListViewItem In s.lsvFilterList.Items
+                           i.Selected = (i.Index = n)
+                       Next
+                   End Sub
+        Dialogs.Reset()
+
+        Dialogs.Answer(FilterForm(Sub(s) s.BeginInvoke(Sub()
+                                                           '画面は前に実行したフィルタの条件で開く
+                                                           s.nudTensuSt.Value = 0
+                                                           s.txtFilterName.Text = "入院のみ"
+                                                           s.chkNyuGaiGairai.Checked = False
+                                                           s.chkHoken.Checked = True
+                                                           s.btnRegistNew.PerformClick()
+                                                           s.txtFilterName.Text = "３００点以上"
+                                                           s.chkNyuGaiGairai.Checked = True
+                                                           s.chkHoken.Checked = False
+                                                           s.nudTensuSt.Value = 300
+                                                           s.btnRegistNew.PerformClick()
+                                                           Lists.Add(Names(s))
+                                                           '選ぶとその条件が画面に戻る
+                                                           Pick(s, 0)
+                                                           Lists.Add(s.txtFilterName.Text & " " & s.chkNyuGaiGairai.Checked & " " & s.nudTensuSt.Value & " " & s.chkHoken.Checked)
+                                                           '名前を変えて更新
+                                                           s.txtFilterName.Text = "入院７０歳以上"
+                                                           s.nudOldSt.Value = 70
+                                                           s.btnRegistUpdate.PerformClick()
+                                                           Lists.Add(Names(s))
+                                                           Pick(s, 1)
+                                                           s.btnListDelete.PerformClick()
+                                                           Lists.Add(Names(s))
+                                                           '取り消すと開いたときの状態（まだ何もない）
+                                                           s.btnFilterDataRestore.PerformClick()
+                                                           Lists.Add(Names(s))
+                                                           s.txtFilterName.Text = "入院のみ"
+                                                           s.chkNyuGaiGairai.Checked = False
+                                                           s.btnRegistNew.PerformClick()
+                                                           s.btnFilterDataRestore.PerformClick()
+                                                           Lists.Add(Names(s))
+                                                           s.txtFilterName.Text = "入院のみ"
+                                                           s.chkNyuGaiGairai.Checked = False
+                                                           s.btnRegistNew.PerformClick()
+                                                           s.btnClose.PerformClick()
+                                                       End Sub)),
+                       "OK", "OK", "Yes", "OK", "Yes", "OK", "Yes", "OK", "OK", "Yes", "OK", "OK", "Yes")
+        Main.mnuSearchFilterSet.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(Dialogs.Pending(), [Is].EqualTo(0), String.Join(vbLf, Dialogs.Seen) & vbLf & String.Join(vbLf, Lists))
+        Assert.That(Dialogs.Seen(1), [Is].EqualTo("フィルタ新規登録|「 入院のみ 」を新規登録しました。"))
+        Assert.That(Dialogs.Seen(3), Does.Contain("新しいフィルタ名「入院７０歳以上」に変えて更新"))
+        Assert.That(Lists, [Is].EqualTo({"入院のみ/３００点以上", "入院のみ False 0 True", "入院７０歳以上/３００点以上", "入院７０歳以上", "", ""}))
+        Assert.That(FilterRunFlag, [Is].False, "closed without running")
+
+        '閉じると user\0001.flt に保存：次のログインで読み、選んで実行できる
+        Dim Flt() As String = File.ReadAllLines(ProcFolder & "user\0001.flt")
+        Assert.That(Flt(0), [Is].EqualTo("Filter_Name=0,入院のみ"))
+        Assert.That(Flt, Has.Member("Filter_NyuGai=0234"))
+        AppStart.Finish()
+        Filter_Data = {""}
+        Main = AppStart.Start("0001", "admin")
+        Dialogs.Answer(ClaimScreen.OpenMonth("2024/07", 0, False))
+        Main.mnuFileRezeptOpen.PerformClick()
+        Dialogs.Reset()
+        Dialogs.Answer(FilterForm(Sub(s)
+                                      s.lsvFilterList.Items(0).Selected = True
+                                      s.btnRun.PerformClick()
+                                  End Sub))
+        Main.mnuSearchFilterSet.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That({RezeptMax_Filter, RezeptDispNo}, [Is].EqualTo({1, 3}))
+        Assert.That(Main.lblName.Text, [Is].EqualTo("鈴木　花子"))
+    End Sub
+
+    <Test>
+    Public Sub WithNoClaimFileOpenTheFilterAndTheListSaveSayNothingIsLoaded()
+        Dim Main As Form_Main = ClaimScreen.StartProgram()
+        RezeptMax = 0               '起動したばかりのプログラム（前のテストが開いたレセプトの件数が残っている）
+        Dialogs.Answer("OK", "OK")
+        Main.mnuSearchFilterSet.PerformClick()
+        Main.mnuFileSaveRezeptList.PerformClick()
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"フィルタ設定|レセプトファイルが読み込まれていません。", "レセプトリスト保存|レセプトファイルが読み込まれていません。"}))
+    End Sub
+
+End Class
