@@ -149,4 +149,75 @@ Public Class ListsTests
         Assert.That(Dialogs.Seen, [Is].EqualTo({"フィルタ設定|レセプトファイルが読み込まれていません。", "レセプトリスト保存|レセプトファイルが読み込まれていません。"}))
     End Sub
 
+    '================================================================================
+    '   カルテ番号リスト
+    '================================================================================
+    <Test>
+    Public Sub TheChartNumberListRegistersPastesReordersDeletesAndJumpsToAClaim()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Dialogs.Reset()
+        Dim l As ListView = Main.lsvKarteNoList
+        l.Items.Clear()
+        Main.pnlKarteNoList.Visible = True
+
+        '番号なしでは登録しない
+        Dialogs.Answer("OK")
+        Main.btnKarteNoListRegist.PerformClick()
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"カルテ番号リスト登録|登録するカルテ番号が入力されていません。"}))
+
+        '登録：読み込んだレセプトの氏名が付く
+        Main.txtKarteNoListID.Text = " 1 "
+        Main.txtKarteNoListComment.Text = "要確認"
+        Main.btnKarteNoListRegist.PerformClick()
+        'クリップボードから（Excel のセルのようにタブと改行で区切ったもの）。登録済みの 1 は重ねない
+        Clipboard.SetText("2" & vbTab & "3" & vbCrLf & "99" & vbCrLf & "1" & vbCrLf)
+        Main.cmnuKarteNoPaste.PerformClick()
+        Assert.That(ClaimScreen.ListText(l), [Is].EqualTo("1|1|山田　太郎|要確認" & vbLf & "2|2|佐藤　次郎|" & vbLf & "3|3|鈴木　花子|" & vbLf & "4|99||"))
+
+        '選んだ行の更新（表示中のレセプトの番号なので、検索画面には表示中の１件）
+        Dialogs.Answer(CType(Sub(f As Form) DirectCast(f, Form_FindRezept).btnOK.PerformClick(), Action(Of Form)))
+        l.Items(0).Selected = True
+        Assert.That({Main.txtKarteNoListID.Text, Main.txtKarteNoListComment.Text}, [Is].EqualTo({"1", "要確認"}))
+        Main.txtKarteNoListComment.Text = "確認済み"
+        Main.btnKarteNoListRegist.PerformClick()
+        Assert.That(l.Items(0).SubItems(3).Text, [Is].EqualTo("確認済み"))
+        l.Items(0).Selected = False
+
+        'すべてチェック・すべて解除
+        Main.cmnuKarteNoAllSelect.PerformClick()
+        Assert.That(l.CheckedItems.Count, [Is].EqualTo(4))
+        Main.cmnuKarteNoAllRelease.PerformClick()
+        Assert.That(l.CheckedItems.Count, [Is].EqualTo(0))
+
+        'チェックした行を上へ２つ、下へ１つ（番号は振り直す）
+        l.Items(3).Checked = True
+        Main.btnKarteNoListUp.PerformClick()
+        Main.btnKarteNoListUp.PerformClick()
+        Main.btnKarteNoListDown.PerformClick()
+        Assert.That(l.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & ":" & i.SubItems(1).Text), [Is].EqualTo({"1:1", "2:2", "3:99", "4:3"}))
+
+        'チェックした行の削除
+        Dialogs.Reset()
+        Dialogs.Answer("Yes", "OK")
+        Main.btnKarteNoListDelete.PerformClick()
+        Assert.That(Dialogs.Seen(0), [Is].EqualTo("カルテ番号リスト削除|チェックされたカルテ番号 1件を削除してもよろしいですか？"))
+        Assert.That(l.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & ":" & i.SubItems(1).Text), [Is].EqualTo({"1:1", "2:2", "3:3"}))
+
+        '行を選ぶとそのカルテ番号のレセプトへ（検索画面で選んでＯＫ）
+        Dialogs.Answer(CType(Sub(f As Form)
+                                 Dim Find As Form_FindRezept = DirectCast(f, Form_FindRezept)
+                                 Find.lsvRezeptList.Items(0).Selected = True
+                                 Find.btnOK.PerformClick()
+                             End Sub, Action(Of Form)))
+        l.Items(2).Selected = True
+        Assert.That({Main.txtDispRezeptNow.Text, Main.lblName.Text}, [Is].EqualTo({"3", "鈴木　花子"}))
+
+        'すべて削除
+        Dialogs.Answer("Yes", "OK")
+        Main.cmnuKarteNoAllDelete.PerformClick()
+        Assert.That(l.Items.Count, [Is].EqualTo(0))
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(Dialogs.Pending(), [Is].EqualTo(0))
+    End Sub
+
 End Class
