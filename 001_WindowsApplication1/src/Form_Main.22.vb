@@ -371,6 +371,7 @@ Partial Public Class Form_Main
 
         'フォームの表示
         Form_SettingSchedule_Dialog.ShowDialog()
+        Form_SettingSchedule_Dialog.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
 
         'スケジュールリストの再表示
         Call ScheduleListMake()
@@ -389,6 +390,7 @@ Partial Public Class Form_Main
 
         'フォームの表示
         Form_SettingTask_Dialog.ShowDialog()
+        Form_SettingTask_Dialog.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
 
         'スケジュールリストの再表示
         Call ScheduleListMake()

@@ -545,12 +545,12 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub ToolSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolSchedule.Click
-        ' The menu item runs the button's own click handler, so both stay in step.
-        btnUserSchedule.PerformClick()
+        'ボタンと同じ処理を呼ぶ（ボタンの PerformClick は、スケジュール欄を隠していると何もしない）
+        Call UserSchedule_Click(sender, e)
     End Sub
 
     Private Sub ToolTask_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolTask.Click
-        btnUserTask.PerformClick()
+        Call UserTask_Click(sender, e)
     End Sub
 
     Private Sub ViewHutanKubun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewHutanKubun.Click

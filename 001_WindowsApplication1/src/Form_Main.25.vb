@@ -40,11 +40,13 @@ Partial Public Class Form_Main
         Dim form As New Form_SettingRiseki
 
         form.ShowDialog()
+        form.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
 
         If RisekiMessage <> "" Then
 
             Dim frm As New Form_ViewRiseki
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 

@@ -444,12 +444,10 @@ Public Class Form_RezeMemo
         Dim wAnswer As Integer
 
         If rdiEditFileImportPath.Checked = True Then
-            ' This checks the global RezeMemo_FileImportFolder. A folder picked with
-            ' btnEditFileImportPathSelect is in FImportFolder and reaches this check only after
-            ' btnSave or btnClose copies it back.
-            If Not System.IO.Directory.Exists(RezeMemo_FileImportFolder) Then
+            ' 「取り込みフォルダ選択」で選んだフォルダ（FImportFolder、保存・閉じるで設定へ書き戻す）
+            If Not System.IO.Directory.Exists(FImportFolder) Then
                 MsgBox("「取り込みフォルダ選択」で指定されたフォルダ" & vbCrLf & _
-                       vbCrLf & RezeMemo_FileImportFolder & vbCrLf & vbCrLf & _
+                       vbCrLf & FImportFolder & vbCrLf & vbCrLf & _
                        "は無効です。" & vbCrLf & vbCrLf & _
                        "取り込みフォルダを選択してください。", MsgBoxStyle.OkOnly, "ファイル選択")
                 Exit Sub
@@ -478,7 +476,7 @@ Public Class Form_RezeMemo
 
         ' Folder paths here end in "\", so a file name is simply appended. For example, "C:\imp\"
         ' & "a.pdf".
-        Dim wImportFolder As String = RezeMemo_FileImportFolder
+        Dim wImportFolder As String = FImportFolder
         Dim wImportFlag As Integer
         Me.Cursor = Cursors.WaitCursor
         For i = 0 To UBound(wFileSelect)
