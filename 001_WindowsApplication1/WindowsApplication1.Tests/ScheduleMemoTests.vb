@@ -188,10 +188,13 @@ Public Class ScheduleMemoTests
         Directory.CreateDirectory(Folder)
         RezeMemo_FileSelect = 1
         RezeMemo_FileImportFolder = ""
+        Win_RezeMemoSize = "0,0,816,600"
         Dim Attachment As String = TestEnv.Data("Satei/RIzogn0131234567050607.csv")
 
         Main.btnRezeMemo.PerformClick()
         Dim m As Form_RezeMemo = Application.OpenForms.OfType(Of Form_RezeMemo)().Single()
+        '記録した大きさ（既定 816×600）が最小サイズより小さくても、ボタンが重ならない大きさで開く
+        Assert.That(m.Size, [Is].EqualTo(m.MinimumSize))
         m.cmbEditMidasi.Text = "返戻"
         m.txtEditItem.Text = "資格喪失"
         m.txtEditContents.Text = "保険者に照会" & vbCrLf & "再請求"
@@ -206,6 +209,8 @@ Public Class ScheduleMemoTests
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
         Assert.That(File.Exists(Copied), [Is].True)
         Assert.That(m.lsvEditFile.Items.Cast(Of ListViewItem).Select(Function(i) i.Text), [Is].EqualTo({Copied}))
+        '取込フォルダを開く：選んだフォルダで Process.Start まで進む（ここにはフォルダを開くシェルがない）
+        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() m.btnEditFileImportPathOpen.PerformClick())
         m.btnEditRegist.PerformClick()
         m.btnEditNew.PerformClick()
         m.cmbEditMidasi.Text = "査定"

@@ -24,8 +24,9 @@ Public Class Form_RezeMemo
         ' The size is set before the clamp below because the clamp uses Width and Height.
         Me.Left = TmpSize(0)
         Me.Top = TmpSize(1)
-        Me.Width = TmpSize(2)
-        Me.Height = TmpSize(3)
+        '最小サイズ（MinimumSize）より小さくしない（Mono は Width・Height の設定を最小サイズで止めない）
+        Me.Width = Math.Max(CInt(TmpSize(2)), Me.MinimumSize.Width)
+        Me.Height = Math.Max(CInt(TmpSize(3)), Me.MinimumSize.Height)
         ' Keeps the window on the primary screen's working area. For example, with a 1920 wide
         ' area and width 980, a stored left of 1500 becomes 940.
         If Me.Left < 0 Then
@@ -599,13 +600,13 @@ Public Class Form_RezeMemo
 
     Private Sub btnEditFileImportPathOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditFileImportPathOpen.Click
 
-        If Not System.IO.Directory.Exists(RezeMemo_FileImportFolder) Then
+        If Not System.IO.Directory.Exists(FImportFolder) Then
             MsgBox("「取り込みフォルダ」が指定されていないか無効です。" & vbCrLf & vbCrLf & _
                    "取り込みフォルダを選択してください。", MsgBoxStyle.OkOnly, "取込フォルダを開く")
             Exit Sub
         End If
         ' Starting a folder path opens it in the shell's file browser.
-        System.Diagnostics.Process.Start(RezeMemo_FileImportFolder)
+        System.Diagnostics.Process.Start(FImportFolder)
 
     End Sub
 
