@@ -127,6 +127,8 @@ Public Class Form_Win_Hutangaku
                             End If
                         End If
                     Next
+                    '合計欄（日ごとの額を足して下で入れる）
+                    ListViewItemData.SubItems.Add("")
                 Case "RE"
                     i1 = 0
                 Case "GO"
