@@ -19,14 +19,14 @@ Public Class Form_SettingSchedule
         If ScheduleEditMode = 1 Then
             ' 全ユーザー共通スケジュール設定
             ReDim ScheduleEdit(UBound(ScheduleAllUser))
-            ScheduleEdit = ScheduleAllUser
+            ScheduleEdit = ScheduleAllUser.Clone()
             Me.Text = "共通スケジュール設定"
             Me.lblHeader1.Text = "全ユーザー共通のスケジュールを設定します。"
             Me.lblHeader2.Text = "登録した内容は全ユーザーのスケジュール＆ＴｏＤｏに表示されます。"
         Else
             ' ユーザー用スケジュール設定
             ReDim ScheduleEdit(UBound(ScheduleUser))
-            ScheduleEdit = ScheduleUser
+            ScheduleEdit = ScheduleUser.Clone()
             Me.Text = "ユーザースケジュール設定"
             Me.lblHeader1.Text = "ユーザースケジュールを設定します。"
             Me.lblHeader2.Text = ""

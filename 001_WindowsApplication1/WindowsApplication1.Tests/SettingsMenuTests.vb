@@ -1,0 +1,159 @@
+''' <summary>
+''' 設定メニューの各項目（PerformClick）からダイアログを開き、ダイアログが書く設定がファイルに残ること。
+''' 各テストは自分の一時フォルダーを ProcFolder / MainFolder にする。
+''' </summary>
+<TestFixture>
+Public Class SettingsMenuTests
+
+    Private Tmp As String
+    Private SavedFolders() As String
+
+    Private ReadOnly Property Main As Form_Main
+        Get
+            Return WindowsApplication1.My.MyProject.Forms.Form_Main
+        End Get
+    End Property
+
+    <SetUp>
+    Public Sub SetUp()
+        SavedFolders = {ProcFolder, MainFolder, NetworkFolder, MultiUser}
+        Tmp = PathYenCheck(Path.Combine(Path.GetTempPath(), "SettingsMenuTests_" & Guid.NewGuid().ToString("N")))
+        Directory.CreateDirectory(Tmp)
+        ProcFolder = Tmp : MainFolder = Tmp : NetworkFolder = Tmp : MultiUser = "0"
+
+        '管理者 0001（パスワード kanri）とスタッフ 0002 でログインした状態
+        File.WriteAllLines(Tmp & "User.ini", {"0001,〇,管理者,0,0,,kanri", "0002,,スタッフ,0,0,,staff"})
+        ReadUserData()
+        UserID = "0001" : UserName = "管理者" : UserAdminFlag = True : UserPassword = "kanri"
+
+        Dialogs.Reset()
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        ProcFolder = SavedFolders(0) : MainFolder = SavedFolders(1) : NetworkFolder = SavedFolders(2) : MultiUser = SavedFolders(3)
+        Directory.Delete(Tmp, True)
+    End Sub
+
+    ''' <summary>
+    ''' ダイアログを受け取って操作する返事。タイマーの Tick の中ではタイマーが再び動かず、ダイアログのボタンが出す
+    ''' メッセージボックスに答えられないので、Tick が終わってから操作する。
+    ''' </summary>
+    Private Shared Function Fill(Of T As Form)(ByVal Act As Action(Of T)) As Action(Of Form)
+        Return Sub(f As Form) f.BeginInvoke(New MethodInvoker(Sub() Act(DirectCast(f, T))))
+    End Function
+
+    ''' <summary>User.ini の ID の行（項目の配列）。</summary>
+    Private Function UserRow(ByVal ID As String) As String()
+        For Each rec In File.ReadAllLines(MainFolder & "User.ini")
+            If rec.Split(","c)(0) = ID Then Return rec.Split(","c)
+        Next
+        Return Nothing
+    End Function
+
+    <Test>
+    Public Sub PasswordChangeIsSavedInUserIni()
+        Dialogs.Answer(Fill(Of Form_ChangePassword)(Sub(d)
+                                 d.txtPasswordNow.Text = "kanri"
+                                 d.txtPasswordNew.Text = "atarasii1"
+                                 d.txtPasswordNew2.Text = "atarasii1"
+                                 d.btnChangePassword.PerformClick()
+                                                     End Sub), "OK")
+
+        Main.mnuSettingPassword.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        Assert.That(UserRow("0001")(6), [Is].EqualTo("atarasii1"))
+        Assert.That(UserRow("0002")(6), [Is].EqualTo("staff"))
+        Assert.That(UserPassword, [Is].EqualTo("atarasii1"))
+    End Sub
+
+    <Test>
+    Public Sub CancelledPasswordChangeWritesNothing()
+        UserChangePassword = "前回の変更"
+        Dialogs.Answer(Fill(Of Form_ChangePassword)(Sub(d) d.btnCancel.PerformClick()))
+
+        Main.mnuSettingPassword.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        Assert.That(UserRow("0001")(6), [Is].EqualTo("kanri"))
+        Assert.That(UserPassword, [Is].EqualTo("kanri"))
+    End Sub
+
+    <Test>
+    Public Sub OnlyTheAdministratorAddsAUser()
+        '管理者以外は断られる
+        UserAdminFlag = False
+        Dialogs.Answer("OK")
+        Main.mnuSettingUser.PerformClick()
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"ユーザー情報設定|ユーザー情報の設定は管理者のみ行えます。"}))
+        Assert.That(UserRow("0003"), [Is].Null)
+
+        '管理者は新しい ID を名前と初期パスワードで追加する
+        UserAdminFlag = True
+        Dialogs.Reset()
+        Dialogs.Answer("0003", "新人", "syoki123", "OK")
+        Main.mnuSettingUser.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        Assert.That(UserRow("0003"), [Is].EqualTo({"0003", "", "新人", "", "", "", "syoki123"}))
+        Assert.That(UserRow("0001")(6), [Is].EqualTo("kanri"))
+    End Sub
+
+    <Test>
+    Public Sub SharedScheduleEntryLandsInScheduleDat()
+        ReDim ScheduleAllUser(0)
+        Dim Day As Date = Today.AddDays(3).AddHours(10)
+        Dialogs.Answer(Fill(Of Form_SettingSchedule)(Sub(d)
+                                 d.DateTimePicker.Value = Day
+                                 d.txtSchedule.Text = "全体会議"
+                                 d.btnScheduleNewRegist.PerformClick()
+                                 d.btnOK.PerformClick()
+                                                     End Sub))
+
+        Main.mnuSettingSchedule.PerformClick()
+
+        Assert.That(Dialogs.Seen.Single(), Does.StartWith("共通スケジュール設定|"))
+        Assert.That(File.ReadAllLines(MainFolder & "Schedule.dat"), [Is].EqualTo({Day.ToString("yyyy/MM/dd HH:mm") & ",全体会議,,7"}))
+        Assert.That(Main.lsvScheduleList.Items.Cast(Of ListViewItem).Any(Function(x) x.Text = Day.ToString("yyyy/MM/dd HH:mm")))
+    End Sub
+
+    <Test>
+    Public Sub CancelledScheduleLeavesTheSharedScheduleAsItWas()
+        ReDim ScheduleAllUser(0)
+        Dialogs.Answer(Fill(Of Form_SettingSchedule)(Sub(d)
+                                 d.DateTimePicker.Value = Today.AddDays(3).AddHours(10)
+                                 d.txtSchedule.Text = "取消する予定"
+                                 d.btnScheduleNewRegist.PerformClick()
+                                 d.btnCancel.PerformClick()
+                                                     End Sub), "Yes")
+
+        Main.mnuSettingSchedule.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        Assert.That(ScheduleAllUser, [Is].EqualTo({Nothing}).Or.EqualTo({""}))
+        Assert.That(File.Exists(MainFolder & "Schedule.dat"), [Is].False)
+        Assert.That(Main.lsvScheduleList.Items.Cast(Of ListViewItem).Any(Function(x) x.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = "取消する予定")), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub FolderChoiceLandsInPCIni()
+        Dim Net As String = Tmp & "net\"
+        Dialogs.Answer(Fill(Of Form_SettingFolder)(Sub(d)
+                                 d.rdiUserMulti.Checked = True
+                                 d.lblMultiUserFolder.Text = Net
+                                 d.btnOK.PerformClick()
+                                                     End Sub), "OK")
+
+        Main.mnuSettingFolder.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        '次の起動で PC.ini から同じフォルダーが選ばれる
+        MultiUser = "0" : NetworkFolder = "" : MainFolder = ProcFolder
+        PCIni_Read()
+        Assert.That(MultiUser, [Is].EqualTo("1"))
+        Assert.That(MainFolder, [Is].EqualTo(Net))
+        Assert.That(File.Exists(Net & "Setup.ini"))
+    End Sub
+
+End Class
