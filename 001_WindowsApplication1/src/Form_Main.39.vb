@@ -16,7 +16,7 @@ Partial Public Class Form_Main
         'パスワード変更フォームを開く
         Dim Form_ChangePassword_Dialog As New Form_ChangePassword()
 
-        'フォームの表示
+        'フォームの表示（閉じたダイアログは破棄する。残すと終了時のファイナライザーが Mono で例外になる）
         Form_ChangePassword_Dialog.ShowDialog()
         Form_ChangePassword_Dialog.Dispose()
 
@@ -51,8 +51,7 @@ Partial Public Class Form_Main
         '他のユーザーの変更を失わないよう、編集の前に読み直す
         Call ReadUserData()
 
-        ' InputBox returns "" when the user cancels, so cancelling and blank input both end with
-        ' no change.
+        'キャンセルと空欄はどちらも "" で、何も変更しない
         Dim strID As String = Trim(InputBox("設定するユーザーIDを入力してください。" & vbCrLf & "（登録されていないIDは新しいユーザーとして追加します。）", "ユーザー情報設定"))
         If strID = "" Then Exit Sub
 
@@ -91,9 +90,6 @@ Partial Public Class Form_Main
             UserData(0, intUser) = strID
             UserData(1, intUser) = ""
             UserData(2, intUser) = strName
-            UserData(3, intUser) = ""
-            UserData(4, intUser) = ""
-            UserData(5, intUser) = ""
             UserData(6, intUser) = strPassword
         End If
 
