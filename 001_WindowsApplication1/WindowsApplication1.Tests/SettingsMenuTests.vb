@@ -1,12 +1,11 @@
 ''' <summary>
 ''' 設定メニューの各項目（PerformClick）からダイアログを開き、ダイアログが書く設定がファイルに残ること。
-''' 各テストは自分の一時フォルダーを ProcFolder / MainFolder にする。
+''' 各テストは TestEnv の新しいデータフォルダーを使う。
 ''' </summary>
 <TestFixture>
 Public Class SettingsMenuTests
 
     Private Tmp As String
-    Private SavedFolders() As String
 
     Private ReadOnly Property Main As Form_Main
         Get
@@ -16,23 +15,13 @@ Public Class SettingsMenuTests
 
     <SetUp>
     Public Sub SetUp()
-        SavedFolders = {ProcFolder, MainFolder, NetworkFolder, MultiUser}
-        Tmp = PathYenCheck(Path.Combine(Path.GetTempPath(), "SettingsMenuTests_" & Guid.NewGuid().ToString("N")))
-        Directory.CreateDirectory(Tmp)
-        ProcFolder = Tmp : MainFolder = Tmp : NetworkFolder = Tmp : MultiUser = "0"
-
-        '管理者 0001（パスワード kanri）とスタッフ 0002 でログインした状態
-        File.WriteAllLines(Tmp & "User.ini", {"0001,〇,管理者,0,0,,kanri", "0002,,スタッフ,0,0,,staff"})
+        '管理者 0001（パスワード admin）とスタッフ 0002 の User.ini。管理者でログインした状態
+        Tmp = PathYenCheck(TestEnv.NewDataFolder("User.ini"))
+        File.AppendAllLines(Tmp & "User.ini", {"0002,,スタッフ,0,0,,staff"})
         ReadUserData()
-        UserID = "0001" : UserName = "管理者" : UserAdminFlag = True : UserPassword = "kanri"
+        UserID = "0001" : UserName = "管理者" : UserAdminFlag = True : UserPassword = "admin"
 
         Dialogs.Reset()
-    End Sub
-
-    <TearDown>
-    Public Sub TearDown()
-        ProcFolder = SavedFolders(0) : MainFolder = SavedFolders(1) : NetworkFolder = SavedFolders(2) : MultiUser = SavedFolders(3)
-        Directory.Delete(Tmp, True)
     End Sub
 
     ''' <summary>
@@ -45,7 +34,7 @@ Public Class SettingsMenuTests
 
     ''' <summary>User.ini の ID の行（項目の配列）。</summary>
     Private Function UserRow(ByVal ID As String) As String()
-        For Each rec In File.ReadAllLines(MainFolder & "User.ini")
+        For Each rec In File.ReadAllLines(Tmp & "User.ini")
             If rec.Split(","c)(0) = ID Then Return rec.Split(","c)
         Next
         Return Nothing
@@ -54,7 +43,7 @@ Public Class SettingsMenuTests
     <Test>
     Public Sub PasswordChangeIsSavedInUserIni()
         Dialogs.Answer(Fill(Of Form_ChangePassword)(Sub(d)
-                                 d.txtPasswordNow.Text = "kanri"
+                                 d.txtPasswordNow.Text = "admin"
                                  d.txtPasswordNew.Text = "atarasii1"
                                  d.txtPasswordNew2.Text = "atarasii1"
                                  d.btnChangePassword.PerformClick()
@@ -76,8 +65,8 @@ Public Class SettingsMenuTests
         Main.mnuSettingPassword.PerformClick()
 
         Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
-        Assert.That(UserRow("0001")(6), [Is].EqualTo("kanri"))
-        Assert.That(UserPassword, [Is].EqualTo("kanri"))
+        Assert.That(UserRow("0001")(6), [Is].EqualTo("admin"))
+        Assert.That(UserPassword, [Is].EqualTo("admin"))
     End Sub
 
     <Test>
@@ -97,7 +86,7 @@ Public Class SettingsMenuTests
 
         Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
         Assert.That(UserRow("0003"), [Is].EqualTo({"0003", "", "新人", "", "", "", "syoki123"}))
-        Assert.That(UserRow("0001")(6), [Is].EqualTo("kanri"))
+        Assert.That(UserRow("0001")(6), [Is].EqualTo("admin"))
     End Sub
 
     <Test>
