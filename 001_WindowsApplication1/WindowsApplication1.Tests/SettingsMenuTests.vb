@@ -6,21 +6,29 @@
 Public Class SettingsMenuTests
 
     Private Tmp As String
+    Private Main As Form_Main
 
-    Private ReadOnly Property Main As Form_Main
-        Get
-            Return WindowsApplication1.My.MyProject.Forms.Form_Main
-        End Get
-    End Property
-
+    ''' <summary>管理者 0001（パスワード admin）とスタッフ 0002（staff）の User.ini、PC.ini とマスター。</summary>
     <SetUp>
     Public Sub SetUp()
-        '管理者 0001（パスワード admin）とスタッフ 0002 の User.ini。管理者でログインした状態
-        Tmp = PathYenCheck(TestEnv.NewDataFolder("User.ini"))
+        Tmp = PathYenCheck(TestEnv.NewDataFolder({"PC.ini", "User.ini"}.Concat(ClaimScreen.Masters).ToArray()))
         File.AppendAllLines(Tmp & "User.ini", {"0002,,スタッフ,0,0,,staff"})
-        ReadUserData()
-        UserID = "0001" : UserName = "管理者" : UserAdminFlag = True : UserPassword = "admin"
+        ReDim ScheduleAllUser(0)
+        Dialogs.Reset()
+    End Sub
 
+    <TearDown>
+    Public Sub TearDown()
+        AppStart.Finish()
+        '共通スケジュールはファイルがないと読み直されないので、追加した予定を次のテストに残さない
+        ReDim ScheduleAllUser(0)
+    End Sub
+
+    ''' <summary>プログラムを開始してログインする。</summary>
+    Private Sub Login(ByVal ID As String, ByVal Password As String)
+        Main = AppStart.Start(ID, Password)
+        Assert.That(UserID, [Is].EqualTo(ID), "ログイン")
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
         Dialogs.Reset()
     End Sub
 
@@ -41,7 +49,8 @@ Public Class SettingsMenuTests
     End Function
 
     <Test>
-    Public Sub PasswordChangeIsSavedInUserIni()
+    Public Sub AChangedPasswordIsSavedInUserIniAndLogsIn()
+        Login("0001", "admin")
         Dialogs.Answer(Fill(Of Form_ChangePassword)(Sub(d)
                                  d.txtPasswordNow.Text = "admin"
                                  d.txtPasswordNew.Text = "atarasii1"
@@ -54,11 +63,15 @@ Public Class SettingsMenuTests
         Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
         Assert.That(UserRow("0001")(6), [Is].EqualTo("atarasii1"))
         Assert.That(UserRow("0002")(6), [Is].EqualTo("staff"))
-        Assert.That(UserPassword, [Is].EqualTo("atarasii1"))
+
+        '次の開始では新しいパスワードでログインできる
+        AppStart.Finish()
+        Login("0001", "atarasii1")
     End Sub
 
     <Test>
     Public Sub CancelledPasswordChangeWritesNothing()
+        Login("0001", "admin")
         UserChangePassword = "前回の変更"
         Dialogs.Answer(Fill(Of Form_ChangePassword)(Sub(d) d.btnCancel.PerformClick()))
 
@@ -72,15 +85,15 @@ Public Class SettingsMenuTests
     <Test>
     Public Sub OnlyTheAdministratorAddsAUser()
         '管理者以外は断られる
-        UserAdminFlag = False
+        Login("0002", "staff")
         Dialogs.Answer("OK")
         Main.mnuSettingUser.PerformClick()
         Assert.That(Dialogs.Seen, [Is].EqualTo({"ユーザー情報設定|ユーザー情報の設定は管理者のみ行えます。"}))
         Assert.That(UserRow("0003"), [Is].Null)
 
         '管理者は新しい ID を名前と初期パスワードで追加する
-        UserAdminFlag = True
-        Dialogs.Reset()
+        AppStart.Finish()
+        Login("0001", "admin")
         Dialogs.Answer("0003", "新人", "syoki123", "OK")
         Main.mnuSettingUser.PerformClick()
 
@@ -91,7 +104,7 @@ Public Class SettingsMenuTests
 
     <Test>
     Public Sub SharedScheduleEntryLandsInScheduleDat()
-        ReDim ScheduleAllUser(0)
+        Login("0001", "admin")
         Dim Day As Date = Today.AddDays(3).AddHours(10)
         Dialogs.Answer(Fill(Of Form_SettingSchedule)(Sub(d)
                                  d.DateTimePicker.Value = Day
@@ -109,7 +122,7 @@ Public Class SettingsMenuTests
 
     <Test>
     Public Sub CancelledScheduleLeavesTheSharedScheduleAsItWas()
-        ReDim ScheduleAllUser(0)
+        Login("0001", "admin")
         Dialogs.Answer(Fill(Of Form_SettingSchedule)(Sub(d)
                                  d.DateTimePicker.Value = Today.AddDays(3).AddHours(10)
                                  d.txtSchedule.Text = "取消する予定"
@@ -127,6 +140,7 @@ Public Class SettingsMenuTests
 
     <Test>
     Public Sub FolderChoiceLandsInPCIni()
+        Login("0001", "admin")
         Dim Net As String = Tmp & "net\"
         Dialogs.Answer(Fill(Of Form_SettingFolder)(Sub(d)
                                  d.rdiUserMulti.Checked = True
