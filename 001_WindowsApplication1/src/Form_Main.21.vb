@@ -473,6 +473,8 @@ Partial Public Class Form_Main
     Private Sub TensuranTensu_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdiTensuranTensu.CheckedChanged, rdiTensuranSyobyo.CheckedChanged
         ' Both radio buttons raise CheckedChanged on one click, so this runs twice. The layout
         ' depends only on rdiTensuranTensu.Checked, so the second run gives the same result.
+        '表示メニュー（F7）のチェックもラジオボタンに合わせる
+        mnuViewTensuranSyobyoDisplay.Checked = rdiTensuranSyobyo.Checked
         TensuranDispChange()
     End Sub
 

@@ -443,7 +443,7 @@ Partial Public Class Form_Main
         ' shown and 2 for hidden.
         If mnuViewRyoyoSyokujiNoDisplay.Checked = True Then
             mnuViewRyoyoSyokujiNoDisplay.Checked = False
-            pnlSyokujiSeikatu.Visible = True '表示
+            pnlSyokujiSeikatu.Visible = (RezeptDispType <> 1) '表示（外来のレセプトでは出さない）
             pnlRyoyoKyuhu.Visible = True '表示
             RyoyoKyuhuHyoji = 1
         Else
