@@ -1038,13 +1038,10 @@ Partial Public Class Form_Main
             WinForm = New Form_Win_CheckSystemData()
 
             AddHandler WinForm.FormClosed, AddressOf Me.Form_Win_CheckSystemData
+            ' 表示項目が未設定なら Load 中に閉じ、Closing でフラグを戻すので、表示の前に立てる
+            Win_CSDataFlag = True
             WinForm.Show()
 
-            Win_CSDataFlag = True
-
-        Else
-
-            Win_CSDataFlag = False
         End If
 
     End Sub

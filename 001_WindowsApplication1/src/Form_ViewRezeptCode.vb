@@ -233,7 +233,8 @@ Public Class Form_ViewRezeptCode
             Exit Sub
         End If
         Try
-            rtbRezeptCode.SaveFile(strFname, RichTextBoxStreamType.PlainText)
+            ' Mono の SaveFile（PlainText）は ASCII で書き、日本語が「?」になるため、Windows と同じくシステムのコードページ・CRLF で書く
+            IO.File.WriteAllBytes(strFname, System.Text.Encoding.GetEncoding(0).GetBytes(String.Join(vbCrLf, rtbRezeptCode.Lines)))
             If rdiRezeptCodeUnDisp.Checked = True Then
                 ' Masking covers only fixed fields, so free text such as comments may still
                 ' contain personal data.
