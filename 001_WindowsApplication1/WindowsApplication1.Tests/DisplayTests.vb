@@ -97,7 +97,9 @@ Public Class DisplayTests
             "CD||90|　１日|190000010|入院基本料（サンプル）|×  1",
             "CD||90|　２日|190000010|入院基本料（サンプル）|×  1",
             "CD||21|　２日|620000002|テスト錠５ｍｇ　５錠|×  1"}))
-        Main.btnDPCCoding.PerformClick()
+        '表示メニューからも同じ切り替え
+        Main.mnuViewDPCCodingDisplay.PerformClick()
+        Assert.That(Main.btnDPCCoding.Checked Or Main.mnuViewDPCCodingDisplay.Checked, [Is].False)
         Assert.That(Rows(Main), Has.Length.EqualTo(4))
     End Sub
 

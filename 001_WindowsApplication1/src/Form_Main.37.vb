@@ -218,6 +218,13 @@ Partial Public Class Form_Main
         Call TekiyoHitColor(RecNo)
 
     End Sub
+    '================================================================================================================================
+    '   表示メニューのコーディングデータ表示（ツールバーのコーディングボタンと同じ）
+    '================================================================================================================================
+    Private Sub ViewDPCCodingDisplay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuViewDPCCodingDisplay.Click
+        btnDPCCoding.PerformClick()
+        mnuViewDPCCodingDisplay.Checked = btnDPCCoding.Checked
+    End Sub
 #End Region
 
 #Region "入院・ＤＰＣ出来高の点数欄"
