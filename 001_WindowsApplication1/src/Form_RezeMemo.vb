@@ -24,8 +24,9 @@ Public Class Form_RezeMemo
         ' The size is set before the clamp below because the clamp uses Width and Height.
         Me.Left = TmpSize(0)
         Me.Top = TmpSize(1)
-        Me.Width = TmpSize(2)
-        Me.Height = TmpSize(3)
+        '最小サイズ（MinimumSize）より小さくしない（Mono は Width・Height の設定を最小サイズで止めない）
+        Me.Width = Math.Max(CInt(TmpSize(2)), Me.MinimumSize.Width)
+        Me.Height = Math.Max(CInt(TmpSize(3)), Me.MinimumSize.Height)
         ' Keeps the window on the primary screen's working area. For example, with a 1920 wide
         ' area and width 980, a stored left of 1500 becomes 940.
         If Me.Left < 0 Then
@@ -444,12 +445,10 @@ Public Class Form_RezeMemo
         Dim wAnswer As Integer
 
         If rdiEditFileImportPath.Checked = True Then
-            ' This checks the global RezeMemo_FileImportFolder. A folder picked with
-            ' btnEditFileImportPathSelect is in FImportFolder and reaches this check only after
-            ' btnSave or btnClose copies it back.
-            If Not System.IO.Directory.Exists(RezeMemo_FileImportFolder) Then
+            ' 「取り込みフォルダ選択」で選んだフォルダ（FImportFolder、保存・閉じるで設定へ書き戻す）
+            If Not System.IO.Directory.Exists(FImportFolder) Then
                 MsgBox("「取り込みフォルダ選択」で指定されたフォルダ" & vbCrLf & _
-                       vbCrLf & RezeMemo_FileImportFolder & vbCrLf & vbCrLf & _
+                       vbCrLf & FImportFolder & vbCrLf & vbCrLf & _
                        "は無効です。" & vbCrLf & vbCrLf & _
                        "取り込みフォルダを選択してください。", MsgBoxStyle.OkOnly, "ファイル選択")
                 Exit Sub
@@ -478,7 +477,7 @@ Public Class Form_RezeMemo
 
         ' Folder paths here end in "\", so a file name is simply appended. For example, "C:\imp\"
         ' & "a.pdf".
-        Dim wImportFolder As String = RezeMemo_FileImportFolder
+        Dim wImportFolder As String = FImportFolder
         Dim wImportFlag As Integer
         Me.Cursor = Cursors.WaitCursor
         For i = 0 To UBound(wFileSelect)
@@ -601,13 +600,13 @@ Public Class Form_RezeMemo
 
     Private Sub btnEditFileImportPathOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditFileImportPathOpen.Click
 
-        If Not System.IO.Directory.Exists(RezeMemo_FileImportFolder) Then
+        If Not System.IO.Directory.Exists(FImportFolder) Then
             MsgBox("「取り込みフォルダ」が指定されていないか無効です。" & vbCrLf & vbCrLf & _
                    "取り込みフォルダを選択してください。", MsgBoxStyle.OkOnly, "取込フォルダを開く")
             Exit Sub
         End If
         ' Starting a folder path opens it in the shell's file browser.
-        System.Diagnostics.Process.Start(RezeMemo_FileImportFolder)
+        System.Diagnostics.Process.Start(FImportFolder)
 
     End Sub
 
