@@ -174,8 +174,7 @@ Public Class ListsTests
         Main.cmnuKarteNoPaste.PerformClick()
         Assert.That(ClaimScreen.ListText(l), [Is].EqualTo("1|1|山田　太郎|要確認" & vbLf & "2|2|佐藤　次郎|" & vbLf & "3|3|鈴木　花子|" & vbLf & "4|99||"))
 
-        '選んだ行の更新（表示中のレセプトの番号なので、検索画面には表示中の１件）
-        Dialogs.Answer(CType(Sub(f As Form) DirectCast(f, Form_FindRezept).btnOK.PerformClick(), Action(Of Form)))
+        '選んだ行の更新（表示中のレセプトの番号なので移らない）
         l.Items(0).Selected = True
         Assert.That({Main.txtKarteNoListID.Text, Main.txtKarteNoListComment.Text}, [Is].EqualTo({"1", "要確認"}))
         Main.txtKarteNoListComment.Text = "確認済み"
@@ -203,12 +202,7 @@ Public Class ListsTests
         Assert.That(Dialogs.Seen(0), [Is].EqualTo("カルテ番号リスト削除|チェックされたカルテ番号 1件を削除してもよろしいですか？"))
         Assert.That(l.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & ":" & i.SubItems(1).Text), [Is].EqualTo({"1:1", "2:2", "3:3"}))
 
-        '行を選ぶとそのカルテ番号のレセプトへ（検索画面で選んでＯＫ）
-        Dialogs.Answer(CType(Sub(f As Form)
-                                 Dim Find As Form_FindRezept = DirectCast(f, Form_FindRezept)
-                                 Find.lsvRezeptList.Items(0).Selected = True
-                                 Find.btnOK.PerformClick()
-                             End Sub, Action(Of Form)))
+        '行を選ぶとそのカルテ番号のレセプトへ（該当が１件なので検索画面は開かずに移る）
         l.Items(2).Selected = True
         Assert.That({Main.txtDispRezeptNow.Text, Main.lblName.Text}, [Is].EqualTo({"3", "鈴木　花子"}))
 
