@@ -28,6 +28,38 @@ Public Class ListsTests
         GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
+    ''' <summary>リストの Index の行だけを選ぶ（利用者がクリックしたときと同じく、ほかの選択は外れる）。</summary>
+    Private Shared Sub Pick(ByVal l As ListView, ByVal ParamArray Index() As Integer)
+        For Each i As ListViewItem In l.Items
+            i.Selected = Index.Contains(i.Index)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 本当のマウス操作（xdotool）で、リスト l の行 Rows をつかんでコメント欄へドラッグして離す。
+    ''' 複数行は、最初の行をクリックし、Shift を押したまま最後の行をつかんで離す。xdotool が終わるまでメッセージを処理する。
+    ''' </summary>
+    Private Shared Sub DragToComment(ByVal Main As Form_Main, ByVal l As ListView, ByVal ParamArray Rows() As Integer)
+        Dim At = Function(n As Integer)
+                     Dim r As Rectangle = l.Items(n).Bounds
+                     Dim p As Point = l.PointToScreen(New Point(r.X + 30, r.Y + r.Height \ 2))
+                     Return p.X & " " & p.Y
+                 End Function
+        Dim Cmd As String = ""
+        If Rows.Length > 1 Then Cmd = "mousemove " & At(Rows(0)) & " click 1 sleep 0.6 keydown shift "
+        Dim p2 As Point = Main.txtComment.PointToScreen(New Point(10, 10))
+        Cmd &= "mousemove " & At(Rows.Last()) & " mousedown 1 sleep 0.3 mousemove_relative 5 2 sleep 0.3 mousemove " & p2.X & " " & p2.Y & " sleep 0.3 mousemove_relative 3 3 sleep 0.3 mouseup 1 keyup shift"
+        Dim Ps As New Diagnostics.ProcessStartInfo("xdotool", Cmd)
+        Ps.UseShellExecute = False
+        Using Pr As Diagnostics.Process = Diagnostics.Process.Start(Ps)
+            Dim Until As Date = Now.AddSeconds(10)
+            Do While Not Pr.HasExited And Now < Until
+                Dialogs.Pump(100)
+            Loop
+        End Using
+        Dialogs.Pump(300)
+    End Sub
+
     '================================================================================
     '   レセプトフィルタ
     '================================================================================
@@ -212,6 +244,114 @@ Public Class ListsTests
         Assert.That(l.Items.Count, [Is].EqualTo(0))
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
         Assert.That(Dialogs.Pending(), [Is].EqualTo(0))
+    End Sub
+
+    '================================================================================
+    '   摘要・傷病・DPC のコピー、コメント欄へのドラッグ
+    '================================================================================
+    <Test>
+    Public Sub TheContextMenusCopyACodeOrNameAndTheDpcMenuSaysWhenThereIsNone()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Dialogs.Reset()
+        Dim Copied As New List(Of String)
+        Dim Copy = Sub(m As ToolStripMenuItem)
+                       Clipboard.SetText("-")
+                       m.PerformClick()
+                       Copied.Add(Clipboard.GetText())
+                   End Sub
+
+        '摘要：選んだ行のレセ電コードと内容（１件目 山田 の２行目はコメント、５行目は用法）
+        Pick(Main.lsvTekiyo, 1)
+        Copy(Main.cmnuTekiyoCopyCode)
+        Pick(Main.lsvTekiyo, 4)
+        Copy(Main.cmnuTekiyoCopyContents)
+        '傷病：コードと、番号「( 1)」を除いた名称。点数欄を「症状詳記」にしたときの傷病も
+        Pick(Main.lsvSyobyo, 0)
+        Copy(Main.cmnuSyobyoCodeCopy)
+        Copy(Main.cmnuSyobyoNameCopy)
+        Main.rdiTensuranSyobyo.Checked = True
+        Pick(Main.lsvTSyobyo, 1)
+        Copy(Main.cmnuTSyobyoCodeCopy)
+        Copy(Main.cmnuTSyobyoNameCopy)
+        Main.rdiTensuranTensu.Checked = True
+        Assert.That(Copied, [Is].EqualTo({"820000001", "朝夕食後", "1000001", "高血圧症（主）", "1000002", "急性上気道炎の疑い"}))
+
+        '選択なし・DPC でないレセプトではコピーせずに知らせる
+        Dialogs.Answer("OK", "OK", "OK")
+        Pick(Main.lsvTekiyo)
+        Copy(Main.cmnuTekiyoCopyCode)
+        Copy(Main.cmnuDPCCodeCopy)
+        Copy(Main.cmnuDPCKubunCopy)
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"レセ電コードコピー|レセ電コードのコピーは、１つ選択されている状態で有効な機能です。",
+                                                "診断群分類番号コピー|診断群分類番号をコピーできません。", "診断群分類区分コピー|診断群分類区分をコピーできません。"}))
+        'DPC：表示中の診断群分類番号と区分（テストデータに BU レコードがないので DispBU が出す値を置く）
+        Main.lblDPCBunrui.Text = "060020xx99x0xx"
+        Main.lblDPCBunruiKubun.Text = "胃の悪性腫瘍　手術なし"
+        Copied.Clear()
+        Copy(Main.cmnuDPCCodeCopy)
+        Copy(Main.cmnuDPCKubunCopy)
+        Assert.That(Copied, [Is].EqualTo({"060020xx99x0xx", "胃の悪性腫瘍　手術なし"}))
+    End Sub
+
+    <Test>
+    Public Sub DraggingTekiyoAndSyobyoRowsAddsTheirColumnsToTheComment()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Dialogs.Reset()
+        Main.txtComment.Text = "確認："
+
+        '摘要の１行：種別・負担区分・識別・連番・コード・名称・点数
+        DragToComment(Main, Main.lsvTekiyo, 3)
+        '傷病の２行（コード、番号を除いた名称、開始日、転帰）
+        DragToComment(Main, Main.lsvSyobyo, 0, 1)
+        Assert.That(Main.txtComment.Text, [Is].EqualTo("確認：IY 1 21 01 620000001 サンプル錠１０ｍｇ　３錠       3×  7" & vbCrLf &
+                                                       "1000001 高血圧症（主）  6. 6. 3 " & vbCrLf & "1000002 急性上気道炎の疑い  6. 6.10 " & vbCrLf))
+        Assert.That(DADStr, [Is].Empty)
+        Assert.That(Dialogs.Seen, [Is].Empty)
+    End Sub
+
+    '================================================================================
+    '   パネルの高さ
+    '================================================================================
+    <Test>
+    Public Sub DoubleClickingAPanelTitleSetsItsHeightWithin86To800()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Main.pnlKarteNoList.Height = 142
+        Dialogs.Reset()
+        Dialogs.Answer("801", "OK", "高い", "OK", Nothing, "300")
+        For n = 1 To 4
+            Raise(Main.lblKarteNoList, "OnDoubleClick", EventArgs.Empty)
+        Next
+        Dim Prompt As String = "情報エリアサイズ変更|【 カルテ番号リスト 】 の高さを 86 ～ 800 の範囲で指定してください。" & vbCrLf & "（現在は 142 に設定されています。）"
+        Assert.That(Dialogs.Seen, [Is].EqualTo({Prompt, "情報エリアサイズ変更|設定可能範囲外の数値が入力されています。" & vbCrLf & "正しく指定されなかったため、中止します。",
+                                                Prompt, "情報エリアサイズ変更|数値以外の文字が含まれています。" & vbCrLf & "正しく指定されなかったため、中止します。",
+                                                Prompt, Prompt}))
+        Assert.That(Main.pnlKarteNoList.Height, [Is].EqualTo(300))
+    End Sub
+
+    '================================================================================
+    '   レセプトリストの保存
+    '================================================================================
+    <Test>
+    Public Sub TheClaimListIsSavedAsCsvWithALineForEveryClaim()
+        Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
+        Main.btnDispRezeptNext.PerformClick()
+        Dim Csv As String = Path.Combine(Path.GetTempPath(), "er3_lists_" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".csv")
+        Dialogs.Reset()
+        Dialogs.Answer("Yes", TestEnv.PickFiles(Csv), "OK")
+        Main.mnuFileSaveRezeptList.PerformClick()
+        Assert.That(Dialogs.Seen(0), Does.StartWith("レセプトリスト保存|今回請求分の該当項目を出力します。"))
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("レセプトリスト保存|リストを保存しました。"))
+        Dim Lines() As String = File.ReadAllLines(Csv)
+        File.Delete(Csv)
+        '見出しと１件１行（列の数は見出しと同じ。末尾の空の列は除いて比べる）
+        Assert.That(Lines(0), Does.StartWith("表示番号,社国,レセプト区分,総括明細,診療年月,請求年月,カルテ番号,氏名,氏名カナ,性別,生年月日,入外,診療科,").And.EndWith(",負担額区分"))
+        Assert.That(Lines.Select(Function(l) Split(l, ",").Length).Distinct(), [Is].EqualTo({64}))
+        Assert.That(Lines.Skip(1).Select(Function(l) l.TrimEnd(","c)), [Is].EqualTo({
+            "1,社保,医科入院外,,50606,50607,1,山田　太郎,ヤマダ　タロウ,1,3350510,外来,内科,,,,1122,06139999,１２３,４５６,,21136012,1234567,,,,,,,2,2,,,,397,397",
+            "2,社保,医科入院外,,50606,50607,2,佐藤　次郎,サトウ　ジロウ,1,3270302,外来,内科,,,,1132,06139999,２３４,５６７,,54136015,7654321,80136016,2345678,,,,,2,2,2,,,155,155,155",
+            "3,社保,医科入院,,50606,50607,3,鈴木　花子,スズキ　ハナコ,2,3200101,入院,内科,,,,1111,06139999,７８９,１０,,,,,,,,,,3,,,,,4525"}))
+        '保存のあとは先頭のレセプトへ
+        Assert.That({Main.txtDispRezeptNow.Text, Main.lblName.Text}, [Is].EqualTo({"1", "山田　太郎"}))
     End Sub
 
 End Class
