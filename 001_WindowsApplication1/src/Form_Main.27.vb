@@ -182,7 +182,7 @@ Partial Public Class Form_Main
         mnuViewHutangakuDislay.Checked = False
     End Sub
 
-    Private Sub SateiHenreiSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSateiHenreiSetup.Click
+    Private Sub SateiHenreiSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSateiHenreiSetup.Click, mnuSettingSateiHenrei.Click
         Dim f As Form_SateiHenrei
         If RezeptMax = 0 Then
             MsgBox("レセプトファイルが読み込まれていません。", MsgBoxStyle.OkOnly, "査定・返戻対策設定")
@@ -191,6 +191,7 @@ Partial Public Class Form_Main
             ' The settings dialog is modal, and the claim is redrawn afterwards to reflect any
             ' changes.
             f.ShowDialog()
+            f.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
             RezeptDisp()
         End If
     End Sub

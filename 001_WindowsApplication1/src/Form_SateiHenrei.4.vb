@@ -477,6 +477,7 @@ Partial Public Class Form_SateiHenrei
         Me.Visible = False
         Dim InputForm As New Form_MasterSearch
         InputForm.ShowDialog()
+        InputForm.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
         Me.Visible = True
 
         If MasterGetData(0) = "Cancel" Then Exit Sub
@@ -533,6 +534,7 @@ Partial Public Class Form_SateiHenrei
         RetGetStr = ""
         Dim InputForm As New Form_GetStr
         InputForm.ShowDialog()
+        InputForm.Dispose()     '閉じたダイアログは破棄する（残すと終了時に Mono のファイナライザーが落ちる）
         Dim DataStr() As String
         ' Splits on a full-width space. Only the first part, with all spaces removed, is tested
         ' for emptiness, but the whole input is stored as the name. Split of an empty string gives

@@ -6,9 +6,9 @@ Partial Public Class Form_Win_SateiView
     ''' It marks matching records in SateiInfoMatch and matching data rows in SateiDataStrMatch.
     ''' </summary>
     Private Sub MakeSateiList()
-        ' An array with only index 0, or an empty first data line, counts as no data. This exit
-        ' comes before the log is deleted, so an earlier log stays.
-        If UBound(SatInfo) = 0 Or SateiData(0) = "" Then Exit Sub
+        ' No assessment record, or an empty first data line (no assessment read), counts as no
+        ' data. A single record has upper bound 0. This exit comes before the log is deleted.
+        If UBound(SatInfo) < 0 Or SateiData(0) = "" Then Exit Sub
         Dim Cnt1, Cnt2, Cnt3 As Integer
         Dim ListCnt As Integer = 0
         Dim SatDate As String

@@ -2,8 +2,8 @@ Partial Public Class Form_Win_SateiView
     Inherits System.Windows.Forms.Form
 
     Private Sub MakeMeisaiList()
-        ' Or evaluates both sides, so SateiData(0) is read even when SatInfo's upper bound is 0.
-        If UBound(SatInfo) = 0 Or SateiData(0) = "" Then Exit Sub
+        ' Or evaluates both sides, so SateiData(0) is read even when SatInfo is empty.
+        If UBound(SatInfo) < 0 Or SateiData(0) = "" Then Exit Sub
 
         If lsvSateiList.Items.Count = 0 Then Exit Sub
 
@@ -244,7 +244,6 @@ Partial Public Class Form_Win_SateiView
 
                 DataFlag = True
                 SateiTmp = ""
-                MsgBox("No." & lsvSateiList.Items(i).SubItems(0).Text)
                 KoteiLoopStNo = SatInfo(SatInfoNo).SatRecSt
                 KoteiLoopEdNo = SatInfo(SatInfoNo).SatRecEd
                 For j = KoteiLoopStNo To KoteiLoopEdNo
@@ -497,8 +496,8 @@ Partial Public Class Form_Win_SateiView
     ''' second run gives the same result.
     ''' </summary>
     Private Sub InfoAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdiInfoAll.CheckedChanged, rdiInfoSinryo.CheckedChanged, rdiInfoSeikyu.CheckedChanged
-        ' With an upper bound of 0, the pickers and panel keep their previous state.
-        If UBound(SatInfo) = 0 Then Exit Sub
+        ' With no assessment data, the pickers and panel keep their previous state.
+        If UBound(SatInfo) < 0 Or SateiData(0) = "" Then Exit Sub
         '指定年月チェックボックス
         Dim i As Integer
         Dim strTmp As String
@@ -524,7 +523,7 @@ Partial Public Class Form_Win_SateiView
                 End If
             Next
             ' Both pickers default to the last distinct month added, which gives a one-month
-            ' range. SatInfo has at least two entries here, so there is at least one item and the
+            ' range. SatInfo has at least one entry here, so there is at least one item and the
             ' index is never -1.
             cmbNengetuSt.SelectedIndex = cmbNengetuEd.Items.Count - 1
             cmbNengetuEd.SelectedIndex = cmbNengetuEd.Items.Count - 1

@@ -206,7 +206,7 @@ Partial Public Class Form_Win_SateiView
         Outf = FreeFile()
         PrtStr = "" '書き込む内容
         PrtStr = lsvMeisaiList.Columns.Item(0).Text
-        For j = 1 To lsvMeisaiList.Columns.Count - 2
+        For j = 1 To lsvMeisaiList.Columns.Count - 1
             PrtStr = PrtStr & "," & lsvMeisaiList.Columns.Item(j).Text
         Next
 
@@ -215,7 +215,7 @@ Partial Public Class Form_Win_SateiView
             PrintLine(Outf, PrtStr)
             For j = 0 To lsvMeisaiList.Items.Count - 1
                 PrtStr = lsvMeisaiList.Items.Item(j).SubItems(0).Text '書き込む内容
-                For i = 1 To lsvMeisaiList.Columns.Count - 2
+                For i = 1 To lsvMeisaiList.Columns.Count - 1
                     PrtStr = PrtStr & "," & Replace(lsvMeisaiList.Items.Item(j).SubItems(i).Text, ",", "，")
                 Next
                 PrintLine(Outf, PrtStr)
