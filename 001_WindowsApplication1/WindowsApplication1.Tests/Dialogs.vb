@@ -60,6 +60,7 @@ Public Module Dialogs
                 If WaitTicks < 20 Then Exit Sub
                 Seen.Add("UNEXPECTED " & Title)
                 Handled.Add(f)
+                GC.SuppressFinalize(f)
                 Dim Buttons = f.Controls.OfType(Of Button)().ToList()
                 If Buttons.Count > 0 Then Buttons.Last().PerformClick() Else f.Close()
                 WaitTicks = 0
@@ -68,6 +69,8 @@ Public Module Dialogs
             WaitTicks = 0
             Seen.Add(Title)
             Handled.Add(f)
+            '閉じたダイアログのファイナライザーは持ち主（先に片付いた画面）のレイアウトに触れて Mono ごと落とすことがあるので走らせない
+            GC.SuppressFinalize(f)
             Dim Reply As Object = Replies.Dequeue()
             If TypeOf Reply Is Action(Of Form) Then
                 DirectCast(Reply, Action(Of Form))(f)
