@@ -473,6 +473,8 @@ Partial Public Class Form_Main
     Private Sub TensuranTensu_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdiTensuranTensu.CheckedChanged, rdiTensuranSyobyo.CheckedChanged
         ' Both radio buttons raise CheckedChanged on one click, so this runs twice. The layout
         ' depends only on rdiTensuranTensu.Checked, so the second run gives the same result.
+        '表示メニュー（F7）のチェックもラジオボタンに合わせる
+        mnuViewTensuranSyobyoDisplay.Checked = rdiTensuranSyobyo.Checked
         TensuranDispChange()
     End Sub
 
@@ -1036,13 +1038,10 @@ Partial Public Class Form_Main
             WinForm = New Form_Win_CheckSystemData()
 
             AddHandler WinForm.FormClosed, AddressOf Me.Form_Win_CheckSystemData
+            ' 表示項目が未設定なら Load 中に閉じ、Closing でフラグを戻すので、表示の前に立てる
+            Win_CSDataFlag = True
             WinForm.Show()
 
-            Win_CSDataFlag = True
-
-        Else
-
-            Win_CSDataFlag = False
         End If
 
     End Sub
