@@ -46,6 +46,8 @@ Public Module TestEnv
     ''' Paths を入れて［開く］を押す。
     ''' </summary>
     Public Function PickFiles(ByVal ParamArray Paths() As String) As Action(Of Form)
+        'フォルダの指定がないと Mono のダイアログはデスクトップから始め、それがないと［保存］で知らせを出す
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Return Sub(f As Form)
                    Dim NameBox = f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                    If Paths.Length = 1 Then

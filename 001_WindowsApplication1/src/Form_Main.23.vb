@@ -243,11 +243,12 @@ Partial Public Class Form_Main
                             ' There are 31 day columns, starting at 13 for SI/IY and at 17 for TO.
                             ' A non-empty column means the item was given that day. For example,
                             ' if only columns 13 and 15 are filled on an SI record, the result is
-                            ' "1日･3日".
+                            ' "1日・3日". The days are joined with the full-width "・", because the
+                            ' half-width "･" separates the hits of one claim in columns 8 to 10.
                             For DayCol = DayColStart To DayColStart + 30
                                 If wStr(DayCol) <> "" Then
                                     If SinryoDate <> "" Then
-                                        SinryoDate = SinryoDate & "･" & DayCol - DayColStart + 1 & "日"
+                                        SinryoDate = SinryoDate & "・" & DayCol - DayColStart + 1 & "日"
                                     Else
                                         SinryoDate = DayCol - DayColStart + 1 & "日"
                                     End If
