@@ -78,7 +78,7 @@ Partial Public Class Form_Main
         ' claim's start. The last claim ends at UBound(RezeptData) - 1, so the final element of
         ' RezeptData is never scanned.
         HCRecNoS = RInfo(RezeptDispNo - 1).RIRezeptDataRecNo
-        If RezeptMax_All > RezeptDispNo Then
+        If UBound(RInfo) > RezeptDispNo Then
             HCRecNoE = RInfo(RezeptDispNo).RIRezeptDataRecNo - 1
         Else
             HCRecNoE = UBound(RezeptData) - 1
@@ -100,7 +100,7 @@ Partial Public Class Form_Main
                 ' range. The others keep an end of 0, and the multi-claim loops skip them.
                 If JYUNNYU = RInfo(ForChart(j)).RISinryoDate Then
                     FutanAry(j) = RInfo(ForChart(j)).RIRezeptDataRecNo
-                    If RezeptMax_All > ForChart(j) + 1 Then
+                    If UBound(RInfo) > ForChart(j) + 1 Then
                         JyukyuAry(j) = RInfo(ForChart(j) + 1).RIRezeptDataRecNo - 1
                     Else
                         JyukyuAry(j) = UBound(RezeptData) - 1

@@ -244,6 +244,7 @@ Partial Public Class Form_Win_SateiView
 
                 DataFlag = True
                 SateiTmp = ""
+                MsgBox("No." & lsvSateiList.Items(i).SubItems(0).Text)
                 KoteiLoopStNo = SatInfo(SatInfoNo).SatRecSt
                 KoteiLoopEdNo = SatInfo(SatInfoNo).SatRecEd
                 For j = KoteiLoopStNo To KoteiLoopEdNo
@@ -497,7 +498,7 @@ Partial Public Class Form_Win_SateiView
     ''' </summary>
     Private Sub InfoAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdiInfoAll.CheckedChanged, rdiInfoSinryo.CheckedChanged, rdiInfoSeikyu.CheckedChanged
         ' With no assessment data, the pickers and panel keep their previous state.
-        If UBound(SatInfo) < 0 Or SateiData(0) = "" Then Exit Sub
+        If UBound(SatInfo) < 0 Then Exit Sub
         '指定年月チェックボックス
         Dim i As Integer
         Dim strTmp As String
