@@ -6,10 +6,10 @@
 <TestFixture>
 Public Class SearchTests
 
-    <SetUp>
+    <SetUp, TearDown>
     Public Sub ResetDialogs()
         Dialogs.Reset()
-        '検索履歴は終了時に保存し開始時に user\<ID>.ini から読む（ファイルのない新しいフォルダでは前のテストの分が残るので、閉じてから消す）
+        '検索履歴は終了時に保存し開始時に user\<ID>.ini から読む（ファイルのない新しいフォルダでは前のテストの分が残るので、閉じてから消す。後のテストにも残さない）
         Restart(False)
         ReDim SearchHistory(0)
         SearchHistoryCount = 20
