@@ -73,7 +73,13 @@ Public Module Dialogs
             GC.SuppressFinalize(f)
             Dim Reply As Object = Replies.Dequeue()
             If TypeOf Reply Is Action(Of Form) Then
-                DirectCast(Reply, Action(Of Form))(f)
+                '返事の中で起きた例外は記録してダイアログを閉じる（閉じないと次のダイアログで止まったままになる）
+                Try
+                    DirectCast(Reply, Action(Of Form))(f)
+                Catch ex As Exception
+                    Seen.Add("UNEXPECTED ERROR " & ex.Message)
+                    If f.Visible Then f.Close()
+                End Try
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox)().Any() Then
                 'InputBox
                 If Reply Is Nothing Then
