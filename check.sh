@@ -3,9 +3,11 @@
 set -e
 cd "$(dirname "$0")"
 export LC_ALL=ja_JP.UTF-8 MONO_IOMAP=all
+# a larger nursery means fewer collections, so fewer finalizers run while a form draws (see TestMain.FinalizeBetweenTests)
+export MONO_GC_PARAMS=nursery-size=64m
 dotnet build -nologo -v q 001_WindowsApplication1/WindowsApplication1.Tests
 dotnet build -nologo -v q 002_ER3Update/ER3_Update.Tests
 rc=0
-(cd 001_WindowsApplication1/WindowsApplication1.Tests/bin/Debug/net48 && mono WindowsApplication1.Tests.exe "$@") || rc=1
+(cd 001_WindowsApplication1/WindowsApplication1.Tests/bin/Debug/net48 && timeout 1200 mono WindowsApplication1.Tests.exe "$@") || rc=1
 (cd 002_ER3Update/ER3_Update.Tests/bin/Debug/net48 && mono ER3_Update.Tests.exe "$@") || rc=1
 exit $rc

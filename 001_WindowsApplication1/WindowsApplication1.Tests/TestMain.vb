@@ -2,6 +2,8 @@ Imports NUnit.Framework.Api
 Imports NUnit.Framework.Interfaces
 Imports NUnit.Framework.Internal
 
+<Assembly: TestMain.FinalizeBetweenTests>
+
 ''' <summary>
 ''' テスト実行（NUnitLite の代わりに NUnit のエンジンを直接呼ぶ）。
 ''' 引数があれば、テストの完全名に対する正規表現として絞り込む。
@@ -39,6 +41,30 @@ Public Module TestMain
         If result.FailCount > 0 Or result.PassCount = 0 Then Return 1
         Return 0
     End Function
+
+    ''' <summary>
+    ''' 各テストの後に、たまったファイナライザーをこのスレッドが待つ間に走らせる（libgdiplus は、画面の描画中に
+    ''' ファイナライザーのスレッドが GDI+ のものを片付けるとヒープを壊し、Mono ごと落ちることがある）。
+    ''' </summary>
+    <AttributeUsage(AttributeTargets.Assembly)>
+    Public Class FinalizeBetweenTests
+        Inherits Attribute
+        Implements ITestAction
+
+        Public ReadOnly Property Targets As ActionTargets Implements ITestAction.Targets
+            Get
+                Return ActionTargets.Test
+            End Get
+        End Property
+
+        Public Sub BeforeTest(test As ITest) Implements ITestAction.BeforeTest
+        End Sub
+
+        Public Sub AfterTest(test As ITest) Implements ITestAction.AfterTest
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End Sub
+    End Class
 
     Private Class Listener
         Implements ITestListener
