@@ -9,7 +9,7 @@
 Public Module AppStart
 
     ''' <summary>OnCreateMainForm を呼ぶための MyApplication。</summary>
-    Private Class StartApp
+    Friend Class StartApp
         Inherits WindowsApplication1.My.MyApplication
 
         Public Function CreateMainForm() As Form

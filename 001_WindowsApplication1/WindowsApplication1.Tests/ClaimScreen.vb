@@ -58,4 +58,9 @@ Public Module ClaimScreen
         Return Main
     End Function
 
+    ''' <summary>コントロールの Protected な OnXxx を呼んでイベントを起こす（利用者の操作の代わり）。</summary>
+    Public Sub Raise(ByVal c As Control, ByVal Method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
 End Module

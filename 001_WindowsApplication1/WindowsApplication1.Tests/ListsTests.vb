@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' レセプトフィルタ（設定・解除、登録・更新・削除・取り消し、保存したフィルタ）、カルテ番号リスト、
 ''' 摘要・傷病・DPC のコピー、摘要・傷病の行のコメント欄へのドラッグ、パネルの高さ、レセプトリストの保存。
@@ -22,11 +20,6 @@ Public Class ListsTests
     Private Shared Function FilterForm(ByVal Act As Action(Of Form_SettingFilter)) As Action(Of Form)
         Return Sub(f As Form) Act(DirectCast(f, Form_SettingFilter))
     End Function
-
-    ''' <summary>コントロールの Protected な OnXxx を呼んでイベントを起こす（利用者の操作の代わり）。</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal Method As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
 
     ''' <summary>リストの Index の行だけを選ぶ（利用者がクリックしたときと同じく、ほかの選択は外れる）。</summary>
     Private Shared Sub Pick(ByVal l As ListView, ByVal ParamArray Index() As Integer)

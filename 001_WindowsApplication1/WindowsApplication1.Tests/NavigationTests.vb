@@ -23,13 +23,13 @@ Public Class NavigationTests
 
     ''' <summary>ラベル等のクリック（Click イベント）。</summary>
     Private Shared Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>テキストボックスに文字を入れて Enter（KeyPress イベント）。</summary>
     Private Shared Sub TypeEnter(ByVal t As ToolStripTextBox, ByVal Text As String)
         t.Text = Text
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.TextBox, {New KeyPressEventArgs(ChrW(13))})
+        Raise(t.TextBox, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     Private Shared Function Rows(ByVal Main As Form_Main) As String()

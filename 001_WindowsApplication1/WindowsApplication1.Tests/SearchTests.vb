@@ -118,7 +118,7 @@ Public Class SearchTests
 
     ''' <summary>コントロールにキーを１つ打つ（KeyPress を起こす）。</summary>
     Private Shared Sub Press(ByVal c As Control, ByVal Key As Char)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(Key)})
+        Raise(c, "OnKeyPress", New KeyPressEventArgs(Key))
     End Sub
 
     ''' <summary>ツールバーのカルテ番号の欄に KarteNo を入れて Enter。</summary>

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' 表示中のレセプトに付いていく浮きウィンドウ（症状詳記、日計表・ＣＤ表、縦覧点検、査定情報、資格確認、受診日等、窓口負担額、
 ''' 他の点検システム、レセプト電算コード）と負担区分ガイド。メイン画面のボタン・メニュー・ファンクションキーのラベルから開き、
@@ -25,13 +23,13 @@ Public Class SideWindowTests
 
     ''' <summary>ラベルのクリック（Click イベント）。</summary>
     Private Shared Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>テキストボックスに文字を入れて Enter（KeyPress イベント）。</summary>
     Private Shared Sub TypeEnter(ByVal t As TextBox, ByVal Text As String)
         t.Text = Text
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New KeyPressEventArgs(ChrW(13))})
+        Raise(t, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>開いている（閉じていない）T のウィンドウ。</summary>

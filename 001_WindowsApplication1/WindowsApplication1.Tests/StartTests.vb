@@ -4,19 +4,9 @@
 <TestFixture>
 Public Class StartTests
 
-    ''' <summary>OnCreateMainForm を呼ぶためだけの MyApplication。</summary>
-    Private Class StartApp
-        Inherits WindowsApplication1.My.MyApplication
-
-        Public Function CreateMainForm() As Form
-            OnCreateMainForm()
-            Return MainForm
-        End Function
-    End Class
-
     <Test>
     Public Sub TheStartCreatesTheDefaultMainFormWithItsMenu()
-        Dim f As Form = New StartApp().CreateMainForm()
+        Dim f As Form = New AppStart.StartApp().CreateMainForm()
 
         Assert.That(f, [Is].SameAs(WindowsApplication1.My.MyProject.Forms.Form_Main))
         Dim Main As Form_Main = DirectCast(f, Form_Main)
