@@ -77,62 +77,71 @@ Public Class DataPathTests
 
     <Test>
     Public Sub ClaimFilesAreImportedAndTheirAddedInformationIsWritten()
-        Dim Dir As String = TestEnv.NewDataFolder(Masters)
-        MstStatus = 0
-        ReadMasters()
-        Assert.That(MstStatus, [Is].EqualTo(1))
+        Dim Main As Form_Main = StartProgram()
+        Dim Dir As String = ProcFolder.TrimEnd("\"c)
 
-        Dim f As New Form_SettingRezept
-        f.Show()
-        Try
-            Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), TestEnv.Data("Rezept/RECEIPTC_202406.UKE")), "Yes", "OK")
-            f.btnRezeptFileSelect.PerformClick()
-            Dim Ukes() As String = Directory.GetFiles(Path.Combine(Dir, "Rezept_Tenken"), "*.uke").Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n).ToArray()
-            Assert.That(Ukes, Has.Length.EqualTo(2))
-            Assert.That(Ukes(0), Does.Match("^202406_\d{8}_\d{4}_01_S_IKA\.uke$"))
-            Assert.That(Ukes(1), Does.Match("^202407_\d{8}_\d{4}_01_S_IKA\.uke$"))
+        '設定＞レセプトファイルを設定する（モーダル）：取り込み、月ごとに付加情報作成、［閉じる］
+        Dim Marks As New List(Of String)
+        Dim Messages As New List(Of String)
+        '作成後に出る読込ウィンドウは自分で閉じる（タイマーが見たときは、返事を次のメッセージに回す）。
+        '閉じないまま残れば記録して閉じる（テストを止めないため）
+        Dim ProgressThenOK As Action(Of Form) = Nothing
+        ProgressThenOK = Sub(d As Form)
+                             If TypeOf d Is Form_ReadRezeptAndMaster Then
+                                 Dialogs.Answer(ProgressThenOK)
+                                 Dim Wait As New Timer With {.Interval = 5000, .Enabled = True}
+                                 AddHandler Wait.Tick, Sub()
+                                                           Wait.Dispose()
+                                                           If d.Visible Then Dialogs.Seen.Add("UNEXPECTED 閉じない " & d.Text) : d.DialogResult = DialogResult.Cancel
+                                                       End Sub
+                             Else
+                                 d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                             End If
+                         End Sub
+        Dialogs.Answer(Fill(Of Form_SettingRezept)(Sub(f)
+                                 Dialogs.Answer(TestEnv.PickFiles(TestEnv.Data("Rezept/RECEIPTC_202407.UKE"), TestEnv.Data("Rezept/RECEIPTC_202406.UKE")), "Yes", "OK")
+                                 f.btnRezeptFileSelect.PerformClick()
+                                 For Each Item As ListViewItem In f.lsvNengetuList.Items
+                                     Item.Selected = True
+                                     Marks.Add(f.lsvRezeptList.Items(0).SubItems(7).Text)
+                                     Dialogs.Answer(ProgressThenOK)
+                                     f.btnOtherFileCreate.PerformClick()
+                                     Marks.Add(f.lsvRezeptList.Items(0).SubItems(7).Text)
+                                     Messages.Add(Dialogs.Seen.Last())
+                                 Next
+                                 Dialogs.Answer("Yes")
+                                 f.btnClose.PerformClick()
+                                                   End Sub))
+        Main.mnuSettingRezept.PerformClick()
 
-            Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(Marks, [Is].EqualTo({"×", "〇", "×", "〇"}))
+        Assert.That(Messages, Has.Count.EqualTo(2).And.All.EqualTo("レセプトファイル設定|レセプト付加情報ファイルを作成しました。"))
+        Dim Ukes() As String = Directory.GetFiles(Path.Combine(Dir, "Rezept_Tenken"), "*.uke").Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n).ToArray()
+        Assert.That(Ukes, Has.Length.EqualTo(2))
+        Assert.That(Ukes(0), Does.Match("^202406_\d{8}_\d{4}_01_S_IKA\.uke$"))
+        Assert.That(Ukes(1), Does.Match("^202407_\d{8}_\d{4}_01_S_IKA\.uke$"))
 
-            '月ごとに付加情報作成。作成後に出る読込ウィンドウは自分で閉じるが、その前にタイマーが見れば返事を一つ取る
-            Dim ProgressOrOK As Action(Of Form) = Sub(d As Form)
-                                                      If TypeOf d Is Form_ReadRezeptAndMaster Then Exit Sub
-                                                      d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                                                  End Sub
-            For Each Item As ListViewItem In f.lsvNengetuList.Items
-                Item.Selected = True
-                Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("×"))
-                Dialogs.Reset()
-                Dialogs.Answer(ProgressOrOK, "OK")
-                f.btnOtherFileCreate.PerformClick()
-                Assert.That(f.lsvRezeptList.Items(0).SubItems(7).Text, [Is].EqualTo("〇"))
-                Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
-                Assert.That(Dialogs.Seen.Last(), Does.Contain("レセプト付加情報ファイルを作成しました。"))
-            Next
+        Dim Uke As String = Path.Combine(Dir, "Rezept_Tenken", Ukes(1))
+        Dim Inf() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".inf"))
+        Assert.That(Inf, Has.Length.EqualTo(3))
+        Assert.That(Inf.Select(Function(l) Split(l, ",").Length), Has.All.EqualTo(50))
+        '表示No, 氏名, 入外, 請求年月, 診療年月, 公費, 実日数, 点数
+        Dim Cols = Inf.Select(Function(l) Split(l, ",")).Select(Function(c) String.Join("|", c(0), c(8), c(12), c(14), c(15), c(24), c(25), c(26))).ToArray()
+        Assert.That(Cols, [Is].EqualTo({"1|山田　太郎|1|50607|50606|21136012|2|397",
+                                         "2|佐藤　次郎|1|50607|50606|54136015･80136016|2|155",
+                                         "3|鈴木　花子|2|50607|50606||3|4525"}))
 
-            Dim Uke As String = Path.Combine(Dir, "Rezept_Tenken", Ukes(1))
-            Dim Inf() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".inf"))
-            Assert.That(Inf, Has.Length.EqualTo(3))
-            Assert.That(Inf.Select(Function(l) Split(l, ",").Length), Has.All.EqualTo(50))
-            '表示No, 氏名, 入外, 請求年月, 診療年月, 公費, 実日数, 点数
-            Dim Cols = Inf.Select(Function(l) Split(l, ",")).Select(Function(c) String.Join("|", c(0), c(8), c(12), c(14), c(15), c(24), c(25), c(26))).ToArray()
-            Assert.That(Cols, [Is].EqualTo({"1|山田　太郎|1|50607|50606|21136012|2|397",
-                                             "2|佐藤　次郎|1|50607|50606|54136015･80136016|2|155",
-                                             "3|鈴木　花子|2|50607|50606||3|4525"}))
-
-            'コードはすべてマスターにあり、診療年月に有効（.con の 2 列目が 1）
-            Dim Con() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".con"))
-            Assert.That(Con, Has.Length.EqualTo(File.ReadAllLines(Uke).Length))
-            Dim Coded = Con.Where(Function(l) {"SY", "SI", "IY", "TO", "CO"}.Contains(Mid(l, 1, 2))).ToArray()
-            Assert.That(Coded, Has.Length.EqualTo(15))
-            Assert.That(Coded.Select(Function(l) Split(l, ",")(2)), Has.All.EqualTo("1"))
-            Assert.That(Con, Has.Some.StartsWith("SY,1000002,1,急性上気道炎の疑い,"))
-            Assert.That(Con, Has.Some.StartsWith("SI,190600001,1,サンプル病棟１,"))
-            Assert.That(Con, Has.Some.StartsWith("CO,820000001,1,サンプル定型コメント,"))
-            Assert.That(File.ReadAllLines(Path.ChangeExtension(Uke, ".sta")), [Is].EqualTo({"1,,,,,,", "2,,,,,,", "3,,,,,,"}))
-        Finally
-            f.Dispose()
-        End Try
+        'コードはすべてマスターにあり、診療年月に有効（.con の 2 列目が 1）
+        Dim Con() As String = File.ReadAllLines(Path.ChangeExtension(Uke, ".con"))
+        Assert.That(Con, Has.Length.EqualTo(File.ReadAllLines(Uke).Length))
+        Dim Coded = Con.Where(Function(l) {"SY", "SI", "IY", "TO", "CO"}.Contains(Mid(l, 1, 2))).ToArray()
+        Assert.That(Coded, Has.Length.EqualTo(15))
+        Assert.That(Coded.Select(Function(l) Split(l, ",")(2)), Has.All.EqualTo("1"))
+        Assert.That(Con, Has.Some.StartsWith("SY,1000002,1,急性上気道炎の疑い,"))
+        Assert.That(Con, Has.Some.StartsWith("SI,190600001,1,サンプル病棟１,"))
+        Assert.That(Con, Has.Some.StartsWith("CO,820000001,1,サンプル定型コメント,"))
+        Assert.That(File.ReadAllLines(Path.ChangeExtension(Uke, ".sta")), [Is].EqualTo({"1,,,,,,", "2,,,,,,", "3,,,,,,"}))
     End Sub
 
     <Test>

@@ -38,6 +38,12 @@ Public Module Dialogs
         Handled.Clear()
     End Sub
 
+    ''' <summary>モーダルの画面 T を受け取り、その画面の操作 Steps をタイマーの Tick が終わってから行う返事（Tick の中ではタイマーが
+    ''' 再び動かず、画面のボタンが出すメッセージボックスに答えられないため）。</summary>
+    Public Function Fill(Of T As Form)(ByVal Steps As Action(Of T)) As Action(Of Form)
+        Return Sub(f As Form) f.BeginInvoke(New MethodInvoker(Sub() Steps(DirectCast(f, T))))
+    End Function
+
     Public Function Pending() As Integer
         Return Replies.Count
     End Function

@@ -7,14 +7,6 @@ Imports System.Reflection
 <TestFixture>
 Public Class ScheduleMemoTests
 
-    ''' <summary>モーダルの画面 T を受け取り、その画面の操作 Steps をダイアログの返事が終わってから行う（中でメッセージが出るため）。</summary>
-    Private Function Fill(Of T As Form)(ByVal Steps As Action(Of T)) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim d As T = DirectCast(f, T)
-                   d.BeginInvoke(New Action(Sub() Steps(d)))
-               End Sub
-    End Function
-
     Private Function UserIni() As String
         Return File.ReadAllText(MainFolder & "user\" & UserID & ".ini")
     End Function

@@ -31,9 +31,13 @@ Public Class SearchTests
         Return Main
     End Function
 
+    ''' <summary>Type と Pick が答えた検索画面。</summary>
+    Private Shared ReadOnly Answered As New List(Of Form)
+
     ''' <summary>Form_PatientSearch に Text を入れて［検索］を押す返事。</summary>
     Private Shared Function Type(ByVal Text As String) As Action(Of Form)
         Return Sub(f As Form)
+                   Answered.Add(f)
                    Dim p As Form_PatientSearch = DirectCast(f, Form_PatientSearch)
                    p.txtSearchStr.Text = Text
                    p.btnSearchRun.PerformClick()
@@ -43,6 +47,7 @@ Public Class SearchTests
     ''' <summary>Form_FindRezept の一覧（表示番号の列）を記録し、表示番号 DispNo の行を選んで［OK］を押す返事。</summary>
     Private Shared Function Pick(ByVal DispNo As Integer, ByVal Listed As List(Of String)) As Action(Of Form)
         Return Sub(f As Form)
+                   Answered.Add(f)
                    Dim r As Form_FindRezept = DirectCast(f, Form_FindRezept)
                    For Each i As ListViewItem In r.lsvRezeptList.Items
                        Listed.Add(i.SubItems(3).Text & " " & i.SubItems(5).Text)
@@ -61,6 +66,7 @@ Public Class SearchTests
     Public Sub EachPatientSearchFindsItsClaimsJumpsToThePickedOneAndRecordsIt()
         Dim Main As Form_Main = OpenTwoMonths()
         Dim Listed As New List(Of String)
+        Answered.Clear()
 
         'カルテ番号（全角で入力）：2024/07 と 2024/06 の山田、2024/06 の方へ（参照モードになる）
         Dialogs.Answer(Type("１"), Pick(4, Listed))
@@ -114,6 +120,8 @@ Public Class SearchTests
 
         '見つけたレセプトは新しい順に検索履歴へ
         Assert.That(History(Main), [Is].EqualTo({"2 5 佐藤　次郎", "1 1 山田　太郎", "2 2 佐藤　次郎", "3 3 鈴木　花子", "1 4 山田　太郎"}))
+        '閉じた検索画面は破棄されている（残すと、そのファイナライザーが Mono ごと落とすことがある）
+        Assert.That(Answered.Select(Function(f) f.Name & " " & f.IsDisposed).ToArray(), Has.Length.EqualTo(10).And.All.EndsWith(" True"))
     End Sub
 
     ''' <summary>コントロールにキーを１つ打つ（KeyPress を起こす）。</summary>
@@ -143,6 +151,10 @@ Public Class SearchTests
         Assert.That({RezeptDispNo, BackupRezeptNo}, [Is].EqualTo({5, 1}))
         Assert.That(Main.lblName.Text, [Is].EqualTo("佐藤　次郎"))
         Assert.That(History(Main), [Is].EqualTo({"2 5 佐藤　次郎"}))
+        '空の欄も設計どおりの幅で、クリックして入力できる
+        Main.txtKarteNo.Text = ""
+        Main.ToolStrip1.PerformLayout()
+        Assert.That(Main.txtKarteNo.Width, [Is].EqualTo(148))
 
         '見つからないカルテ番号（一覧の Load 中に出る知らせには、一覧の後に答える）
         Dialogs.Answer(CType(Sub(f As Form)
@@ -215,12 +227,13 @@ Public Class SearchTests
         Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
     End Sub
 
-    ''' <summary>Form_ConsulSearch で文字列を直接指定し、今回請求分（SearchMode 1）を検索する返事。</summary>
-    Private Shared Function SearchDirect(ByVal Text As String) As Action(Of Form)
+    ''' <summary>Form_ConsulSearch で文字列を直接指定し、今回請求分（SearchMode 1）か、All なら全読み込みレセプトを検索する返事。</summary>
+    Private Shared Function SearchDirect(ByVal Text As String, Optional ByVal All As Boolean = False) As Action(Of Form)
         Return Sub(f As Form)
                    Dim c As Form_ConsulSearch = DirectCast(f, Form_ConsulSearch)
                    c.rdiDirectSearch.Checked = True
-                   c.rdiNowSeikyu.Checked = True
+                   c.rdiNowSeikyu.Checked = Not All
+                   c.rdiAllSeikyu.Checked = All
                    c.btnAllSelect.PerformClick()
                    c.txtSearchStr.Text = Text
                    c.btnSearchRun.PerformClick()
@@ -269,6 +282,13 @@ Public Class SearchTests
             "表示番号,社国,診療年月,カルテ番号,氏名,診療科,入外,レセ電コード,該当診療行為,算定日,入院年月日,退院年月日",
             "2,社保,50606,2,佐藤　次郎,内科,外来,112007410,再診料,5日・12日,,"}))
         Assert.That(Folder_SearchListFolder, [Is].EqualTo(ProcFolder))
+
+        '全読み込みレセプトでは縦覧の 2024/06 分も見る：最後のレセプト（表示番号 5 の佐藤）まで
+        Dialogs.Answer(SearchDirect("再診", True), "OK")
+        Main.btnSearchListMake.PerformClick()
+        Assert.That(Dialogs.Seen.Last(), Does.StartWith("文字列検索|検索の結果、3件のレセプトが該当しました。"))
+        Assert.That(Main.lsvSearchList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(5).Text),
+                    [Is].EqualTo({"1 山田　太郎", "2 佐藤　次郎", "5 佐藤　次郎"}))
     End Sub
 
     <Test>

@@ -32,14 +32,6 @@ Public Class SettingsMenuTests
         Dialogs.Reset()
     End Sub
 
-    ''' <summary>
-    ''' ダイアログを受け取って操作する返事。タイマーの Tick の中ではタイマーが再び動かず、ダイアログのボタンが出す
-    ''' メッセージボックスに答えられないので、Tick が終わってから操作する。
-    ''' </summary>
-    Private Shared Function Fill(Of T As Form)(ByVal Act As Action(Of T)) As Action(Of Form)
-        Return Sub(f As Form) f.BeginInvoke(New MethodInvoker(Sub() Act(DirectCast(f, T))))
-    End Function
-
     ''' <summary>User.ini の ID の行（項目の配列）。</summary>
     Private Function UserRow(ByVal ID As String) As String()
         For Each rec In File.ReadAllLines(Tmp & "User.ini")

@@ -78,6 +78,22 @@ Public Class StartupTests
     End Sub
 
     <Test>
+    Public Sub AFirstRunWhoseFolderSetupIsCancelledEndsWithoutWritingPCIni()
+        Dim Folder As String = TestEnv.NewDataFolder()
+        Dim SettingPC As Action(Of Form) = Fill(Of Form_SettingPC)(Sub(P)
+                                                                       P.rdiAdminPC.Checked = True
+                                                                       P.btnOK.PerformClick()
+                                                                   End Sub)
+
+        Dim Main As Form_Main = AppStart.Start(SettingPC, Fill(Of Form_SettingFolder)(Sub(P) P.btnCancel.PerformClick()), "Yes")
+
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("フォルダー設定|フォルダー設定を中止しますか？"))
+        Assert.That(Dialogs.Seen, Has.None.Contains("UNEXPECTED"))
+        Assert.That(Main.IsDisposed, [Is].True)
+        Assert.That(File.Exists(Path.Combine(Folder, "PC.ini")), [Is].False)
+    End Sub
+
+    <Test>
     Public Sub ClosingSavesTheUserIniAndTheNextStartShowsItAgain()
         Dim U() As String = FirstUser()
         Dim Folder As String = TestEnv.NewDataFolder({"PC.ini", "User.ini"}.Concat(Masters).ToArray())

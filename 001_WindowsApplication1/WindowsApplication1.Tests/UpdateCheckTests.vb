@@ -92,12 +92,15 @@ Public Class UpdateCheckTests
     End Function
 
     <Test>
-    Public Sub ANewerProgramInTheSharedFolderStartsTheUpdaterAndClosesTheMainForm()
-        'プログラムのフォルダ：このテストの出力フォルダ（ER3_Update.exe がある）を、プログラムと同じく「\」で終わる形で
+    Public Sub ANewerProgramInTheSharedFolderStartsTheUpdaterOnlyOnceTheMainFormHasClosed()
+        'ログインしたメイン画面。プログラムのフォルダはこのテストの出力フォルダ（ER3_Update.exe がある）を、プログラムと同じく「\」で終わる形で
+        Main = ClaimScreen.StartProgram()
+        Main.Timer_UpdateCheck.Enabled = False
         ProcFolder = PathYenCheck(Application.StartupPath)
+        MultiUser = "1" : NetworkFolder = NetFolder : MainFolder = NetFolder
+        IO.Directory.CreateDirectory(NetFolder & "user")
         IO.File.Copy(ProcFolder & "E-Rezept3.exe", NetFolder & "E-Rezept3.exe")
         Dim NetVer As New Version(FileVersionInfo.GetVersionInfo(NetFolder & "E-Rezept3.exe").FileVersion)
-        UserID = ""
         Dim Before As List(Of Integer) = ProcessesWith("ER3_Update.exe")
 
         '同じバージョン：何もしない
@@ -107,9 +110,18 @@ Public Class UpdateCheckTests
         Assert.That(Dialogs.Seen, [Is].Empty)
         Assert.That(Main.IsDisposed, [Is].False)
 
-        '実行中のものより新しい：知らせて ER3_Update.exe を起動し、自分は終了する
+        '実行中のものより新しい：知らせて終了を確かめる。いいえなら終了せず、ER3_Update.exe も起動しない
         ProcVer = New Version(0, 9, 0, 0)
-        Dialogs.Answer("OK")
+        Dialogs.Answer("OK", "No")
+        Main.UpdateCheck_Start()
+        Dialogs.Pump(1000)
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("E-Rezept3 終了|E-Rezept3を終了しますか？"))
+        Assert.That(Main.IsDisposed, [Is].False)
+        Assert.That(ProcessesWith("ER3_Update.exe").Except(Before), [Is].Empty)
+
+        'はい：ユーザー設定を保存して終了してから、ER3_Update.exe を起動する
+        Dialogs.Answer("OK", "Yes")
+        Main.UpdateCheck_Start()
         Dim Until As Date = Now.AddSeconds(5)
         Do While Not Main.IsDisposed And Now < Until
             Dialogs.Pump(100)
@@ -123,11 +135,12 @@ Public Class UpdateCheckTests
             p.WaitForExit(5000)
         Next
 
-        Assert.That(Dialogs.Seen.Count, [Is].EqualTo(1), String.Join(" / ", Dialogs.Seen))
-        Assert.That(Dialogs.Seen(0), Does.Contain("バージョンアップ"))
+        Assert.That(Dialogs.Seen.Count, [Is].EqualTo(4), String.Join(" / ", Dialogs.Seen))
+        Assert.That(Dialogs.Seen(2), Does.Contain("バージョンアップ"))
         Assert.That(Started.Count, [Is].EqualTo(1))
         Assert.That(Running, [Is].EqualTo(1))
         Assert.That(Main.IsDisposed, [Is].True)
+        Assert.That(File.Exists(Path.Combine(NetFolder, "user", "0001.ini")))
     End Sub
 
 End Class

@@ -27,6 +27,7 @@ Partial Public Class Form_Main
         Dim OpenFile As New Form_OpenRezept
 
         OpenFile.ShowDialog()
+        OpenFile.Dispose()
 
         ' The dialog sets this flag when loading should go ahead. On cancel nothing below runs,
         ' and the data already loaded stays as it was.

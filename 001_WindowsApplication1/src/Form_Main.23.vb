@@ -64,6 +64,7 @@ Partial Public Class Form_Main
         '検索文字列の条件入力
         Dim Form_ConsulSearch As New Form_ConsulSearch
         Form_ConsulSearch.ShowDialog()
+        Form_ConsulSearch.Dispose()
         If SearchStrFlag = False Then
             Exit Sub
         End If
@@ -128,10 +129,10 @@ Partial Public Class Form_Main
             tss_pgbProgress.Value = RCount
             StatusStrip.Refresh()
             RezeptDataStrStart = RInfo(RCount).RIRezeptDataRecNo
-            ' A claim ends one record before the next claim's start record. Claims at or past
-            ' RezeptMax_All are not bounded that way, so the end is found by scanning forward to a
-            ' "GO" record, which is included in the range.
-            If RCount < RezeptMax_All Then
+            ' A claim ends one record before the next claim's start record. The last claim has no
+            ' next one (RInfo(RezeptMax_All) is the empty slot after it), so its end is found by
+            ' scanning forward to a "GO" record, which is included in the range.
+            If RCount + 1 < RezeptMax_All Then
                 RezeptDataStrEnd = RInfo(RCount + 1).RIRezeptDataRecNo - 1
             Else
                 RezeptDataStrEnd = RezeptDataStrStart
@@ -567,6 +568,7 @@ Partial Public Class Form_Main
         SrcPatientStr = ""      '元に戻す
         Dim Form_PatientSearch As New Form_PatientSearch
         Form_PatientSearch.ShowDialog()
+        Form_PatientSearch.Dispose()
         ' Full-width input is made half-width and trimmed. An empty result or "0" is treated as no
         ' search.
         Dim sch As String = StrConv(SrcPatientStr, vbNarrow)    '全角を半角
@@ -582,6 +584,7 @@ Partial Public Class Form_Main
         SrcKarteNo = sch    'グローバル変数に結果娑を入れる
         Dim Form_FindRezept As New Form_FindRezept
         Form_FindRezept.ShowDialog()
+        Form_FindRezept.Dispose()
         ' SrcRezeptNo 0 means nothing was found. The view is switched only to a different claim,
         ' but the history is recorded whenever the found claim is the current one or becomes it.
         If SrcRezeptNo <> 0 And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then

@@ -11,6 +11,7 @@ Partial Public Class Form_Main
             SrcPatientStr = ""
             Dim Nf As New Form_PatientSearch
             Nf.ShowDialog()
+            Nf.Dispose()
             ' Widening turns half-width spaces into full-width ones first, so the Replace removes
             ' both kinds: "山田 太郎" becomes "山田太郎".
             Dim SrcStr As String = Replace(StrConv(SrcPatientStr, VbStrConv.Wide), "　", "")
@@ -22,6 +23,7 @@ Partial Public Class Form_Main
             If Len(SrcName) Then
                 Dim Fs As New Form_FindRezept
                 Fs.ShowDialog()
+                Fs.Dispose()
                 ' For a numeric SrcRezeptNo, Nothing compares as zero, meaning no receipt was
                 ' picked. If the picked receipt is already on screen, only the history is updated.
                 If SrcRezeptNo <> Nothing And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then
@@ -44,6 +46,7 @@ Partial Public Class Form_Main
             SrcPatientStr = ""
             Dim Nf As New Form_PatientSearch
             Nf.ShowDialog()
+            Nf.Dispose()
             Dim SrcStr As String = SrcPatientStr
             SrcStr = Trim(Replace(Replace(SrcStr, "　", ""), " ", ""))
             If SrcStr = "" Then
@@ -55,6 +58,7 @@ Partial Public Class Form_Main
             If Len(SrcName) Then
                 Dim Fs As New Form_FindRezept
                 Fs.ShowDialog()
+                Fs.Dispose()
                 If SrcRezeptNo <> Nothing And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then
                     Call DispChengeRezept(SrcRezeptNo)
                     Call SearchHistoryRegist(RezeptDispNo - 1)
@@ -73,6 +77,7 @@ Partial Public Class Form_Main
             SrcPatientStr = ""
             Dim Nf As New Form_PatientSearch
             Nf.ShowDialog()
+            Nf.Dispose()
             Dim SrcStr As String = SrcPatientStr
             SrcStr = Trim(SrcStr)
             If SrcStr = "" Then
@@ -100,6 +105,7 @@ Partial Public Class Form_Main
             If Len(SrcBirth) Then
                 Dim Fs As New Form_FindRezept
                 Fs.ShowDialog()
+                Fs.Dispose()
                 If SrcRezeptNo <> Nothing And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then
                     Call DispChengeRezept(SrcRezeptNo)
                     Call SearchHistoryRegist(RezeptDispNo - 1)
@@ -119,6 +125,7 @@ Partial Public Class Form_Main
             SrcPatientStr = ""
             Dim Nf As New Form_PatientSearch
             Nf.ShowDialog()
+            Nf.Dispose()
             Dim SrcStr As String = SrcPatientStr
             SrcStr = Trim(Replace(Replace(SrcStr, "　", ""), " ", ""))
             If SrcStr = "" Then
@@ -130,6 +137,7 @@ Partial Public Class Form_Main
             If Len(SrcName) Then
                 Dim Fs As New Form_FindRezept
                 Fs.ShowDialog()
+                Fs.Dispose()
                 If SrcRezeptNo <> Nothing And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then
                     Call DispChengeRezept(SrcRezeptNo)
                     Call SearchHistoryRegist(RezeptDispNo - 1)
@@ -287,11 +295,13 @@ Partial Public Class Form_Main
             SrcMode = 1
             Dim frm As New Form_FindRezept
             frm.ShowDialog()
+            frm.Dispose()
         Else
             If RInfo(CInt(lsvSearchHistory.SelectedItems.Item(0).SubItems.Item(6).Text) - 1).RSKarteNo <> lsvSearchHistory.SelectedItems.Item(0).SubItems.Item(0).Text Then
                 SrcMode = 1
                 Dim frm As New Form_FindRezept
                 frm.ShowDialog()
+                frm.Dispose()
             Else
                 SrcRezeptNo = CInt(lsvSearchHistory.SelectedItems.Item(0).SubItems.Item(6).Text)
             End If
@@ -475,6 +485,7 @@ Partial Public Class Form_Main
         MasterSearchCode = SrcWord
         Dim MS As New Form_MasterSearch
         MS.ShowDialog()
+        MS.Dispose()
         ' Reset after the modal dialog closes so the next plain master search starts empty.
         MasterSearchCode = ""
     End Sub
@@ -498,6 +509,7 @@ Partial Public Class Form_Main
         MasterSearchCode = SrcWord
         Dim MS As New Form_MasterSearch
         MS.ShowDialog()
+        MS.Dispose()
         MasterSearchCode = ""
     End Sub
 
@@ -520,6 +532,7 @@ Partial Public Class Form_Main
         MasterSearchCode = SrcWord
         Dim MS As New Form_MasterSearch
         MS.ShowDialog()
+        MS.Dispose()
         MasterSearchCode = ""
     End Sub
 
@@ -534,6 +547,7 @@ Partial Public Class Form_Main
         MasterSearchCode = SrcWord
         Dim MS As New Form_MasterSearch
         MS.ShowDialog()
+        MS.Dispose()
         MasterSearchCode = ""
     End Sub
 
@@ -542,6 +556,7 @@ Partial Public Class Form_Main
         MasterSearchCode = ""
         Dim MS As New Form_MasterSearch
         MS.ShowDialog()
+        MS.Dispose()
     End Sub
 
     Private Sub ToolSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolSchedule.Click

@@ -40,6 +40,7 @@ Partial Public Class Form_Main
 
         With New Form_SettingFilter
             .ShowDialog()
+            .Dispose()
         End With
 
         ' The settings dialog leaves FilterRunFlag False when no filter should run.

@@ -57,6 +57,7 @@ Partial Public Class Form_Main
             'カルテ番号検索フォームを開く
             Dim f As New Form_FindRezept()
             f.ShowDialog()
+            f.Dispose()
 
             ' SrcRezeptNo is expected to be set by the search dialog. A value of 0 means no claim
             ' was chosen, so the display stays where it is.

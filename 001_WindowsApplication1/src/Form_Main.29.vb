@@ -598,6 +598,7 @@ Partial Public Class Form_Main
         Dim Sform As New Form_FindRezept
 
         Sform.ShowDialog()
+        Sform.Dispose()
 
         ' CInt needs txtDispRezeptNow to hold a number.
         If SrcRezeptNo <> 0 And SrcRezeptNo <> CInt(txtDispRezeptNow.Text) Then

@@ -18,10 +18,12 @@ Partial Public Class Form_Main
         '２．初回起動（PC.iniなし）：開始準備
         If System.IO.File.Exists(ProcFolder & "PC.ini") = False Then
             ' OKでAdminPCは1（管理者用）か2（その他のユーザー用）になる。キャンセルでは0のまま
-            AdminPC = "0"
+            ' 管理者用のフォルダー設定を終えるとMultiUserは0か1になる。キャンセルでは空のまま（キャンセルと同じく終える）
+            AdminPC = "0" : MultiUser = ""
             Dim SettingPC As New Form_SettingPC
             SettingPC.ShowDialog()
-            If AdminPC = "0" Then
+            SettingPC.Dispose()
+            If AdminPC = "0" Or MultiUser = "" Then
                 Me.Close()
                 Exit Sub
             End If
@@ -60,11 +62,13 @@ Partial Public Class Form_Main
         ScheduleDispFlag = 0
         Dim NotifySchedule As New Form_NotifySchedule
         NotifySchedule.ShowDialog()
+        NotifySchedule.Dispose()
 
         '９．マスター読込
         ReadMasterRezeptFlag = 0
         Dim ReadMasterRezept As New Form_ReadRezeptAndMaster
         ReadMasterRezept.ShowDialog()
+        ReadMasterRezept.Dispose()
 
         '１０．共有ファイルの更新チェック開始
         Call UpdateCheck_Start()

@@ -34,10 +34,11 @@ Partial Public Class Form_Main
             If NetVer > ProcVer Then
                 MsgBox("新しいバージョンのE-Rezept3（Ver." & NetVer.Major & "." & NetVer.Minor & "." & NetVer.Revision & "）があります。" & vbCrLf & _
                        "E-Rezept3を終了してバージョンアップします。", MsgBoxStyle.Information, "E-Rezept3 バージョンアップ")
-                'Mono は「\」をフォルダの区切りと見ず、起動したプログラムが自分のフォルダを取り違えるため、区切りを直して起動する
-                Process.Start(Replace(ProcFolder, "\", IO.Path.DirectorySeparatorChar) & "ER3_Update.exe")
                 'ER3_Update.exeは実行中のE-Rezept3をプロセス名で探して終了させるが、Mono上ではプロセス名がmonoのため見つからない。自分で終了する
                 Me.Close()
+                '終了を確かめて（ユーザー設定を保存して）終了したときだけ起動する。「いいえ」なら続ける
+                'Mono は「\」をフォルダの区切りと見ず、起動したプログラムが自分のフォルダを取り違えるため、区切りを直して起動する
+                If Me.IsDisposed Then Process.Start(Replace(ProcFolder, "\", IO.Path.DirectorySeparatorChar) & "ER3_Update.exe")
                 Exit Sub
             End If
         End If
@@ -59,6 +60,7 @@ Partial Public Class Form_Main
                     ScheduleDispFlag = 2
                     Dim fNotify As New Form_NotifySchedule
                     fNotify.ShowDialog()
+                    fNotify.Dispose()
                 Case "ER3MST_B.mst", "ER3MST_Z.mst", "ER3MST_S.mst", "ER3MST_Y.mst", "ER3MST_T.mst", "ER3MST_C.mst", "ER3MST_K.mst"
                     MstChange = True
                 Case "DPC" & UseDPCMaster & "A.csv", "DPC" & UseDPCMaster & "B.csv"
@@ -72,11 +74,13 @@ Partial Public Class Form_Main
             ReadMasterRezeptFlag = 0
             Dim fMaster As New Form_ReadRezeptAndMaster
             fMaster.ShowDialog()
+            fMaster.Dispose()
         End If
         If DPCChange = True Then
             ReadMasterRezeptFlag = 1
             Dim fDPC As New Form_ReadRezeptAndMaster
             fDPC.ShowDialog()
+            fDPC.Dispose()
         End If
 
         Timer_UpdateCheck.Enabled = True

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Borderless, topmost progress window with no control box, so the user cannot close it. Load must
-''' always reach Me.Close, including when a loader fails or returns early.
+''' always reach its end (which closes it), including when a loader fails or returns early.
 ''' </summary>
 Public Class Form_ReadRezeptAndMaster
 
@@ -24,8 +24,9 @@ Public Class Form_ReadRezeptAndMaster
         End If
 
         ' Reached on success, early exit and caught failure alike. Each loader handles its own
-        ' errors and messages.
-        Me.Close()
+        ' errors and messages. Every caller shows this form with ShowDialog: setting DialogResult
+        ' ends that modal loop (Mono ignores Close while another modal form is the active one).
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
