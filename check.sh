@@ -3,6 +3,8 @@
 set -e
 cd "$(dirname "$0")"
 export LC_ALL=ja_JP.UTF-8 MONO_IOMAP=all
+# the Windows fonts that the forms name, mapped to the IPA fonts (stubs/fonts.conf)
+export FONTCONFIG_FILE="$PWD/stubs/fonts.conf"
 # a larger nursery means fewer collections, so fewer finalizers run while a form draws (see TestMain.FinalizeBetweenTests)
 export MONO_GC_PARAMS=nursery-size=64m
 dotnet build -nologo -v q 001_WindowsApplication1/WindowsApplication1.Tests

@@ -154,7 +154,7 @@ Public Class SearchTests
         '空の欄も設計どおりの幅で、クリックして入力できる
         Main.txtKarteNo.Text = ""
         Main.ToolStrip1.PerformLayout()
-        Assert.That(Main.txtKarteNo.Width, [Is].EqualTo(148))
+        Assert.That(Main.txtKarteNo.Bounds.Width, [Is].EqualTo(148))
 
         '見つからないカルテ番号（一覧の Load 中に出る知らせには、一覧の後に答える）
         Dialogs.Answer(CType(Sub(f As Form)

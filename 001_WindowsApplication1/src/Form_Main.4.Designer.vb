@@ -805,8 +805,8 @@ Partial Public Class Form_Main
         Me.ToolStripLabel1.Text = "ｶﾙﾃ"
         Me.txtKarteNo.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txtKarteNo.Name = "txtKarteNo"
-        Me.txtKarteNo.AutoSize = False
         Me.txtKarteNo.Size = New System.Drawing.Size(148, 25)
+        Me.txtKarteNo.TextBox.MinimumSize = New System.Drawing.Size(148, 0)
         Me.txtKarteNo.Text = "99999999999999999999"
         Me.txtKarteNo.ToolTipText = "【カルテ番号で検索する場合】" & vbCrLf & "カルテ番号を直接指定して、レセプト検索する場合は、［Ctrl］+［K］又は" & vbCrLf & "［検索］メニューから［カルテ番号でレセプトを検索する］を選択してください。"
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
