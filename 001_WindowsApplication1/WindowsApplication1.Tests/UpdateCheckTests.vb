@@ -110,17 +110,14 @@ Public Class UpdateCheckTests
         Assert.That(Dialogs.Seen, [Is].Empty)
         Assert.That(Main.IsDisposed, [Is].False)
 
-        '実行中のものより新しい：知らせて終了を確かめる。いいえなら終了せず、ER3_Update.exe も起動しない
-        ProcVer = New Version(0, 9, 0, 0)
-        Dialogs.Answer("OK", "No")
-        Main.UpdateCheck_Start()
-        Dialogs.Pump(1000)
-        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("E-Rezept3 終了|E-Rezept3を終了しますか？"))
-        Assert.That(Main.IsDisposed, [Is].False)
-        Assert.That(ProcessesWith("ER3_Update.exe").Except(Before), [Is].Empty)
-
+        '実行中のものより新しい：知らせて終了を確かめる。いいえなら終了せず、ER3_Update.exe も起動せず、動き続けるタイマーの次の Tick でまた知らせる
         'はい：ユーザー設定を保存して終了してから、ER3_Update.exe を起動する
-        Dialogs.Answer("OK", "Yes")
+        ProcVer = New Version(0, 9, 0, 0)
+        Dim StartedAfterNo As Integer = -1
+        Dialogs.Answer("OK", "No", CType(Sub(f As Form)
+                                             StartedAfterNo = ProcessesWith("ER3_Update.exe").Except(Before).Count()
+                                             f.Controls.OfType(Of Button)().First().PerformClick()
+                                         End Sub, Action(Of Form)), "Yes")
         Main.UpdateCheck_Start()
         Dim Until As Date = Now.AddSeconds(5)
         Do While Not Main.IsDisposed And Now < Until
@@ -136,7 +133,9 @@ Public Class UpdateCheckTests
         Next
 
         Assert.That(Dialogs.Seen.Count, [Is].EqualTo(4), String.Join(" / ", Dialogs.Seen))
+        Assert.That(Dialogs.Seen(1), [Is].EqualTo("E-Rezept3 終了|E-Rezept3を終了しますか？"))
         Assert.That(Dialogs.Seen(2), Does.Contain("バージョンアップ"))
+        Assert.That(StartedAfterNo, [Is].EqualTo(0))
         Assert.That(Started.Count, [Is].EqualTo(1))
         Assert.That(Running, [Is].EqualTo(1))
         Assert.That(Main.IsDisposed, [Is].True)

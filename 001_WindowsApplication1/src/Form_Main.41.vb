@@ -36,9 +36,9 @@ Partial Public Class Form_Main
                        "E-Rezept3を終了してバージョンアップします。", MsgBoxStyle.Information, "E-Rezept3 バージョンアップ")
                 'ER3_Update.exeは実行中のE-Rezept3をプロセス名で探して終了させるが、Mono上ではプロセス名がmonoのため見つからない。自分で終了する
                 Me.Close()
-                '終了を確かめて（ユーザー設定を保存して）終了したときだけ起動する。「いいえ」なら続ける
+                '終了を確かめて（ユーザー設定を保存して）終了したときだけ起動する。「いいえ」なら続ける（タイマーも動かし続ける）
                 'Mono は「\」をフォルダの区切りと見ず、起動したプログラムが自分のフォルダを取り違えるため、区切りを直して起動する
-                If Me.IsDisposed Then Process.Start(Replace(ProcFolder, "\", IO.Path.DirectorySeparatorChar) & "ER3_Update.exe")
+                If Me.IsDisposed Then Process.Start(Replace(ProcFolder, "\", IO.Path.DirectorySeparatorChar) & "ER3_Update.exe") Else Timer_UpdateCheck.Enabled = True
                 Exit Sub
             End If
         End If
