@@ -27,7 +27,10 @@ namespace ER3_Update {
 
             //PC.ini を読み込む
             if (!System.IO.File.Exists(ProcFolder + "PC.ini"))
+            {
+                this.btnOK.Text = "完了";
                 return;
+            }
             System.Text.Encoding SJIS = System.Text.Encoding.GetEncoding(0);
             string[] INIGet = System.IO.File.ReadAllLines((ProcFolder + "PC.ini"), SJIS);
             foreach (var Str in INIGet)
@@ -47,6 +50,11 @@ namespace ER3_Update {
             }
 
             System.Diagnostics.FileVersionInfo ProcInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo((ProcFolder + "E-Rezept3.exe"));
+            if (NetworkFolder == "" || !System.IO.File.Exists(NetworkFolder + "E-Rezept3.exe"))
+            {
+                this.btnOK.Text = "完了";
+                return;
+            }
             System.Diagnostics.FileVersionInfo NetInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo((NetworkFolder + "E-Rezept3.exe"));
 
             this.btnOK.Text = "実行";
@@ -68,7 +76,17 @@ namespace ER3_Update {
                 this.lblInfo.Refresh();
                 this.Cursor = System.Windows.Forms.Cursors.WaitCursor;
 
-                System.IO.File.Copy((NetworkFolder + "E-Rezept3.exe"), (ProcFolder + "E-Rezept3.exe"), true);
+                try
+                {
+                    System.IO.File.Copy((NetworkFolder + "E-Rezept3.exe"), (ProcFolder + "E-Rezept3.exe"), true);
+                }
+                catch (System.Exception ex)
+                {
+                    this.Cursor = System.Windows.Forms.Cursors.Default;
+                    this.lblInfo.Text = "E-Rezept3本体をバージョンアップします。";
+                    System.Windows.Forms.MessageBox.Show(ex.Message);
+                    return;
+                }
 
                 this.btnOK.Text = "完了";
                 this.lblInfo.Text = "E-Rezept3本体をバージョンアップしました。";
