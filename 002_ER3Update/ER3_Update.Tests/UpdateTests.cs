@@ -53,5 +53,53 @@ namespace ER3_Update.Tests
                 f.Dispose();
             }
         }
+
+        // PC.ini がない、Net_Folder が空、共有フォルダに exe がないときは、写すものがないので「完了」（再起動）だけを出す。
+        [TestCase("")]
+        [TestCase("PC_Flag    = 1\r\nMulti_User = 0\r\n")]
+        [TestCase("PC_Flag    = 1\r\nMulti_User = 1\r\nNet_Folder = {0}none/\r\n")]
+        public void WithNothingToCopyTheLoadOffersOnlyTheRestart(string PCIni)
+        {
+            if (PCIni == "")
+                File.Delete(ProcFolder + "PC.ini");
+            else
+                File.WriteAllText(ProcFolder + "PC.ini", string.Format(PCIni, NetFolder));
+            var f = new Form_Main();
+            try
+            {
+                f.Show();
+                Assert.That(f.btnOK.Text, Is.EqualTo("完了"));
+            }
+            finally
+            {
+                f.Dispose();
+            }
+        }
+
+        // 写せないとき（共有フォルダの exe が読み込み後に消えた）は、メッセージを出して「実行」に戻り、手元の exe はそのまま。
+        [Test]
+        public void AFailedCopyIsReportedAndCanBeRunAgain()
+        {
+            var f = new Form_Main();
+            var Shown = new System.Collections.Generic.List<Form>();
+            var Answer = new Timer { Interval = 200 };
+            Answer.Tick += (s, e) => { foreach (Form w in Application.OpenForms) if (w != f && w.Visible) { Shown.Add(w); w.Close(); return; } };
+            try
+            {
+                f.Show();
+                File.Delete(NetFolder + "E-Rezept3.exe");
+                Answer.Start();
+                f.btnOK.PerformClick();
+                Assert.That(Shown.Count, Is.EqualTo(1));
+                Assert.That(f.btnOK.Text, Is.EqualTo("実行"));
+                Assert.That(f.Cursor, Is.EqualTo(Cursors.Default));
+                Assert.That(File.ReadAllBytes(ProcFolder + "E-Rezept3.exe"), Is.EqualTo(File.ReadAllBytes(ProcFolder + "ER3_Update.exe")));
+            }
+            finally
+            {
+                Answer.Dispose();
+                f.Dispose();
+            }
+        }
     }
 }
