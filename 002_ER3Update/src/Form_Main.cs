@@ -19,11 +19,8 @@ namespace ER3_Update {
         private void Form_Main_Load(object sender, System.EventArgs e)
         {
             System.Diagnostics.Process[] TaskSet = System.Diagnostics.Process.GetProcessesByName("E-Rezept3");
-            {
-                var withBlock = TaskSet;
-                foreach (var TaskGet in withBlock)
-                    TaskGet.Kill();
-            }
+            foreach (var TaskGet in TaskSet)
+                TaskGet.Kill();
 
             //PC.ini を読み込む
             if (!System.IO.File.Exists(ProcFolder + "PC.ini"))
@@ -35,14 +32,12 @@ namespace ER3_Update {
             string[] INIGet = System.IO.File.ReadAllLines((ProcFolder + "PC.ini"), SJIS);
             foreach (var Str in INIGet)
             {
-                string Str2;
-                if (Microsoft.VisualBasic.Strings.InStr((string)Str, "=", Microsoft.VisualBasic.CompareMethod.Binary) >= 1)
+                if (Microsoft.VisualBasic.Strings.InStr(Str, "=", Microsoft.VisualBasic.CompareMethod.Binary) >= 1)
                 {
-                    string[] VarText = (string[])Microsoft.VisualBasic.Strings.Split((string)Str, "=", -1, Microsoft.VisualBasic.CompareMethod.Binary);
+                    string[] VarText = Microsoft.VisualBasic.Strings.Split(Str, "=", -1, Microsoft.VisualBasic.CompareMethod.Binary);
                     VarText[0] = Microsoft.VisualBasic.Strings.Trim(VarText[0]);
                     VarText[1] = Microsoft.VisualBasic.Strings.Trim(VarText[1]);
-                    Str2 = VarText[0];
-                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(Str2, "Net_Folder", false) == 0)
+                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(VarText[0], "Net_Folder", false) == 0)
                     {
                         NetworkFolder = VarText[1];
                     }
