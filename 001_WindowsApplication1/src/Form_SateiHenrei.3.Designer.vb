@@ -1,4 +1,0 @@
-Partial Class Form_SateiHenrei
-    Inherits System.Windows.Forms.Form
-
-End Class
