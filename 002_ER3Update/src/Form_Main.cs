@@ -37,7 +37,7 @@ namespace ER3_Update {
                     string[] VarText = Microsoft.VisualBasic.Strings.Split(Str, "=", -1, Microsoft.VisualBasic.CompareMethod.Binary);
                     VarText[0] = Microsoft.VisualBasic.Strings.Trim(VarText[0]);
                     VarText[1] = Microsoft.VisualBasic.Strings.Trim(VarText[1]);
-                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(VarText[0], "Net_Folder", false) == 0)
+                    if (VarText[0] == "Net_Folder")
                     {
                         NetworkFolder = VarText[1];
                     }
@@ -54,18 +54,18 @@ namespace ER3_Update {
 
             this.btnOK.Text = "実行";
             this.lblInfo.Text = "E-Rezept3本体をバージョンアップします。";
-            this.lblVersion.Text = "Ver." + Microsoft.VisualBasic.CompilerServices.Conversions.ToString(ProcInfo.FileMajorPart) + "." + 
-                                              Microsoft.VisualBasic.CompilerServices.Conversions.ToString(ProcInfo.FileMinorPart) + "." + 
-                                              Microsoft.VisualBasic.CompilerServices.Conversions.ToString(ProcInfo.FilePrivatePart) + " -> Ver." + 
-                                              Microsoft.VisualBasic.CompilerServices.Conversions.ToString(NetInfo.FileMajorPart) + "." + 
-                                              Microsoft.VisualBasic.CompilerServices.Conversions.ToString(NetInfo.FileMinorPart) + "." + 
-                                              Microsoft.VisualBasic.CompilerServices.Conversions.ToString(NetInfo.FilePrivatePart);
+            this.lblVersion.Text = "Ver." + ProcInfo.FileMajorPart + "." + 
+                                              ProcInfo.FileMinorPart + "." + 
+                                              ProcInfo.FilePrivatePart + " -> Ver." + 
+                                              NetInfo.FileMajorPart + "." + 
+                                              NetInfo.FileMinorPart + "." + 
+                                              NetInfo.FilePrivatePart;
         }
 
         private void btnOK_Click(object sender, System.EventArgs e)
         {
             string NowText = this.btnOK.Text;
-            if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(NowText, "実行", false) == 0)
+            if (NowText == "実行")
             {
                 this.lblInfo.Text = "E-Rezept3本体をバージョンアップ中...";
                 this.lblInfo.Refresh();
@@ -88,7 +88,7 @@ namespace ER3_Update {
                 this.lblVersion.Text = "「完了」ボタンをクリックしてください。";
                 this.Cursor = System.Windows.Forms.Cursors.Default;
             }
-            else if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(NowText, "完了", false) == 0)
+            else if (NowText == "完了")
             {
                 System.Diagnostics.Process.Start((ProcFolder + "E-Rezept3.exe"));
                 this.Close();
