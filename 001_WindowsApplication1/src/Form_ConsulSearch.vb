@@ -455,6 +455,15 @@ Public Class Form_ConsulSearch
             Me.txtBikou.Text = Replace(Me.txtBikou.Text, ChrW(&H3000) & ChrW(&H3000), ChrW(&H3000))
         Loop
 
+        Dim I As Integer
+        For I = 0 To Me.lsvList.Items.Count - 1
+            If Not Me.lsvList.Items.Item(I).Selected And Me.lsvList.Items.Item(I).SubItems(0).Text = Me.txtStr.Text Then
+                MsgBox(Me.txtStr.Text & " はすでに登録されています。", MsgBoxStyle.OkOnly, "文字列検索")
+                Me.txtStr.Focus()
+                Exit Sub
+            End If
+        Next
+
         If MsgBox("文字列を以下の通りに置き換えてもよろしいですか？" _
             & vbCrLf & "文字列：" & Me.lsvList.SelectedItems(0).SubItems(0).Text _
                      & " → " & Me.txtStr.Text _
