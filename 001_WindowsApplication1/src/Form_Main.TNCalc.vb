@@ -272,7 +272,7 @@ Partial Public Class Form_Main
                             N9031TenKei(i) = N9031TenKei(i) + (ch(i) * Kaisu)
                         End If
 
-                    ElseIf N9032Ten = ch(1) Then
+                    ElseIf N9032Ten = ch(0) Then
                         If i = 0 Then
                             N9032Ten = ch(i)
                             N9032Day = N9032Day + Kaisu
@@ -291,7 +291,7 @@ Partial Public Class Form_Main
                             N9032TenKei(i) = N9032TenKei(i) + (ch(i) * Kaisu)
                         End If
 
-                    ElseIf N9033Ten = ch(2) Then
+                    ElseIf N9033Ten = ch(0) Then
                         If i = 0 Then
                             N9033Ten = ch(i)
                             N9033Day = N9033Day + Kaisu
@@ -310,7 +310,7 @@ Partial Public Class Form_Main
                             N9033TenKei(i) = N9033TenKei(i) + (ch(i) * Kaisu)
                         End If
 
-                    ElseIf N9034Ten = ch(3) Then
+                    ElseIf N9034Ten = ch(0) Then
                         'ピタ４である場合
                         If i = 0 Then
                             N9034Ten = ch(i)
@@ -330,7 +330,7 @@ Partial Public Class Form_Main
                             N9034TenKei(i) = N9034TenKei(i) + (ch(i) * Kaisu)
                         End If
 
-                    ElseIf N9035Ten = ch(4) Then
+                    ElseIf N9035Ten = ch(0) Then
                         'ピタ５である場合
                         If i = 0 Then
                             N9035Ten = ch(i)
