@@ -735,7 +735,7 @@ Partial Public Class Form_Main
                     Kijyun = "依存"
                 Case 190136610, 190136710
                     Kijyun = "摂障"
-                Case 10191510, 190191410
+                Case 190191510, 190191410
                     Kijyun = "がん診"
                 Case 190191610
                     Kijyun = "小児がん"
