@@ -637,7 +637,7 @@ Partial Public Class Form_Main
                 NSKijyun = "重アル"
             Case 190136610, 190136710
                 NSKijyun = "摂障"
-            Case 10191510, 190191410
+            Case 190191510, 190191410
                 NSKijyun = "がん診"
             Case 190191610
                 NSKijyun = "小児がん"
