@@ -648,7 +648,7 @@ Partial Public Class Form_Main
                 NKijyunName = "重アル"
             Case 190136610, 190136710      ' "摂障"
                 NKijyunName = "摂障"
-            Case 10191510, 190191410       ' "がん診"
+            Case 190191510, 190191410       ' "がん診"
                 NKijyunName = "がん診"
             Case 190191610      ' "小児がん"
                 NKijyunName = "小児がん"
