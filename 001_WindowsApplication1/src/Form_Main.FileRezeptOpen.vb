@@ -7,6 +7,9 @@ Imports System.Text
 Partial Public Class Form_Main
     Inherits Form
 
+    ' True while FileRezeptOpen_Click is loading files.
+    Private RezeptOpenRunning As Boolean = False
+
     '*************************************************************
     '　関数   :Private Sub FileRezeptOpen_Click（Sender, e) 
     '　機能   :レセプトファイルオープンメニュー選択時処理
@@ -20,6 +23,10 @@ Partial Public Class Form_Main
         Dim J As Integer
         Dim M As Integer
         Dim MaxMen As Integer
+
+        If RezeptOpenRunning Then
+            Exit Sub
+        End If
 
         RezeptReadActFlag = False
         RezeptReadSkipFlag = False
@@ -35,6 +42,8 @@ Partial Public Class Form_Main
             Exit Sub
         End If
 
+        RezeptOpenRunning = True
+        Try
         FilterRunFlag = False
 
         '選択されているレコードを一旦全て解除
@@ -984,6 +993,10 @@ Partial Public Class Form_Main
         End If
 
         Me.Cursor = Cursors.Default
+
+        Finally
+            RezeptOpenRunning = False
+        End Try
 
     End Sub
 
