@@ -363,6 +363,13 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub FormChangeIkaN() '外来レセ以外の場合
+        Me.sepDPC.Visible = False
+        Me.lblDPC.Visible = False
+        Me.cmbDispMeisai.Visible = False
+        Me.btnDispMeisaiBack.Visible = False
+        Me.btnDispMeisaiNext.Visible = False
+        Me.btnDPCCoding.Visible = False
+
         Me.lblRezeptTitle.Text = "診療報酬明細書 （医科入院）"
         Me.rdiTensuranTensu.Text = "点数"
         Me.rdiTensuranSyobyo.Text = "傷病名"
