@@ -141,7 +141,7 @@ Partial Public Class Form_Main
             If IsNumeric(str) = True Then
                 ' The accepted range is 86 to 800 inclusive. IsNumeric also accepts decimals, and
                 ' CInt rounds them, so "100.5" becomes 100 (banker's rounding).
-                If CInt(str) < 86 Or CInt(str) > 800 Then
+                If Math.Round(CDbl(str)) < 86 Or Math.Round(CDbl(str)) > 800 Then
                     Call MsgBox("設定可能範囲外の数値が入力されています。" & vbCrLf & "正しく指定されなかったため、中止します。", , "情報エリアサイズ変更")
                     Exit Sub
                 End If
