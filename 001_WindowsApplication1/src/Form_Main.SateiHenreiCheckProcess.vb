@@ -13,6 +13,7 @@ Partial Public Class Form_Main
         Dim SateiHenreiCheck() As String
         Dim HCRecNoS As Integer
         Dim HCRecNoE As Integer
+        Dim DispRecNoS, DispRecNoE As Integer
         Dim HCNo As Integer
         Dim HCNo2 As Integer
         Dim HCNo3 As Integer
@@ -83,6 +84,8 @@ Partial Public Class Form_Main
         Else
             HCRecNoE = UBound(RezeptData) - 1
         End If
+        DispRecNoS = HCRecNoS
+        DispRecNoE = HCRecNoE
 
         ' There is one slot per row of the reference list. FutanAry holds the start record and
         ' JyukyuAry the end record of each claim; an end of 0 marks a claim to skip.
@@ -110,10 +113,11 @@ Partial Public Class Form_Main
                 End If
             Next j
         Else
-            ' With a single row only the displayed claim is scanned, and ForChart keeps its
-            ' default of 0.
+            ' With a single row only the displayed claim is scanned, and ForChart points at
+            ' the displayed claim.
             FutanAry(0) = HCRecNoS
             JyukyuAry(0) = HCRecNoE
+            ForChart(0) = RezeptDispNo - 1
         End If
 
         ' WORLD1 is the treatment year-month in Western form "yyyy/MM". Later code splits it on
@@ -121,6 +125,8 @@ Partial Public Class Form_Main
         ' removes "/" to get yyyyMM.
         WORLD1 = WarekiToSeireki(CStr(RInfo(RezeptDispNo - 1).RISinryoDate))
         For i = 0 To UBound(SateiHenreiCheck)
+            HCRecNoS = DispRecNoS
+            HCRecNoE = DispRecNoE
             ' Every check adds a finding through SateiHenreiListup and then colors the newest list
             ' item. The helper must therefore append exactly one item at the end of the list per
             ' call.
@@ -565,10 +571,8 @@ Partial Public Class Form_Main
                     ' claims is counted together.
                     For HCNo2 = 0 To UBound(FutanAry)
                         If JyukyuAry(HCNo2) <> 0 Then
-                            ' These assignments overwrite HCRecNoS and HCRecNoE, and nothing sets
-                            ' them back. Any check that runs later in the list and scans HCRecNoS
-                            ' to HCRecNoE reads the last range assigned here, not the displayed
-                            ' claim's range.
+                            ' These assignments overwrite HCRecNoS and HCRecNoE. They are set
+                            ' back to the displayed claim's range at the start of the next check.
                             HCRecNoS = FutanAry(HCNo2)
                             HCRecNoE = JyukyuAry(HCNo2)
                             For HCNo = HCRecNoS To HCRecNoE
@@ -1200,6 +1204,7 @@ Partial Public Class Form_Main
                                     If MaruCnt(HCCount2) >= 2 Then
                                         ' Groups 4, 12 and 17 to 20 have no Case. They are counted
                                         ' but add no list entry.
+                                        HCWork3 = lsvSateiHenreiList.Items.Count
                                         Select Case HCCount2
                                             Case 1
                                                 Call SateiHenreiListup("ﾁｪｯｸ", "診療", SateiHenreiCheck(i), "まるめ検査算定誤り", "同一日に「血液化学検査」を" & CStr(MaruCnt(HCCount2)) & "回算定", CStr(HCCount + 1) & "日")
@@ -1230,7 +1235,7 @@ Partial Public Class Form_Main
                                             Case 16
                                                 Call SateiHenreiListup("ﾁｪｯｸ", "診療", SateiHenreiCheck(i), "まるめ検査算定誤り", "同一日に「悪性腫瘍遺伝子検査（血液・血漿）（ＭＥＴｅｘ１４遺伝子検査、ＮＴＲＫ融合遺伝子検査）」を" & CStr(MaruCnt(HCCount2)) & "回算定", CStr(HCCount + 1) & "日")
                                         End Select
-                                        lsvSateiHenreiList.Items(lsvSateiHenreiList.Items.Count - 1).BackColor = CY
+                                        If lsvSateiHenreiList.Items.Count > HCWork3 Then lsvSateiHenreiList.Items(lsvSateiHenreiList.Items.Count - 1).BackColor = CY
                                     End If
                                     ' Each counter is cleared after its test, so the next day
                                     ' starts from zero.
@@ -1809,8 +1814,8 @@ Partial Public Class Form_Main
 
                                         For HCNo3 = 0 To UBound(FutanAry)
                                             ' Here the range is assigned before the zero test. A
-                                            ' claim from another month therefore leaves HCRecNoE
-                                            ' at 0 for every check that runs after this one.
+                                            ' claim from another month leaves HCRecNoE at 0 until
+                                            ' the next check resets the range.
                                             HCRecNoS = FutanAry(HCNo3)
                                             HCRecNoE = JyukyuAry(HCNo3)
                                             If HCRecNoE <> 0 Then
