@@ -188,9 +188,9 @@ Partial Class Form_Main
                                                         SateiSeikyuItemBak = SateiSeikyuItem
                                                         If ItemCnt >= 0 Then
                                                             ' The start of the highlighted range is scrolled
-                                                            ' into view first, then the row just after it.
+                                                            ' into view first, then the row just after it, or the last row.
                                                             lsvTekiyo.EnsureVisible(StCnt)
-                                                            lsvTekiyo.EnsureVisible(ItemCnt)
+                                                            lsvTekiyo.EnsureVisible(Math.Min(ItemCnt, lsvTekiyo.Items.Count - 1))
                                                         End If
                                                         ' Each candidate row in the block whose chain
                                                         ' completes adds one. Two or more trigger the
@@ -208,6 +208,7 @@ Partial Class Form_Main
 
                                                     End If
                                                     GesakuCnt = GesakuCnt - 1
+                                                    If GesakuCnt < 0 Then Exit For
                                                 Else
                                                     ItemCnt = ItemCnt - 1
                                                     If ItemCnt >= 0 Then
@@ -234,7 +235,7 @@ Partial Class Form_Main
                                                         SateiSeikyuItemBak = SateiSeikyuItem
                                                         If ItemCnt >= 0 Then
                                                             lsvTekiyo.EnsureVisible(StCnt)
-                                                            lsvTekiyo.EnsureVisible(ItemCnt)
+                                                            lsvTekiyo.EnsureVisible(Math.Min(ItemCnt, lsvTekiyo.Items.Count - 1))
                                                         End If
                                                         SateiCount = SateiCount + 1
                                                     Else
