@@ -351,13 +351,15 @@ Partial Public Class Form_Main
                 lsvDPCKiso.Items.Add("？" & StrConv(StrFormat(rcode(4), " ", 5, 0), vbWide) & "　" & tekiyoDisp)
         End Select
         ' The tooltip carries the full text of the last row, which may not fit the column.
-        lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ToolTipText = lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).Text
+        If rcode(5) <> "01" AndAlso rcode(5) <> "02" Then
+            lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ToolTipText = lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).Text
+        End If
 
         If Module_Setting.RezeptExtra(2) = "0" Then Call DPCKisoKigenOut()
 
         ' The search colour is set last and only on the last row added, which is the code row,
         ' never a heading above it.
-        If Module_Setting.SearchStrFlag = True Then
+        If Module_Setting.SearchStrFlag = True AndAlso rcode(5) <> "01" AndAlso rcode(5) <> "02" Then
             If Module_Setting.SearchStrHitFlag(RecNo) = True Then
                 lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ForeColor = Module_Setting.Str_SearchColor
             End If
