@@ -109,11 +109,9 @@ Partial Public Class Form_Main
 
         If Not strCSV(11) = "" Then
 
-            ' CInt rounds (Len - 1) / 20 half to even rather than truncating, so the case does not
-            ' always match the line count. Length 15 gives 0.7, which rounds to 1, and Case 1
-            ' prints one line because Len > 20 is false. Length 91 gives 4.5, which rounds to 4,
-            ' while 92 gives 4.55, rounds to 5 and reaches Case Else.
-            Select Case CInt((Len(strCSV(11)) - 1) / 20)   '文字数を取得して20単位で項目数を決める。
+            ' Integer division of (Len - 1) by 20 picks the case, so lengths 1 to 20 give Case 0,
+            ' lengths up to 100 give Case 4, and longer text reaches Case Else.
+            Select Case (Len(strCSV(11)) - 1) \ 20   '文字数を取得して20単位で項目数を決める。
 
                 Case 0
                     lsvDPCKiso.Items.Add("重症度等　：" & strCSV(11))
@@ -137,7 +135,7 @@ Partial Public Class Form_Main
                     lsvDPCKiso.Items.Add("重症度等　：" & Mid(strCSV(11), 1, 20))
                     Call DPCKisoSima()
                     lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ToolTipText = "重症度等　：" & strCSV(11)
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, Len(strCSV(11)) - 20))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, 20))
                     Call DPCKisoSima()
                     If Len(strCSV(11)) > 40 Then
                         lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 41, Len(strCSV(11)) - 40))
@@ -148,9 +146,9 @@ Partial Public Class Form_Main
                     lsvDPCKiso.Items.Add("重症度等　：" & Mid(strCSV(11), 1, 20))
                     Call DPCKisoSima()
                     lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ToolTipText = "重症度等　：" & strCSV(11)
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, Len(strCSV(11)) - 20))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, 20))
                     Call DPCKisoSima()
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 41, Len(strCSV(11)) - 40))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 41, 20))
                     Call DPCKisoSima()
 
                     If Len(strCSV(11)) > 60 Then
@@ -163,11 +161,11 @@ Partial Public Class Form_Main
                     lsvDPCKiso.Items.Add("重症度等　：" & Mid(strCSV(11), 1, 20))
                     Call DPCKisoSima()
                     lsvDPCKiso.Items(lsvDPCKiso.Items.Count - 1).ToolTipText = "重症度等　：" & strCSV(11)
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, Len(strCSV(11)) - 20))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 21, 20))
                     Call DPCKisoSima()
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 41, Len(strCSV(11)) - 40))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 41, 20))
                     Call DPCKisoSima()
-                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 61, Len(strCSV(11)) - 60))
+                    lsvDPCKiso.Items.Add("　　　　　　" & Mid(strCSV(11), 61, 20))
                     Call DPCKisoSima()
 
                     If Len(strCSV(11)) > 80 Then
@@ -359,12 +357,12 @@ Partial Public Class Form_Main
             lsvTekiyo.Items(lsvTekiyo.Items.Count - 1).BackColor = TekiyoBackChangeColor2
         End If
 
-' Scanning starts at RecNo + 1. Each row's field 2 is tested for "3" before its type is checked.
+' Scanning starts at RecNo + 1. Field 2 is tested for "3" only on GA, HH and GT rows.
 ' The loop goes on only while that row is GA, HH or GT, so RezeptData must hold a row past that
 ' run.
 lbl_GACheck:
         strCSV = Split(RezeptData(RecNo + i), ",")
-        If strCSV(2) = "3" Then
+        If (strCSV(0) = "GA" Or strCSV(0) = "HH" Or strCSV(0) = "GT") AndAlso strCSV(2) = "3" Then
             DPCAdjustKubun = 1   '改定2合併症有
             Exit Sub
         End If
