@@ -50,6 +50,8 @@ Partial Public Class Form_Main
             ' ones, to fit its header text, so the widths passed to Columns.Add above do not last;
             ' a width meant to stick has to be set after this call.
             .AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+            .Columns(10).Width = 0
+            .Columns(11).Width = 0
         End With
         'カルテ番号一覧リストを初期化する
         With Me.lsvKarteNoList
