@@ -1091,7 +1091,7 @@ Public Class Form_MasterSearch
                     ' Records whose codes share the first five characters form one group. The loop
                     ' below stops at the first record with a different prefix.
                     dpccode = Mid(MstDPCDataA(3, i), 1, 5)
-                    Do While dpccode = Mid(MstDPCDataA(3, enddpccode), 1, 5)
+                    Do While enddpccode <= UBound(MstDPCDataA, 2) AndAlso dpccode = Mid(MstDPCDataA(3, enddpccode), 1, 5)
                         enddpccode += 1
                     Loop
                     ' Steps back from that first differing record, so enddpccode is the last
@@ -1459,7 +1459,7 @@ Public Class Form_MasterSearch
             For j = 0 To Me.lsvSearchList.Items.Count - 1
                 ' No. is one-based and RecNo is left out. The month "2017/04" is written as
                 ' "2017年04月". Fields are joined with commas as they stand.
-                stfilewk = (j + 1) & "," & Me.lsvSearchList.Items(j).SubItems(0).Text & "," & Me.lsvSearchList.Items(j).SubItems(2).Text & "," & Me.lsvSearchList.Items(j).SubItems(3).Text & "," & Me.lsvSearchList.Items(j).SubItems(4).Text & "," & Me.lsvSearchList.Items(j).SubItems(5).Text & "," & Replace(Me.lsvSearchList.Items(j).SubItems(6).Text, "/", "年") & "月"
+                stfilewk = (j + 1) & "," & Me.lsvSearchList.Items(j).SubItems(0).Text & "," & Me.lsvSearchList.Items(j).SubItems(2).Text & "," & Me.lsvSearchList.Items(j).SubItems(3).Text & "," & Me.lsvSearchList.Items(j).SubItems(4).Text & "," & Me.lsvSearchList.Items(j).SubItems(5).Text & "," & If(Me.lsvSearchList.Items(j).SubItems.Count > 6, Replace(Me.lsvSearchList.Items(j).SubItems(6).Text, "/", "年") & "月", "")
                 PrintLine(i, stfilewk)
             Next
 
