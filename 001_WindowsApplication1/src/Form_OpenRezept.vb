@@ -255,7 +255,7 @@ Public Class Form_OpenRezept
             ReDim strArray(SvNo - 1)
 
             For i = 0 To UBound(UKE_S_Files)
-                If InStr(Replace(UKE_S_Files(i), "_", ""), BackSt) >= 1 Then
+                If BackSt <> "" AndAlso InStr(Replace(UKE_S_Files(i), "_", ""), BackSt) >= 1 Then
                     strArray(CInt(Mid(IO.Path.GetFileName(UKE_S_Files(i)), 22, 2)) - 1) = UKE_S_Files(i)
                 End If
             Next i
@@ -420,6 +420,13 @@ Public Class Form_OpenRezept
             Loop
 
 
+        End If
+
+        '読み込むファイルが無い場合
+        If UBound(strArray) < 0 Then
+            MsgBox("レセプトファイルが正しく設定されていない可能性があります。" & ControlChars.CrLf & _
+                   "管理者（" & AdminName & "さん）へお問い合わせください。", MsgBoxStyle.OkOnly, "ファイルを開く")
+            Exit Sub
         End If
 
         ' The same index in these path arrays refers to the same .uke file.
