@@ -228,6 +228,7 @@ Partial Public Class Form_SateiHenrei
         ' Column 2 is expected to read "name〔n〕"; the number after 〔 is loaded into the count box,
         ' e.g. "item〔3〕" gives 3. Text without a numeric count leaves the box unchanged.
         ListEditArry = Split(lsvSelectList.SelectedItems.Item(0).SubItems(2).Text, "〔")
+        If UBound(ListEditArry) < 1 Then Exit Sub
         ListEditArry(1) = Replace(ListEditArry(1), "〕", "")
         If IsNumeric(ListEditArry(1)) = True Then
             nudCustomizeOptionSuu.Value = CInt(ListEditArry(1))
