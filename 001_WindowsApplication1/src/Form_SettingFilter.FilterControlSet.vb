@@ -652,7 +652,7 @@ Partial Public Class Form_SettingFilter
                 ' Field 1 of the comma pair is the filter name, matching the layout
                 ' FilterControlSet reads.
                 lsvFilterList.Items.Add(Work2(1))
-                If (Work2(1) = "1") Then
+                If (Work2(0) = "1") Then
                     lsvFilterList.Items(lsvFilterList.Items.Count - 1).Checked = True
                 End If
             End If
