@@ -22,8 +22,8 @@ Partial Public Class Form_Main
         Dim dateEd As String
         Dim ageSt As Integer
         Dim ageEd As Integer
-        Dim KarteNoSt As Integer
-        Dim KarteNoEd As Integer
+        Dim KarteNoSt As Double
+        Dim KarteNoEd As Double
         Dim TensuSt As Integer
         Dim TensuEd As Integer
         Dim OneDayCheck As Integer
@@ -247,7 +247,7 @@ Partial Public Class Form_Main
                     ' When a patient number range is set, records with non-numeric patient numbers
                     ' are dropped.
                     If IsNumeric(RInfo(i).RSKarteNo) = True Then
-                        If KarteNoSt > CInt(RInfo(i).RSKarteNo) Or KarteNoEd < CInt(RInfo(i).RSKarteNo) Then
+                        If KarteNoSt > CDbl(RInfo(i).RSKarteNo) Or KarteNoEd < CDbl(RInfo(i).RSKarteNo) Then
                             flgCheckList = False
                             Exit Do
                         End If

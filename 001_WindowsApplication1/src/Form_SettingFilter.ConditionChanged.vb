@@ -197,8 +197,11 @@ Partial Public Class Form_SettingFilter
         If (IsNumeric(txtRezeptKubun2.Text) = True) Then
             ' Assigning Text here raises TextChanged again only when the narrowed text differs
             ' from what was typed.
-            txtRezeptKubun2.Text = StrConv(txtRezeptKubun2.Text, vbNarrow)
-            Me.ProcessTabKey(True)
+            If txtRezeptKubun2.Text <> StrConv(txtRezeptKubun2.Text, vbNarrow) Then
+                txtRezeptKubun2.Text = StrConv(txtRezeptKubun2.Text, vbNarrow)
+            Else
+                Me.ProcessTabKey(True)
+            End If
         Else
             txtRezeptKubun2.Text = ""
             Beep()
@@ -216,8 +219,11 @@ Partial Public Class Form_SettingFilter
 
     Private Sub txtRezeptKubun3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRezeptKubun3.TextChanged
         If (IsNumeric(txtRezeptKubun3.Text) = True) Then
-            txtRezeptKubun3.Text = StrConv(txtRezeptKubun3.Text, vbNarrow)
-            Me.ProcessTabKey(True)
+            If txtRezeptKubun3.Text <> StrConv(txtRezeptKubun3.Text, vbNarrow) Then
+                txtRezeptKubun3.Text = StrConv(txtRezeptKubun3.Text, vbNarrow)
+            Else
+                Me.ProcessTabKey(True)
+            End If
         Else
             txtRezeptKubun3.Text = ""
             Beep()
@@ -233,8 +239,11 @@ Partial Public Class Form_SettingFilter
 
     Private Sub txtRezeptKubun4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRezeptKubun4.TextChanged
         If (IsNumeric(txtRezeptKubun4.Text) = True) Then
-            txtRezeptKubun4.Text = StrConv(txtRezeptKubun4.Text, vbNarrow)
-            Me.ProcessTabKey(True)
+            If txtRezeptKubun4.Text <> StrConv(txtRezeptKubun4.Text, vbNarrow) Then
+                txtRezeptKubun4.Text = StrConv(txtRezeptKubun4.Text, vbNarrow)
+            Else
+                Me.ProcessTabKey(True)
+            End If
         Else
             txtRezeptKubun4.Text = ""
             Beep()
@@ -346,7 +355,7 @@ Partial Public Class Form_SettingFilter
                     InStr(txtKarteNoSt.Text, ".") >= 1 Or InStr(txtKarteNoEd.Text, ".") >= 1 Then
                     MsgBox("カルテ番号範囲に数値（整数）以外が指定されています。", , "フィルタ設定")
                     Return (False)
-                ElseIf CInt(txtKarteNoSt.Text) > CInt(txtKarteNoEd.Text) Then
+                ElseIf CDbl(txtKarteNoSt.Text) > CDbl(txtKarteNoEd.Text) Then
                     MsgBox("カルテ番号範囲の指定に誤りがあります。", , "フィルタ設定")
                     Return (False)
                 End If
