@@ -521,14 +521,20 @@ Partial Public Class Form_SettingFilter
         Dim strConditions As String  '抽出条件文字列（テキストボックス表示データ）
         Dim Bool As Boolean              '条件リストに同一データがあればTrueになる
         strConditions = txtSinryoStr.Text
+        '含まない文字列があれば抽出条件文字列に付加
+        If txtSinryoStrNot.Text <> "" Then
+            ' The marker separates the include part from the exclusion part in column 3, so
+            ' neither part should contain it.
+            strConditions = strConditions & "　<以後含まない>　" & txtSinryoStrNot.Text
+        End If
 
         '条件追加項目が条件リスト上にすでに存在するか調べる
         Bool = False
         If lsvJyokenList.Items.Count() <> 0 Then
             For InstI = 0 To lsvJyokenList.Items.Count - 1
-                ' The include text is compared with the whole of column 3, so a stored entry that
-                ' carries an appended exclusion part never equals it.
-                If txtSinryoStr.Text = lsvJyokenList.Items.Item(InstI).SubItems(3).Text Then
+                ' The full condition text, including any exclusion part, is compared with the
+                ' whole of column 3.
+                If strConditions = lsvJyokenList.Items.Item(InstI).SubItems(3).Text Then
                     '全く同一の文字列のデータがリスト上にあればTrueに変更
                     Bool = True
                 End If
@@ -549,12 +555,6 @@ Partial Public Class Form_SettingFilter
                 Case "症状詳記"                : Kubun = "詳記"
                 Case "診断群分類"              : Kubun = "分類"
             End Select
-            '含まない文字列があれば抽出条件文字列に付加
-            If txtSinryoStrNot.Text <> "" Then
-                ' The marker separates the include part from the exclusion part in column 3, so
-                ' neither part should contain it.
-                strConditions = strConditions & "　<以後含まない>　" & txtSinryoStrNot.Text
-            End If
             'ListViewItemをListViewに追加
             Dim LVitem As New ListViewItem(Kubun)
             With lsvJyokenList
