@@ -46,6 +46,9 @@ Partial Public Class Form_SettingFilter
         Dim chk As Boolean
 
         RegistStr = txtSinryoStr.Text
+        If txtSinryoStrNot.Text <> "" Then
+            RegistStr = RegistStr & "　" & "<以後含まない>" & "　" & txtSinryoStrNot.Text
+        End If
         strSinryoItem = txtKubunSt.Text
         ' A range is stored as "start～end". A single code is stored without the separator.
         If txtKubunEd.Text <> "" Then
@@ -60,7 +63,7 @@ Partial Public Class Form_SettingFilter
         If lsvJyokenList.Items.Count <> 0 Then
             j = lsvJyokenList.Items.Count - 1
             For i = 0 To j
-                If txtSinryoStr.Text = lsvJyokenList.Items(i).SubItems.Item(3).Text Then
+                If RegistStr = lsvJyokenList.Items(i).SubItems.Item(3).Text Then
                     If strSinryoItem = lsvJyokenList.Items(i).SubItems.Item(2).Text Then
                         chk = True
                     End If
@@ -88,10 +91,6 @@ Partial Public Class Form_SettingFilter
                 Case "診断群分類"
                     JoukenSyubetu = "分類"
             End Select
-
-            If txtSinryoStrNot.Text <> "" Then
-                RegistStr = RegistStr & "　" & "<以後含まない>" & "　" & txtSinryoStrNot.Text
-            End If
 
             ' Every row must have exactly 12 columns. EditJyokenBackup reads columns 1 to 11, and
             ' lsvJyokenList_SelectedIndexChanged reads columns 3, 4, 5 and 7 to 10. Layout: 0
