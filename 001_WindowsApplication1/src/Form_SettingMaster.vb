@@ -924,6 +924,7 @@ Public Class Form_SettingMaster
 
         Enabled = False
         Refresh()
+        Try
         If lblBMasterCreate.Text <> "" Then
             lblMasterCombineStatus.Text = "傷病名マスター結合処理中..."
             lblMasterCombineStatus.Refresh()
@@ -982,6 +983,12 @@ Public Class Form_SettingMaster
             lblKMasterCreate.Text = "結合済"
             FileLastUpdateGet("ER3MST_K.mst")
         End If
+        Catch ex As Exception
+            Enabled = True
+            Cursor = Cursors.Default
+            MsgBox("Error:" & ex.Message & vbCrLf & "結合マスターファイルの作成中にエラーが発生しました。", vbCritical + vbOKOnly, "基本マスターファイル設定")
+            Exit Sub
+        End Try
         Enabled = True
         Cursor = Cursors.Default
         If sw >= 1 Then
@@ -1119,6 +1126,7 @@ Public Class Form_SettingMaster
                 Dim StrVals() As String = File.ReadAllLines(CopyFrom, encoding)
                 Dim FileNumber As Integer = FreeFile() '次に使用できるファイル番号を取得
                 FileOpen(FileNumber, CopyTo, OpenMode.Output) '書込用に開く
+                Try
                 Dim KenNum As Integer = 0
                 Dim IchiNum As Integer = 0
                 Dim KenCode As String = Replace(lsvMasterList.Items(i).SubItems(0).Text, "/", "")
@@ -1184,16 +1192,21 @@ Public Class Form_SettingMaster
                         If IchiNum > UBound(StrVals) Or KenNum > UBound(StrVals2) Then
                             If IchiNum > UBound(StrVals) Then
                                 ' Leftover combined rows have keys above every key in the new
-                                ' month, so none of them has a counterpart. Each one is rewritten
-                                ' with element 1 replaced by NenGetuCalc(KenCode, -1).
+                                ' month, so none of them has a counterpart. A row whose element 1
+                                ' is after KenCode is rewritten with element 1 replaced by
+                                ' NenGetuCalc(KenCode, -1); a row closed earlier is copied as is.
                                 While KenNum <= UBound(StrVals2)
                                     ' Combined rows were written without quotes, so they are split
                                     ' directly, unlike the source rows.
                                     Dim StrValues() As String = Split(StrVals2(KenNum), ",")
-                                    WriteString = StrValues(0) & "," & NenGetuCalc(KenCode, -1)
-                                    For d As Integer = 2 To UBound(StrValues)
-                                        WriteString = WriteString & "," & StrValues(d)
-                                    Next
+                                    If CInt(StrValues(1)) > CInt(KenCode) Then
+                                        WriteString = StrValues(0) & "," & NenGetuCalc(KenCode, -1)
+                                        For d As Integer = 2 To UBound(StrValues)
+                                            WriteString = WriteString & "," & StrValues(d)
+                                        Next
+                                    Else
+                                        WriteString = StrVals2(KenNum)
+                                    End If
                                     PrintLine(FileNumber, WriteString)
                                     KenNum = KenNum + 1
                                 End While
@@ -1455,7 +1468,9 @@ Public Class Form_SettingMaster
                         End If
                     End While
                 End If
-                FileClose(FileNumber)
+                Finally
+                    FileClose(FileNumber)
+                End Try
                 ' Each month is written to TMP_MST.mst and then moved over the combined file, so
                 ' the next month merges against this result. The combined file is replaced only
                 ' after the temporary file is closed.
