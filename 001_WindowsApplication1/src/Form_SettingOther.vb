@@ -635,13 +635,16 @@ Public Class Form_SettingOther
         cmbCheckSystemInPatientItemStr.Items.Clear()
         cmbCheckSystemDPCPatientItem.Items.Clear()
         cmbCheckSystemDPCPatientItemStr.Items.Clear()
+        cmbCheckSystemSinryoNengetuItem.Items.Clear()
 
+        cmbCheckSystemIDItem.Text = ""
         cmbCheckSystemOutPatientItem.Text = ""
         cmbCheckSystemOutPatientItemStr.Text = ""
         cmbCheckSystemInPatientItem.Text = ""
         cmbCheckSystemInPatientItemStr.Text = ""
         cmbCheckSystemDPCPatientItem.Text = ""
         cmbCheckSystemDPCPatientItemStr.Text = ""
+        cmbCheckSystemSinryoNengetuItem.Text = ""
 
         txtCheckSystemName.Text = "他の点検システム"
 
