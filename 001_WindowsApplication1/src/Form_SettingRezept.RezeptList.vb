@@ -463,8 +463,8 @@ loop_continue:
         End If
 
         ' The pattern uses the first six characters of the first listed name.
-        ' SearchOption.AllDirectories takes in the subfolders of strFolder as well.
-        strFilePWk = Directory.GetFiles(strFolder, Mid(lsvRezeptList.Items(0).Text, 1, 6) & "*", SearchOption.AllDirectories)
+        ' SearchOption.TopDirectoryOnly leaves the subfolders of strFolder out.
+        strFilePWk = Directory.GetFiles(strFolder, Mid(lsvRezeptList.Items(0).Text, 1, 6) & "*", SearchOption.TopDirectoryOnly)
         For Each strFilePWkRen In strFilePWk
             ' The 14-character tail is the old two-digit number, then the ten characters ending in
             ' the extension, then the number appended above. The old number is dropped and the new
