@@ -50,10 +50,10 @@ Partial Public Class Form_SettingRezept
             ' SuouCount.
             If lsvRezeptList.Items(i).SubItems(7).Text = "×" Or lsvRezeptList.Items(i).Selected = True Then
                 RezeptUkePath(number) = TargetFolder & lsvRezeptList.Items(i).Text
-                ' Replace changes every ".uke" in the full path and is case-sensitive by default.
-                RezeptInfPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".inf")
-                RezeptConPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".con")
-                RezeptStaPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".sta")
+                ' Replace changes every ".uke" in the full path, ignoring case.
+                RezeptInfPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".inf", , , CompareMethod.Text)
+                RezeptConPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".con", , , CompareMethod.Text)
+                RezeptStaPath(number) = Replace(TargetFolder & lsvRezeptList.Items(i).Text, ".uke", ".sta", , , CompareMethod.Text)
                 number = number + 1
             End If
         Next i
@@ -82,6 +82,7 @@ Partial Public Class Form_SettingRezept
         Application.DoEvents()
         Dim f_ReadMasterRezept As Form_ReadRezeptAndMaster = New Form_ReadRezeptAndMaster()
         f_ReadMasterRezept.ShowDialog()
+        f_ReadMasterRezept.Dispose()
         RezeptListCreate()
         lblOtherFileCreateStatus.Text = "レセプト付加情報ファイルを作成しました。"
         Me.Cursor = System.Windows.Forms.Cursors.Default
