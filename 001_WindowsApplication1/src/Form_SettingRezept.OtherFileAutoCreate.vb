@@ -123,6 +123,13 @@ Partial Public Class Form_SettingRezept
             Dim FN As Integer = FreeFile()
             FileOpen(FN, s, OpenMode.Input)
 
+            If EOF(FN) Then
+                FileClose(FN)
+                Me.Cursor = Cursors.Default
+                MsgBox("指定されたファイル" & vbCrLf & vbCrLf & s & vbCrLf & vbCrLf & "は空のため取り込めません。", MsgBoxStyle.OkOnly, "レセプトファイル設定")
+                Exit Sub
+            End If
+
             ' Only the first line is read here, to collect the column names.
             Dim line As String() = Split(LineInput(FN), ",")
 
@@ -187,7 +194,7 @@ Partial Public Class Form_SettingRezept
                 Dim j As Integer = 0
 
                 Do Until j > UBound(Header) Or enableFlag = True
-                    If tmp(i) = Header(j) Then
+                    If Trim(tmp(i)) = Header(j) Then
                         Map(i) = j
                         enableFlag = True
                     End If
@@ -199,7 +206,7 @@ Partial Public Class Form_SettingRezept
 
                 tmp = Split(lines(j), ",")
 
-                For i As Integer = 0 To UBound(tmp)
+                For i As Integer = 0 To Math.Min(UBound(tmp), UBound(Map))
                     ' Columns a file lacks stay Nothing and are written out as empty fields.
                     OutData(Map(i), ListCount) = tmp(i)
                 Next
@@ -397,11 +404,11 @@ Partial Public Class Form_SettingRezept
                 For j As Integer = 0 To lsvRezeptList.Items.Count - 1
                     If lsvRezeptList.Items(j).Selected = True Then
                         Module_Setting.RezeptUkePath(CopyCount) = targetFolder & lsvRezeptList.Items(j).Text
-                        ' Sibling files share the name with ".uke" replaced, e.g. "X.uke" gives
-                        ' "X.inf".
-                        Module_Setting.RezeptInfPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".inf")
-                        Module_Setting.RezeptConPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".con")
-                        Module_Setting.RezeptStaPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".sta")
+                        ' Sibling files share the name with ".uke" replaced in any case, e.g. "X.UKE"
+                        ' gives "X.inf".
+                        Module_Setting.RezeptInfPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".inf", , , CompareMethod.Text)
+                        Module_Setting.RezeptConPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".con", , , CompareMethod.Text)
+                        Module_Setting.RezeptStaPath(CopyCount) = Replace(targetFolder & lsvRezeptList.Items(j).Text, ".uke", ".sta", , , CompareMethod.Text)
                         CopyCount = CopyCount + 1
                     End If
                 Next
@@ -453,6 +460,7 @@ Partial Public Class Form_SettingRezept
                 '5. 再解析後、同じ処理を継続
                 Dim cForm As New Form_ReadRezeptAndMaster
                 cForm.ShowDialog()
+                cForm.Dispose()
 
                 RezeptListCreate()
 
@@ -479,6 +487,8 @@ Partial Public Class Form_SettingRezept
             Module_Setting.RezeptStaPath = str_RezeptStaPath
 
 
+            AutoFlag = False
+            Me.Cursor = Cursors.Default
             Me.Enabled = True
 
             MsgBox(org_str & "請求以後の『点検用レセプト』付加情報を作成に失敗しました。", MsgBoxStyle.OkOnly, "レセプト付加情報一括再作成")
