@@ -399,8 +399,8 @@ Partial Public Class Form_SettingRezept
             lblRezeptImportStatus.Text = "レセプトファイル(" & fl + 1 & "/" & UBound(FPath) + 1 & ") を取り込み中..."
             lblRezeptImportStatus.Refresh()
 
-            ' Any path containing ".UKE" in any case passes this test.
-            If InStr(UCase(p), ".UKE") >= 1 Then
+            ' Only a path whose extension is ".UKE" in any case passes this test.
+            If UCase(Path.GetExtension(p)) = ".UKE" Then
                 Try
                     S1 = ""
                     Hok = ""
