@@ -9,8 +9,15 @@ Public Class Form_SettingRiseki
 
         '初期表示
         Me.txtMessage.Text = ""
-        ' Setting this raises CheckedChanged, so every load also resets RisekiMessageAlign to "2".
-        Me.rdiStrCenter.Checked = True
+        ' Setting this raises CheckedChanged, which stores the same code back into RisekiMessageAlign.
+        Select Case RisekiMessageAlign
+            Case "1"
+                Me.rdiStrLeft.Checked = True
+            Case "3"
+                Me.rdiStrRight.Checked = True
+            Case Else
+                Me.rdiStrCenter.Checked = True
+        End Select
         '定型文編集部分
         Me.lsvRisekiTeikei.Items.Clear()
         ' A single empty first element is how an empty phrase list is stored, the same shape
