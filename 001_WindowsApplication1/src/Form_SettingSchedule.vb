@@ -281,7 +281,10 @@ Public Class Form_SettingSchedule
         ' otherwise it ends one past the last index.
         For Me.EditRec = 0 To UBound(ScheduleEdit)
             Dim v() As String = Split(ScheduleEdit(EditRec), ",")
-            If v(0) = "" Then Exit Sub
+            If v(0) = "" Then
+                Me.EditRec = UBound(ScheduleEdit) + 1
+                Exit For
+            End If
             ' A record is found by date (without time) and title. The add and update checks keep
             ' that pair unique.
             If Mid(v(0), 1, 10) = Mid(lsvScheduleList.SelectedItems(0).SubItems(0).Text, 1, 10) And _
