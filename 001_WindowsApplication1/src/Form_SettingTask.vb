@@ -504,9 +504,6 @@ Public Class Form_SettingTask
             Exit Sub
         End If
 
-        Dim FinishedDate As Date = dtpKigenDate.Value
-        Dim FinishedDate1 As String = FinishedDate.ToString("yyyy/MM/dd HH:mm")     '完了未完了にする日
-
         '選択されたタスクを検索して内容を変更
         Dim i As Integer
         For i = 0 To UBound(UserTaskEdit)
@@ -517,7 +514,7 @@ Public Class Form_SettingTask
                Task(1) = lsvTaskList.SelectedItems(0).SubItems(1).Text And _
                Mid(Task(3), 1, 10) = Mid(lsvTaskList.SelectedItems(0).SubItems(3).Text, 1, 10) Then   '期限日、タスク、優先度、完了日が一致している
 
-                If MsgBox(FinishedDate1 & " 完了の " & Task(2) & " を未完了に戻してもよろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "タスク設定") = MsgBoxResult.No Then       'いいえの場合
+                If MsgBox(Task(3) & " 完了の " & Task(2) & " を未完了に戻してもよろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "タスク設定") = MsgBoxResult.No Then       'いいえの場合
                     Exit Sub
                 Else
                     ' Ending with a comma empties the completion field, which moves the task back
