@@ -26,6 +26,8 @@ Public Class Form_SettingUserOption
                 rdiKarteSearchDefaultClipBoard.Checked = True
         End Select
 
+        SettingChangeFlag = False
+
     End Sub
 
     ' キャンセルボタンクリック
