@@ -29,6 +29,7 @@ Public Class Form_Win_CheckSystemData
 
 
         Call CSData_Clear()
+        If Trim(CSDisplayItem) = "" Then Exit Sub
         Timer_DispRezeptCheck.Enabled = True
         ' Setting the index raises SelectedIndexChanged, which runs ListAdjust.
         Me.cmbListAdjust.SelectedIndex = 0
@@ -42,6 +43,7 @@ Public Class Form_Win_CheckSystemData
 
 
             MsgBox("表示する項目が設定されていません。", , CSName) : Me.Close()
+            Exit Sub
 
 
         End If
@@ -142,7 +144,7 @@ Public Class Form_Win_CheckSystemData
                 If CSOutPatientItem <> "" Or CSInPatientItem <> "" Or CSDPCPatientItem <> "" Or CSSinryoNengetuItem <> "" Then
 
 
-                    Dim flagOK As Boolean = False
+                    Dim flagOK As Boolean = (CSSinryoNengetuItem = "")
                     For itm As Integer = 0 To UBound(tmpItmALLData)
 
                         If CSSinryoNengetuItem = tmpItmId(itm) Then
@@ -153,7 +155,7 @@ Public Class Form_Win_CheckSystemData
                         End If
 
 
-                        ' flagOK is only set once the month cell matches. The month column must
+                        ' When a month item is configured, flagOK is only set once the month cell matches. The month column must
                         ' therefore come at or before the status column in the row, or the row is
                         ' dropped.
                         If flagOK Then
@@ -179,6 +181,7 @@ Public Class Form_Win_CheckSystemData
                         End If
 
                     Next
+                    If CSOutPatientItem = "" And CSInPatientItem = "" And CSDPCPatientItem = "" Then Flag = flagOK
                 Else
                     Flag = True
                 End If
@@ -231,7 +234,7 @@ Public Class Form_Win_CheckSystemData
         Dim ItmNo As Integer = 0
         For Each itm As ColumnHeader In Me.lsvCSData.Columns
             ' -2 sizes each column to fit both its header and its contents.
-            itm.Width = -2
+            If ItmNo > 0 Then itm.Width = -2
 
             ItmNo = ItmNo + 1
         Next
