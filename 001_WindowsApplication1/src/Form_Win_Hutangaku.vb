@@ -80,6 +80,7 @@ Public Class Form_Win_Hutangaku
         Me.Text = "窓口負担額情報"
 
         If RezeptMax_All = 0 Then
+            lsvList.Items.Clear()
             lsvList.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             Exit Sub
         End If
@@ -143,7 +144,7 @@ Public Class Form_Win_Hutangaku
             For i2 = 0 To lsvList.Items.Count - 1
                 sinryoDateGoukei = 0
                 For sinryoDateCount = 1 To 31
-                    If Not lsvList.Items.Item(i2).SubItems(sinryoDateCount).Text = "" Then
+                    If IsNumeric(lsvList.Items.Item(i2).SubItems(sinryoDateCount).Text) Then
                         ' The day cells are summed from their displayed text.
                         sinryoDateGoukei = sinryoDateGoukei + CInt(lsvList.Items.Item(i2).SubItems(sinryoDateCount).Text)
                     End If
