@@ -615,6 +615,9 @@ Public Class Form_Win_Jyuran
                     For i = lsvJyuran.Items.Count - 1 To 0 Step -1
                         '該当項目を赤文字にしていない場合、その行を消してしまう
                         If lsvJyuran.Items(i).SubItems(1).ForeColor <> Color.Red Then
+                            If i < lsvJyuran.Items.Count - 1 AndAlso lsvJyuran.Items(i + 1).SubItems(0).Text = "" Then
+                                lsvJyuran.Items(i + 1).SubItems(0).Text = lsvJyuran.Items(i).SubItems(0).Text
+                            End If
                             lsvJyuran.Items(i).Remove()
                         End If
                     Next
@@ -678,7 +681,7 @@ Public Class Form_Win_Jyuran
         Else
             cmbJyuranTanni.SelectedIndex = REZEPT_SINKU_CNT_TYPE.KAISU
         End If
-        If SelectSinku <> "" Then
+        If SelectSinku <> "" AndAlso lsvJyuran.Items.Count <> 0 Then
             Dim SelectKubunCheck As String
             i = 0
             SelectKubunCheck = lsvJyuran.Items(0).SubItems(0).Text
@@ -692,9 +695,11 @@ Public Class Form_Win_Jyuran
                     Exit For
                 End If
             Next
-            lsvJyuran.Items(i).Selected = True
-            lsvJyuran.Items(i).Focused = True
-            lsvJyuran.EnsureVisible(i)
+            If i < lsvJyuran.Items.Count Then
+                lsvJyuran.Items(i).Selected = True
+                lsvJyuran.Items(i).Focused = True
+                lsvJyuran.EnsureVisible(i)
+            End If
         End If
     End Sub
 
@@ -786,6 +791,8 @@ Public Class Form_Win_Jyuran
         chk2Month.Checked = False
         chk3Month.Checked = False
         txtSuuOver.Text = ""
+        SearchStrBak = ""
+        SuuOverBak = ""
         chkHitOnly.Checked = False
         SetupFlag = False
         Make_Jyuran()
