@@ -174,9 +174,8 @@ Public Class Form_Win_Nikkei
             Me.Text = "コーディングデータ集計表"
         End If
 
-        ' With no receipts the list keeps its previous rows; only the title is reset.
-        If RezeptMax_All = 0 Then Exit Sub
         lsvNikkei.Items.Clear()
+        If RezeptMax_All = 0 Then Exit Sub
 
         ' RezeptDispNo is 1-based while RInfo is 0-based.
         Me.Text = Me.Text & "　カルテ番号：" & RInfo(RezeptDispNo - 1).RSKarteNo & "　患者氏名：" & RInfo(RezeptDispNo - 1).RSName
@@ -693,6 +692,9 @@ Public Class Form_Win_Nikkei
                         ' quantity-over all set it, and only those rows survive. The loop runs
                         ' backwards so a removal does not shift rows still to be checked.
                         If lsvNikkei.Items(Integer1).SubItems(1).ForeColor <> Color.Red Then
+                            If Integer1 < lsvNikkei.Items.Count - 1 AndAlso lsvNikkei.Items(Integer1 + 1).SubItems(0).Text = "" Then
+                                lsvNikkei.Items(Integer1 + 1).SubItems(0).Text = lsvNikkei.Items(Integer1).SubItems(0).Text
+                            End If
                             lsvNikkei.Items(Integer1).Remove()
                         End If
                     Next
@@ -771,7 +773,7 @@ Public Class Form_Win_Nikkei
             cmbNikkeiTanni.SelectedIndex = 0
         End If
 
-        If CoKoumoku <> "" Then
+        If CoKoumoku <> "" AndAlso lsvNikkei.Items.Count <> 0 Then
             'ダブルクリックハイライト機能
             i = 0
             Dim FocusShinku As String = lsvNikkei.Items.Item(0).SubItems(0).Text
@@ -786,9 +788,11 @@ Public Class Form_Win_Nikkei
                     Exit For
                 End If
             Next
-            lsvNikkei.Items(i).Selected = True
-            lsvNikkei.Items(i).Focused = True
-            lsvNikkei.EnsureVisible(i)
+            If i < lsvNikkei.Items.Count Then
+                lsvNikkei.Items(i).Selected = True
+                lsvNikkei.Items(i).Focused = True
+                lsvNikkei.EnsureVisible(i)
+            End If
         End If
 
     End Sub
@@ -858,6 +862,8 @@ Public Class Form_Win_Nikkei
         chk2Day.Checked = False
         cmbSyubetu.SelectedIndex = 0
         txtSuuOver.Text = ""
+        SearchStrBak = ""
+        SuuOverBak = ""
         chkHitOnly.Checked = False
         SetupFlag = False
 
