@@ -376,11 +376,11 @@ Public Class Form_Win_Satei
         '識別取得
         Do While (j1 >= 0) And ((lsvSatei.Items(j1).SubItems(1).Text) = "")
             ' Walks up to the nearest row that has a category, which is the head of its group. If
-            ' no row above has one, the handler exits without touching the shared values or
-            ' SateiChangeFlag.
+            ' no row above has one, the shared values are cleared below and SateiChangeFlag is
+            ' set.
             j1 = j1 - 1
             If j1 < 0 Then
-                Exit Sub
+                Exit Do
             End If
         Loop
         If j1 >= 0 Then
