@@ -102,6 +102,7 @@ Partial Public Class Form_Win_SateiView
         ' These lines run only after the numeric check above has passed. The absolute value is
         ' written back, so only the size of a point change is searched: "-30" and "30" both become
         ' "30". CInt also rounds decimals, so "2.5" becomes "2".
+        Try
         If txtTen10.Text <> "" Then
             txtTen10.Text = Math.Abs(CInt(txtTen10.Text))
         End If
@@ -141,6 +142,10 @@ Partial Public Class Form_Win_SateiView
         If txtTenTotal.Text <> "" Then
             txtTenTotal.Text = Math.Abs(CInt(txtTenTotal.Text))
         End If
+        Catch ex As OverflowException
+            MsgBox("増減点数等の指定に指定可能な範囲を超える数値が入力されています。", MsgBoxStyle.OkOnly, "検索実行")
+            Exit Sub
+        End Try
 
 
         ' Both lists are cleared only after every check has passed, so a rejected search leaves
