@@ -244,7 +244,6 @@ Partial Public Class Form_Win_SateiView
 
                 DataFlag = True
                 SateiTmp = ""
-                MsgBox("No." & lsvSateiList.Items(i).SubItems(0).Text)
                 KoteiLoopStNo = SatInfo(SatInfoNo).SatRecSt
                 KoteiLoopEdNo = SatInfo(SatInfoNo).SatRecEd
                 For j = KoteiLoopStNo To KoteiLoopEdNo
@@ -253,10 +252,16 @@ Partial Public Class Form_Win_SateiView
                     ' Field 0 is the record kind. Only kinds "3" and "4" produce rows here.
                     Select Case a_DataLine(0)
                         Case "3", "4"
+                            '負担箇所が中途の時の処理
+                            If a_DataLine(27) <> "" And a_DataLine(24) = "" And a_DataLine(25) = "" And a_DataLine(26) = "" Then
+                                If chkDetailsRiyuu.Checked = False Then
+                                    DataFlag = False
+                                End If
+                            End If
                             'マイナスフラグを選択した時
                             If InStr(a_DataLine(25), "負担") = 0 Then
                                 '新規拡張分
-                                If a_DataLine(0) = "3" Then
+                                If a_DataLine(0) = "3" Or a_DataLine(0) = "4" Then
                                     If a_DataLine(19) <> "" Then
                                         SateiTmp = a_DataLine(19)
                                     End If
@@ -407,6 +412,7 @@ Partial Public Class Form_Win_SateiView
                                 If DataFlag = True Then
                                     For k = KoteiStNo To KoteiEdNo
                                         SateiFlag = True
+                                        a_KoteiLine = Split(SateiData(k), ",")    'データ格納
                                         LinePowerFlag = New ListViewItem(CStr(i + 1))
                                         LineTmp = lsvMeisaiList
                                         LineTmp.Items.Add(LinePowerFlag)
@@ -429,17 +435,20 @@ Partial Public Class Form_Win_SateiView
                                             ' In this narrower layout, field 18 sits at sub-item
                                             ' 8, so the fill-down reads sub-item 8 of the previous
                                             ' row.
-                                            If j = SatInfo(SatInfoNo).SatRecSt Or a_DataLine(18) <> "" Then
-                                                .SubItems.Add(a_DataLine(18))
+                                            If k = SatInfo(SatInfoNo).SatRecSt Or a_KoteiLine(18) <> "" Then
+                                                .SubItems.Add(a_KoteiLine(18))
+                                            ElseIf k = KoteiStNo Then
+                                                ' グループ先頭の行は、レセプト先頭行の値を補てんする
+                                                .SubItems.Add(Split(SateiData(SatInfo(SatInfoNo).SatRecSt), ",")(18))
                                             Else
                                                 ' 上の行より、空白なら上の値を補てんする
                                                 .SubItems.Add(lsvMeisaiList.Items(lsvMeisaiList.Items.Count - 2).SubItems(8).Text)
                                             End If
-                                            .SubItems.Add(a_DataLine(19))
-                                            .SubItems.Add(a_DataLine(22))
-                                            .SubItems.Add(a_DataLine(23))
-                                            .SubItems.Add(a_DataLine(25))
-                                            .SubItems.Add(a_DataLine(27))
+                                            .SubItems.Add(a_KoteiLine(19))
+                                            .SubItems.Add(a_KoteiLine(22))
+                                            .SubItems.Add(a_KoteiLine(23))
+                                            .SubItems.Add(a_KoteiLine(25))
+                                            .SubItems.Add(a_KoteiLine(27))
                                         End With
                                         LineTmp = Nothing
                                     Next k
@@ -452,12 +461,6 @@ Partial Public Class Form_Win_SateiView
                                 ' A "3" or "4" line whose billed content contains "負担" is not
                                 ' written.
                                 DataFlag = False
-                            End If
-                            '負担箇所が中途の時の処理
-                            If a_DataLine(27) <> "" And a_DataLine(24) = "" And a_DataLine(25) = "" And a_DataLine(26) = "" Then
-                                If chkDetailsRiyuu.Checked = False Then
-                                    DataFlag = False
-                                End If
                             End If
 
                         Case "1", "2", "5"
