@@ -81,8 +81,9 @@ Public Class Form_Win_SikakuKakunin
 
         ' The title is reset first so patient details are not appended twice.
         Me.Text = "資格確認情報"
-        ' With no claims loaded, the old rows stay, because Clear is not reached.
+        ' With no claims loaded, the old rows are cleared and nothing more is shown.
         If RezeptMax_All = 0 Then
+            lsvSikaku.Items.Clear()
             lsvSikaku.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             Exit Sub
         End If
@@ -145,11 +146,13 @@ Public Class Form_Win_SikakuKakunin
                                 itm1.SubItems.Add("保険者等に請求後・変更不能")
                             Case "14"
                                 itm1.SubItems.Add("保険者等に請求後・枝番特定")
+                            Case Else
+                                itm1.SubItems.Add(Recept(2))
                         End Select
                         '<<<2010/12/08
                         itm1.SubItems.Add(Recept(3))
-                        ' An unlisted Recept(2) code adds no cell, so these fields shift one
-                        ' column left.
+                        ' An unlisted Recept(2) code is shown as it is, so these fields keep
+                        ' their columns.
                         itm1.SubItems.Add(Recept(4))
                         itm1.SubItems.Add(Recept(5))
                         itm1.SubItems.Add(Recept(6))
