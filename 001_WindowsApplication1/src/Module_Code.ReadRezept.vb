@@ -70,11 +70,14 @@ Partial Module Module_Code
             ' before any record is parsed.
             SplitBuff = Split(RezeptData(I), ",")
 
+            If SplitBuff(0) = "IR" Then
+                TRezeDispNo = 0
+            End If
+
             If SplitBuff(0) = "RE" Then
-                ' ReceFlg is never set True in this loop and TRezeDispNo stays 0, so an RE
-                ' numbered 0 is not counted and every other RE is. Repeated REs with the same
-                ' number each count here even though the parse merges them, so the count is an
-                ' upper bound and spare slots keep their cleared values.
+                ' ReceFlg is never set True in this loop. TRezeDispNo holds the previous RE
+                ' number and is reset to 0 at each IR, so an RE repeating the previous number is
+                ' not counted and every other RE is, matching how the parse merges them.
                 If CInt(SplitBuff(1)) = TRezeDispNo Then
                     If ReceFlg = True Then
                         FullKensuuCount += 1
@@ -84,6 +87,7 @@ Partial Module Module_Code
                 End If
 
                 ReceFlg = False
+                TRezeDispNo = CInt(SplitBuff(1))
 
             End If
         Next
@@ -96,8 +100,8 @@ Partial Module Module_Code
         If ReadMode = False Then
             DispRezeNo = 0
 
-            ' ReDim with FullKensuuCount gives slots 0 to FullKensuuCount, one more than the
-            ' claims counted.
+            ' ReDim with FullKensuuCount gives slots 0 to FullKensuuCount, one spare slot after
+            ' the claims counted, as Form_Main's reader keeps (RInfo(RezeptMax_All) is a work slot).
             ReDim RInfo(FullKensuuCount)
             ReDim RezeptContents(UBound(RezeptData))
 
@@ -618,9 +622,13 @@ Partial Module Module_Code
 
             Catch ex As Exception
                 ' DispRezeNo is -1 until the first RE of a fresh read, so a failure before that
-                ' makes this line itself throw. After a caught failure RezeptContents(I) stays ""
+                ' is reported without claim details. After a caught failure RezeptContents(I) stays ""
                 ' and the loop goes on with the next line.
-                MsgBox("以下のレコード解析中にエラーが発生しました。" & vbCrLf & "診療年月：" & Nengappi(RInfo(DispRezeNo).RISeikyuDate, 0) & vbCrLf & "カルテ番号：" & RInfo(DispRezeNo).RSKarteNo & vbCrLf & "氏名：" & RInfo(DispRezeNo).RSName & vbCrLf & RezeptData(I) & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "レセプトファイル読込解析")
+                If DispRezeNo >= 0 Then
+                    MsgBox("以下のレコード解析中にエラーが発生しました。" & vbCrLf & "診療年月：" & Nengappi(RInfo(DispRezeNo).RISeikyuDate, 0) & vbCrLf & "カルテ番号：" & RInfo(DispRezeNo).RSKarteNo & vbCrLf & "氏名：" & RInfo(DispRezeNo).RSName & vbCrLf & RezeptData(I) & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "レセプトファイル読込解析")
+                Else
+                    MsgBox("以下のレコード解析中にエラーが発生しました。" & vbCrLf & RezeptData(I) & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "レセプトファイル読込解析")
+                End If
 
             End Try
             '　　　レセプト情報終了
