@@ -49,7 +49,7 @@ Partial Module Module_Code
                                 TekiyouFtmp = True
                             End If
                         Else
-                            TekiyouF = "1"
+                            TekiyouF = "0"
                             TekiyouFtmp = True
                         End If
                     Loop
