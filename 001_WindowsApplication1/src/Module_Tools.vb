@@ -216,8 +216,14 @@ Module Module_Tools
             ' the era. The era year is the Western year minus the base, so 2020 gives 02.
             If YMDStr >= "201905" Then
                 RTXT = "5" & ZeroStr(CInt(Mid(YMDStr, 1, 4)) - 2018, 2, 0) & Mid(YMDStr, 5, 2)
-            Else
+            ElseIf YMDStr >= "198901" Then
                 RTXT = "4" & ZeroStr(CInt(Mid(YMDStr, 1, 4)) - 1988, 2, 0) & Mid(YMDStr, 5, 2)
+            ElseIf YMDStr >= "192612" Then
+                RTXT = "3" & ZeroStr(CInt(Mid(YMDStr, 1, 4)) - 1925, 2, 0) & Mid(YMDStr, 5, 2)
+            ElseIf YMDStr >= "191207" Then
+                RTXT = "2" & ZeroStr(CInt(Mid(YMDStr, 1, 4)) - 1911, 2, 0) & Mid(YMDStr, 5, 2)
+            Else
+                RTXT = "1" & ZeroStr(CInt(Mid(YMDStr, 1, 4)) - 1867, 2, 0) & Mid(YMDStr, 5, 2)
             End If
         ElseIf Len(YMDStr) = 8 Then
             If YMDStr >= "20190501" Then
