@@ -220,6 +220,37 @@ Public Class DataPathTests
         Assert.That(RezeptMax, [Is].EqualTo(0))
     End Sub
 
+    <Test>
+    Public Sub OtherReadingClaimFilesOfAMonthThatHasNoneTellsToAskTheAdministrator()
+        Dim Main As Form_Main = StartProgram("Rezept_Tenken")
+        '請求ファイルは 2024/06 分だけ。その他は請求ファイルを読む設定
+        File.Copy(TestEnv.Data("Rezept_Tenken/202406_20240610_0900_01_S_IKA.uke"), ProcFolder & "Rezept_Seikyu\202406_20240610_0900_01_S_IKA.uke")
+        ReadOther_Seikyu = "1"
+        Try
+            'その他を選び、点検ファイルから出る 2024/07 で［OK］：知らせて開いたまま、［キャンセル］で閉じる
+            Dim Stays As Boolean
+            Dialogs.Answer(Fill(Of Form_OpenRezept)(Sub(o)
+                                                        Try
+                                                            o.rdiOther.Checked = True
+                                                            o.cmbNengetu.SelectedItem = "2024/07"
+                                                            Dialogs.Answer("OK")
+                                                            o.btnOK.PerformClick()
+                                                            Stays = o.Visible
+                                                        Finally
+                                                            o.btnCancel.PerformClick()
+                                                        End Try
+                                                    End Sub))
+            RezeptMax = 0
+            Main.mnuFileRezeptOpen.PerformClick()
+            Assert.That(Dialogs.Seen, Has.Count.EqualTo(2))
+            Assert.That(Dialogs.Seen(1), [Is].EqualTo("ファイルを開く|レセプトファイルが正しく設定されていない可能性があります。" & vbCrLf & "管理者（管理者さん）へお問い合わせください。"))
+            Assert.That(Stays)
+            Assert.That(RezeptMax, [Is].EqualTo(0))
+        Finally
+            ReadOther_Seikyu = "0"
+        End Try
+    End Sub
+
     '================================================================================
     '   Step 4：設定＞審査機関の査定ファイルを取り込む、査定を読んで開く
     '================================================================================

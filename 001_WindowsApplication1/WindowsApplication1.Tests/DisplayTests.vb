@@ -103,4 +103,11 @@ Public Class DisplayTests
         Assert.That(Rows(Main), Has.Length.EqualTo(4))
     End Sub
 
+    '特記事項の略称（コードがその位置）と、西暦の年月の和暦（元号の番号・年・月）
+    <Test>
+    Public Sub SpecialNoteCodesAndYearMonthsOfEveryEraGetTheirNames()
+        Assert.That({GetTokki("0196", 1), GetTokki("97", 0)}, [Is].EqualTo({"０１公" & vbNewLine & "９６災１", "災２"}))
+        Assert.That({SEItoWA("198901"), SEItoWA("198812"), SEItoWA("192611"), SEItoWA("191206")}, [Is].EqualTo({"40101", "36312", "21511", "14506"}))
+    End Sub
+
 End Class

@@ -310,12 +310,13 @@ Public Class ListsTests
         Dim Main As Form_Main = ClaimScreen.OpenClaims("Rezept_Tenken", "2024/07")
         Main.pnlKarteNoList.Height = 142
         Dialogs.Reset()
-        Dialogs.Answer("801", "OK", "高い", "OK", Nothing, "300")
-        For n = 1 To 4
+        Dialogs.Answer("12345678901", "OK", "801", "OK", "高い", "OK", Nothing, "300")
+        For n = 1 To 5
             Raise(Main.lblKarteNoList, "OnDoubleClick", EventArgs.Empty)
         Next
         Dim Prompt As String = "情報エリアサイズ変更|【 カルテ番号リスト 】 の高さを 86 ～ 800 の範囲で指定してください。" & vbCrLf & "（現在は 142 に設定されています。）"
         Assert.That(Dialogs.Seen, [Is].EqualTo({Prompt, "情報エリアサイズ変更|設定可能範囲外の数値が入力されています。" & vbCrLf & "正しく指定されなかったため、中止します。",
+                                                Prompt, "情報エリアサイズ変更|設定可能範囲外の数値が入力されています。" & vbCrLf & "正しく指定されなかったため、中止します。",
                                                 Prompt, "情報エリアサイズ変更|数値以外の文字が含まれています。" & vbCrLf & "正しく指定されなかったため、中止します。",
                                                 Prompt, Prompt}))
         Assert.That(Main.pnlKarteNoList.Height, [Is].EqualTo(300))

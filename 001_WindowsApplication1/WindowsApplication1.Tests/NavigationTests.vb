@@ -88,6 +88,8 @@ Public Class NavigationTests
         '山田：2024/07 請求（表示番号 1）と縦覧の 2024/06 請求（表示番号 4）
         Dim RefRows = Main.lsvRezeptReference.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & "|" & i.SubItems(5).Text & "|" & i.SubItems(11).Text)
         Assert.That(RefRows, [Is].EqualTo({"06/06|397|1", "06/05|312|4"}))
+        '請求年月と表示番号の列は隠れたまま
+        Assert.That({Main.lsvRezeptReference.Columns(10).Width, Main.lsvRezeptReference.Columns(11).Width}, [Is].EqualTo({0, 0}))
         Main.lsvRezeptReference.Items(1).Selected = True
         Assert.That({RezeptDispNo, CInt(Main.txtDispRezeptNow.Text)}, [Is].EqualTo({4, 4}))
         Assert.That(Main.lblRezeptSeikyuNengetu.Text, [Is].EqualTo("（令和　６年　６月請求分）"))

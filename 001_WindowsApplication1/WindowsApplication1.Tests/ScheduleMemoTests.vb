@@ -162,6 +162,17 @@ Public Class ScheduleMemoTests
         Assert.That(Align, [Is].EqualTo(ContentAlignment.MiddleLeft))
         Assert.That(Heading, [Is].True)
         Assert.That(UserIni(), Does.Contain("Private_RisekiTeikei = 会議中" & vbCrLf & "Private_RisekiTeikei = 休憩中" & vbCrLf & "Private_RisekiTeikei = 昼休み，13時まで"))
+
+        '開き直すと選んだ左寄せが選ばれていて、キャンセルしても左寄せのまま
+        Dim Hidari As Boolean
+        Dialogs.Answer(Fill(Of Form_SettingRiseki)(Sub(d)
+                                                        Hidari = d.rdiStrLeft.Checked
+                                                        d.btnCancel.PerformClick()
+                                                    End Sub))
+        Main.mnuToolRiseki.PerformClick()
+        Assert.That(Dialogs.Seen, Has.None.StartsWith("UNEXPECTED"))
+        Assert.That(Hidari, [Is].True)
+        Assert.That(RisekiMessageAlign, [Is].EqualTo("1"))
     End Sub
 
     ''' <summary>Mono のフォルダー選択ダイアログ（DialogForm）で、フォルダ Folder を選んで［OK］を押す返事。</summary>

@@ -443,10 +443,18 @@ Public Class SearchTests
         Next
         Dialogs.Answer(Look())
         ContextClick(Main.lsvTekiyo, Main.cmnuTekiyoMasterSearch)
-        '傷病名欄と、点数欄に出した傷病名
+        '傷病名欄と、点数欄に出した傷病名。コードで開いた一覧（マスター年月の列なし）も保存できる
         Main.lsvSyobyo.Items(1).Selected = True
-        Dialogs.Answer(Look())
+        Dim Csv As String = Path.Combine(ProcFolder, "syobyo.csv")
+        Dialogs.Answer(MasterSearch(Sub(f As Form_MasterSearch)
+                                        Shown.Add(f.lblNenGetu.Text & vbLf & ClaimScreen.ListText(f.lsvSearchList))
+                                        f.btnSearchListSave.PerformClick()
+                                        f.btnClose.PerformClick()
+                                    End Sub))
+        Dialogs.Answer(TestEnv.PickFiles(Csv), "OK")
         ContextClick(Main.pnlSyobyo, Main.cmnuSyobyoMasterSearch)
+        Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("マスター検索リスト保存|マスター検索リストを保存しました。"))
+        Assert.That(File.ReadAllLines(Csv), [Is].EqualTo({"No,種別,コード,区分･ICD10,名称,点数･金額,マスター年月", "1,傷病,1000002,J069(J069),急性上気道炎,,"}))
         Main.rdiTensuranSyobyo.Checked = True
         Main.lsvTSyobyo.Items(0).Selected = True
         Dialogs.Answer(Look())

@@ -131,6 +131,35 @@ Public Class SettingsMenuTests
     End Sub
 
     <Test>
+    Public Sub UpdatingADayRowOfAnEmptyScheduleSaysNothingIsSelected()
+        Login("0001", "admin")
+        Dialogs.Answer(Fill(Of Form_SettingSchedule)(Sub(d)
+                                 '予定のない日の行を選び、予定を入れて［更新］
+                                 d.lsvScheduleList.Items(0).Selected = True
+                                 d.txtSchedule.Text = "全体会議"
+                                 d.btnScheduleUpdate.PerformClick()
+                                 d.btnCancel.PerformClick()
+                                                     End Sub), "OK", "Yes")
+
+        Main.mnuSettingSchedule.PerformClick()
+
+        Assert.That(Dialogs.Seen, Has.No.Match("UNEXPECTED"))
+        Assert.That(Dialogs.Seen.Skip(1), [Is].EqualTo({"スケジュール設定|「予定」が選択されていません。",
+                                                        "スケジュール設定|スケジュール設定を中止しますか？" & vbCrLf & "（新規登録または変更内容は破棄されます。）"}))
+        Assert.That(File.Exists(MainFolder & "Schedule.dat"), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub CancelledUserOptionWithoutChangesAsksOnlyToStop()
+        Login("0001", "admin")
+        Dialogs.Answer(Fill(Of Form_SettingUserOption)(Sub(d) d.btnCancel.PerformClick()), "Yes")
+
+        Main.mnuSettingUserOption.PerformClick()
+
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"ユーザーオプション設定|", "ユーザーオプション設定|ユーザーオプション設定を中止しますか？"}))
+    End Sub
+
+    <Test>
     Public Sub FolderChoiceLandsInPCIni()
         Login("0001", "admin")
         Dim Net As String = Tmp & "net\"

@@ -95,6 +95,8 @@ Public Class SideWindowTests
         'MF：日ごとの額と合計
         Dim Pay() As String = Split(ClaimScreen.ListText(h.lsvList), "|")
         Assert.That({Pay(0), Pay(5), Pay(12), Pay(32)}, [Is].EqualTo({"一部負担金（高額療養費現物給付なし）", "450", "1,500", "1,950"}))
+        '日の欄が数でなければそのまま出して、合計は数の日だけ（次のレセプトから戻ると作り直す）
+        RezeptData(Array.FindIndex(RezeptData, Function(l) l IsNot Nothing AndAlso l.StartsWith("MF,"))) = "MF,00,,＊,,,450,,,,,,,1500,,,,,,,,,,,,,,,,,,,"
 
         MoveTo(Main.btnDispRezeptNext)
         For Each f As Form In {s, j, h}
@@ -103,6 +105,8 @@ Public Class SideWindowTests
         Assert.That({s.lsvSikaku.Items.Count, j.lsvList.Items.Count, h.lsvList.Items.Count}, Has.All.EqualTo(0))
         MoveTo(Main.btnDispRezeptBack)
         Assert.That({s.lsvSikaku.Items.Count, j.lsvList.Items.Count, h.lsvList.Items.Count}, Has.All.EqualTo(1))
+        Pay = Split(ClaimScreen.ListText(h.lsvList), "|")
+        Assert.That({Pay(2), Pay(32)}, [Is].EqualTo({"＊", "1,950"}))
 
         s.Close() : j.Close() : h.Close()
         Assert.That({Main.mnuViewSikakuKakuninDislay.Checked, Main.mnuViewJyusinbiDislay.Checked, Main.mnuViewHutangakuDislay.Checked}, Has.All.False)
@@ -149,6 +153,14 @@ Public Class SideWindowTests
         w.chkHitOnly.Checked = True
         Assert.That(Days(), [Is].EqualTo({"21|テスト錠５ｍｇ　２錠|5|5=5"}))
         Assert.That(w.lsvNikkei.Items(0).SubItems(3 + 5).ForeColor, [Is].EqualTo(Color.Red))
+        '総量で６以上の行をダブルクリック：回数に切り替えると該当がなく、何も選ばない
+        w.cmbNikkeiTanni.SelectedIndex = 1
+        TypeEnter(w.txtSuuOver, "6")
+        Assert.That(Days(), [Is].EqualTo({"21|テスト錠５ｍｇ　（錠） |10|5=10"}))
+        w.lsvNikkei.Items(0).Selected = True
+        ClaimScreen.Raise(w.lsvNikkei, "OnDoubleClick", EventArgs.Empty)
+        Assert.That({w.cmbNikkeiTanni.SelectedIndex, w.lsvNikkei.Items.Count}, [Is].EqualTo({0, 0}))
+        w.cmbNikkeiTanni.SelectedIndex = 1
         w.cmbSyubetu.SelectedIndex = 1
         Assert.That(Days(), [Is].Empty)
     End Sub
@@ -274,6 +286,15 @@ Public Class SideWindowTests
                 Dialogs.Answer(TestEnv.PickFiles(Csv), "Yes", "OK")
                 s.btnRezeptCSDSelect.PerformClick()
                 Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("レセプトファイル設定|点検システムＸデータの取り込みを完了しました。"))
+                '見出しの前後に空白があり、データ行の末尾にカンマがあっても、同じ列に取り込む
+                Dim Csd As String() = File.ReadAllLines(ProcFolder & "Rezept_Tenken\202407_20240710_0900.csd")
+                File.WriteAllLines(Csv, {" 患者ID , 診療年月 , 入外 , 点検結果 ", "1,2024/06,外来,再診料の回数を確認,", "1,2024/05,外来,前月の指摘,",
+                                         "2,2024/06,外来,病名を確認,", "3,2024/06,入院,入院料の日数を確認,"})
+                Dialogs.Reset()
+                Dialogs.Answer("Yes", TestEnv.PickFiles(Csv), "Yes", "OK")
+                s.btnRezeptCSDSelect.PerformClick()
+                Assert.That(Dialogs.Seen.Last(), [Is].EqualTo("レセプトファイル設定|点検システムＸデータの取り込みを完了しました。"))
+                Assert.That(File.ReadAllLines(ProcFolder & "Rezept_Tenken\202407_20240710_0900.csd"), [Is].EqualTo(Csd))
             Finally
                 s.Dispose()
             End Try
@@ -298,6 +319,12 @@ Public Class SideWindowTests
             Assert.That(ClaimScreen.ListText(w.lsvCSData), [Is].EqualTo("|50606|病名を確認"))
             MoveTo(Main.btnDispRezeptNext)
             Assert.That(ClaimScreen.ListText(w.lsvCSData), [Is].EqualTo("|50606|入院料の日数を確認"))
+            '入院・外来・DPC の項目を設定しなくても、診療年月の合う行を表示する
+            CSOutPatientItem = "" : CSInPatientItem = "" : CSDPCPatientItem = ""
+            MoveTo(Main.btnDispRezeptBack)
+            Assert.That(ClaimScreen.ListText(w.lsvCSData), [Is].EqualTo("|50606|病名を確認"))
+            MoveTo(Main.btnDispRezeptBack)
+            Assert.That(ClaimScreen.ListText(w.lsvCSData), [Is].EqualTo("|50606|再診料の回数を確認"))
         Finally
             CSName = "他の点検システム" : CSDisplayItem = "" : CSIDItem = "" : CSSinryoNengetuItem = ""
             CSOutPatientItem = "" : CSOutPatientItemStr = "" : CSInPatientItem = "" : CSInPatientItemStr = ""
