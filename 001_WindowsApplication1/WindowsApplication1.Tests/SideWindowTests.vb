@@ -37,10 +37,10 @@ Public Class SideWindowTests
         Return Application.OpenForms.OfType(Of T)().Where(Function(f) Not f.IsDisposed).ToArray()
     End Function
 
-    ''' <summary>次／前のレセプトへ移り、ウィンドウのタイマーが変化を見るまで待つ。</summary>
+    ''' <summary>次／前のレセプトへ移り、ウィンドウのタイマーが変化を見るまで待つ（電算コードのウィンドウは 500 ミリ秒ごと）。</summary>
     Private Shared Sub MoveTo(ByVal b As ToolStripButton)
         b.PerformClick()
-        Dialogs.Pump(400)
+        Dialogs.Pump(800)
     End Sub
 
     '================================================================================================================================
