@@ -250,6 +250,18 @@ Public Class ScheduleMemoTests
         m.lsvItem.Items(0).Selected = True
         Assert.That(m.txtEditContents.Text, [Is].EqualTo("保険者に照会" & vbCrLf & "再請求"))
         Assert.That(m.lsvEditFile.Items(0).Text, [Is].EqualTo(Copied))
+        '項目名を直して更新すると選んでいた項目が置き換わり、見出しを別の見出しの名前に変えても見出しは一つのまま保存できる
+        Dialogs.Reset()
+        Dialogs.Answer("査定", "OK", "OK")
+        m.txtEditItem.Text = "資格確認"
+        m.btnEditRenew.PerformClick()
+        m.btnMidasiChange.PerformClick()
+        m.btnSave.PerformClick()
+        Assert.That(Dialogs.Seen, [Is].EqualTo({"見出し変更|現在の見出し『 返戻 』を変更します。" & vbCrLf & "新しい見出しを入力してください。", "見出し変更|見出しを変更しました。", "保存する|保存しました。"}))
+        Assert.That(m.lsvMidasi.Items.Cast(Of ListViewItem).Select(Function(i) i.Text), [Is].EqualTo({"査定"}))
+        Assert.That(File.ReadAllLines(MainFolder & "user\" & UserID & ".rmm"), [Is].EqualTo({
+            "査定,資格確認,保険者に照会<BR>再請求,," & Copied,
+            "査定,再診料,同日再診の算定,,"}))
     End Sub
 
     <Test>

@@ -342,11 +342,11 @@ Public Class Form_RezeMemo
             Call FileFolderToolTipsMake()
         End If
         RezeData = RezeData & RezeKaihen
-        Dim MidasiItemName As String = SelectMidasi & "," & SelectItem
+        Dim MidasiItemName As String = lsvMidasi.SelectedItems(0).Text & "," & lsvItem.SelectedItems(0).Text
         Dim Flag As Boolean = False
         i = 0
-        ' Only the first record with the matching "heading,item," prefix is replaced. If none
-        ' matches, the error shows the built record.
+        ' Only the first record with the selected "heading,item," prefix, the names before the
+        ' edit, is replaced. If none matches, the error shows the built record.
         Do While i <= UBound(RezeMemo_DataTemp) And Flag = False
             If MidasiItemName & "," = Mid(RezeMemo_DataTemp(i), 1, Len(MidasiItemName & ",")) Then
                 RezeMemo_DataTemp(i) = RezeData
@@ -714,11 +714,9 @@ Public Class Form_RezeMemo
                 RezeMemo_DataTemp(i) = wStr & "," & Mid(RezeMemo_DataTemp(i), wMidasiLen + 1, Len(RezeMemo_DataTemp(i)) - wMidasiLen)
             End If
         Next i
-        lsvMidasi.SelectedItems(0).Text = wStr
-        cmbEditMidasi.Items.Clear()
-        For i = 0 To lsvMidasi.Items.Count - 1
-            cmbEditMidasi.Items.Add(lsvMidasi.Items(i).Text)
-        Next i
+        ' The lists are rebuilt from the records, so a heading renamed to an existing one is
+        ' listed once.
+        Call MakeMidasi(wStr)
         EditItemFlag = True
         Me.Cursor = Cursors.Default
         MsgBox("見出しを変更しました。", MsgBoxStyle.OkOnly, "見出し変更")
