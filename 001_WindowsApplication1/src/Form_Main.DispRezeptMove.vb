@@ -810,6 +810,7 @@ Partial Public Class Form_Main
                 MsgBox("参照用のレセプト読み込みに失敗しました。", MsgBoxStyle.OkOnly, "参照用レセプト読み込み")
                 MsgBox("OKFlagST : " & OKFlagST & vbCrLf & _
                        "OKFlagED : " & OkFlagED, MsgBoxStyle.OkOnly, "参照用レセプト読み込み")
+                RInfo(RezeptMax_All) = RInfoBak
 
             Else
 
